@@ -70,7 +70,7 @@ Partial Friend Class Form1
             hour12_up()
             KASOKU_up()
             remove_time()
-            svdatestr_equa2 = DateAdd(DateInterval.Hour, "-9", svdate)
+            svdatestr_equa2 = DateAdd(DateInterval.Hour, -9, svdate)
             svdate = DateAdd(DateInterval.Hour, CDbl(STRJISA), svdate)
         End If
         cvtdate = svdate.ToOADate

@@ -5,9 +5,7 @@ Imports VB = Microsoft.VisualBasic
 Imports System.Threading
 Partial Class Form1
     Inherits System.Windows.Forms.Form
-    Private Declare Function GetCurrentProcess Lib "KERNEL32" () As Int32
 
-    Private Declare Function SetPriorityClass Lib "KERNEL32" (ByVal hProcess As Int32, ByVal dwPriorityClass As Int32) As Int32
 
     Private Sub Command6_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command6.Click
         Try
@@ -223,7 +221,7 @@ Partial Class Form1
         svdate = Now
         L10_SVDATE = Now
         ' svdate is offset by STRJISA hours from local time. L10_SVDATE stays unshifted.
-        svdate = DateAdd(DateInterval.Hour, STRJISA, svdate)
+        svdate = DateAdd(DateInterval.Hour, CDbl(STRJISA), svdate)
         kasi_jikan_sw = 0 : group_chg_sw = 1 : time_list_sw = 1
         D1 = 1 : D2 = 2 : D3 = 4
         TBL_EISEI_PIC2_CLEAR()

@@ -2,7 +2,7 @@ Imports AxMSCommLib
 
 
 
-Partial Public Class Form1
+Partial Friend Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

@@ -72,13 +72,6 @@ Partial Friend Class Form1
     'タイマー
     Private Declare Function GetTickCount Lib "KERNEL32" () As Integer
     'プログラムの優先順位チェンジ
-    Private Declare Function GetCurrentProcess Lib "KERNEL32" () As Integer
-    ''' <summary>
-    ''' GetCurrentProcess returns a pseudo-handle that needs no CloseHandle. The priority class
-    ''' applies to the whole process, every thread included. A zero return means the change was
-    ''' refused.
-    ''' </summary>
-    Private Declare Function SetPriorityClass Lib "KERNEL32" (ByVal hProcess As Integer, ByVal dwPriorityClass As Integer) As Integer
     'ini用
     Private Declare Function GetPrivateProfileString Lib "KERNEL32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
     ''' <summary>

@@ -30,7 +30,7 @@ Friend Class Form6
         Call print_1week_proc()
     End Sub
 
-    Private Sub Form6_FormClosed(ByVal eventSender As Object, ByVal eventArgs As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Form6_FormClosed(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
     End Sub
 

@@ -220,8 +220,8 @@ Partial Module Module1
             Form1.Label21.Text = svdate
             L10_SVDATE = svdate
             Dim DATE9 As String
-            DATE9 = DateAdd(DateInterval.Hour, "-9", svdate)
-            svdate = DateAdd(DateInterval.Hour, STRJISA, svdate)
+            DATE9 = DateAdd(DateInterval.Hour, -9, svdate)
+            svdate = DateAdd(DateInterval.Hour, CDbl(STRJISA), svdate)
 
 
             Form12.Label6.Text = CStr(L10_SVDATE)

@@ -83,7 +83,7 @@ Partial Module Module1
             remove_time() '                                                            時間軸の移動
             ' STRJISA is converted from a string implicitly, so a non-numeric value raises an
             ' error here, before the handler is set.
-            svdate = DateAdd(Microsoft.VisualBasic.DateInterval.Hour, (STRJISA), svdate)
+            svdate = DateAdd(Microsoft.VisualBasic.DateInterval.Hour, CDbl(STRJISA), svdate)
         End If
         SECOND = svdate.ToOADate() '                                 現在時刻をセカンドに入れる
         ' ToOADate counts days from 1899-12-30, which is MJD 15018, so JST becomes the MJD of

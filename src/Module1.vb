@@ -50,11 +50,6 @@ Partial Module Module1
     Public Declare Function SetMapMode Lib "gdi32" (ByVal hdc As Integer, ByVal nMapMode As Integer) As Integer
     Public Declare Function GetMapMode Lib "gdi32" (ByVal hdc As Integer) As Integer
     Public Declare Function DrawIconEx Lib "user32" (ByVal hdc As Integer, ByVal xLeft As Integer, ByVal yTop As Integer, ByVal hIcon As Integer, ByVal cxWidth As Integer, ByVal cyHeight As Integer, ByVal istepIfAniCur As Integer, ByVal hbrFlickerFreeDraw As Integer, ByVal diFlags As Integer) As Integer
-    ''' <summary>
-    ''' These are the ANSI ("A") entry points, so section, key and value text pass through the
-    ''' system code page.
-    ''' </summary>
-    Private Declare Function GetPrivateProfileString Lib "KERNEL32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
 
     ''' <summary>
     ''' VB array bounds are inclusive, so (4, 6) gives indexes 0-4 by 0-6, which is 5 by 7 entries.
@@ -64,7 +59,6 @@ Partial Module Module1
     Public EISEI_dblEel(4, 6) As Double
     Public item(7) As String '**** [衛星暦保存出力]衛星暦データ
     Public GROUP_A(5) As String
-    Private Declare Function WritePrivateProfileString Lib "KERNEL32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
 
     ''' <summary>
     ''' There are 2001 slots, indexes 0 to 2000.
@@ -72,15 +66,6 @@ Partial Module Module1
     Public elem_dat(2000) As String
     Public dblStElem(10) As Double
     Public strElem(3) As String
-    ''' <summary>
-    ''' Sleep blocks the calling thread. On the UI thread the forms stop repainting for that time.
-    ''' </summary>
-    Private Declare Sub Sleep Lib "KERNEL32" (ByVal dwMilliseconds As Integer)
-    ''' <summary>
-    ''' GetTickCount wraps after about 49.7 days. Read as a signed Integer, it turns negative after
-    ''' about 24.8 days.
-    ''' </summary>
-    Private Declare Function GetTickCount Lib "KERNEL32" () As Integer
 
     ''' <summary>
     ''' Each of these tables holds 7 rows by 1441 columns, indexes 0-6 by 0-1440.
@@ -453,7 +438,6 @@ Partial Module Module1
     ''' HELP_CONTENTS has the same value as HELP_INDEX, so both send the same WinHelp command.
     ''' </summary>
     Public Const HELP_CONTENTS As Integer = 3
-    Public Declare Function WinHelpByStr Lib "user32" Alias "WinHelpA" (ByVal hWnd As Integer, ByVal lpHelpFile As String, ByVal wCommand As Integer, ByVal dwData As String) As Integer
 
     Public Sub WavePlay(ByRef FileName As String) 'スクロール時にＢＧＭを流す　　2013。8 START
         Dim SND As String
@@ -463,10 +447,8 @@ Partial Module Module1
         ret = sndPlaySound(SND, 1)
     End Sub
 
-    Private Declare Function sndPlaySound Lib "winmm" Alias "sndPlaySoundA" (ByVal lpszSoundName As String, ByVal uFlags As Integer) As Integer
     '--------------------------------------------------
     'API宣言
-    Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
 
     Public Sub PlaySound(ByRef FileName As String)
         Dim SoundString, ERRString As String

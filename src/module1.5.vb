@@ -70,7 +70,7 @@ Partial Module Module1
             If remove_time_sw = 0 And day_cnt = 0 Then
                 yyear = Year(Now)
                 mmonth = Month(Now)
-                dday = Day(Now)
+                dday = DateAndTime.Day(Now)
                 hhour = Hour(Now)
                 min = Minute(Now)
                 sec = Second(Now)
@@ -78,7 +78,7 @@ Partial Module Module1
             Else
                 yyear = Year(L10_SVDATE)
                 mmonth = Month(L10_SVDATE)
-                dday = Day(L10_SVDATE)
+                dday = DateAndTime.Day(L10_SVDATE)
                 hhour = Hour(L10_SVDATE)
                 min = Minute(L10_SVDATE)
                 sec = Second(L10_SVDATE)
@@ -87,7 +87,7 @@ Partial Module Module1
         Else
             yyear = Year(L10_SVDATE)
             mmonth = Month(L10_SVDATE)
-            dday = Day(L10_SVDATE)
+            dday = DateAndTime.Day(L10_SVDATE)
             hhour = Hour(L10_SVDATE)
             min = Minute(L10_SVDATE)
             sec = Second(L10_SVDATE)
@@ -101,7 +101,7 @@ Partial Module Module1
             keisan_date = DateAdd(DateInterval.Hour, jisa_h, keisan_date)
             yyear = Year(keisan_date)
             mmonth = Month(keisan_date)
-            dday = Day(keisan_date)
+            dday = DateAndTime.Day(keisan_date)
             hhour = Hour(keisan_date)
             min = Minute(keisan_date)
             sec = Second(keisan_date)
@@ -172,14 +172,14 @@ Partial Module Module1
             If remove_time_sw = 0 And day_cnt = 0 Then '最初から加速無し
                 yyear = Year(TIMEP)
                 mmonth = Month(TIMEP)
-                dday = Day(TIMEP)
+                dday = DateAndTime.Day(TIMEP)
                 hhour = Hour(TIMEP)
                 min = (Minute(TIMEP))
                 sec = Second(TIMEP)
             Else
                 yyear = Year(L10_SVDATE)
                 mmonth = Month(L10_SVDATE)
-                dday = Day(L10_SVDATE)
+                dday = DateAndTime.Day(L10_SVDATE)
                 hhour = Hour(L10_SVDATE)
                 min = (Minute(L10_SVDATE))
                 sec = Second(L10_SVDATE)
@@ -187,7 +187,7 @@ Partial Module Module1
         Else
             yyear = Year(L10_SVDATE)
             mmonth = Month(L10_SVDATE)
-            dday = Day(L10_SVDATE)
+            dday = DateAndTime.Day(L10_SVDATE)
             hhour = Hour(L10_SVDATE)
             min = (Minute(L10_SVDATE))
             sec = Second(L10_SVDATE)

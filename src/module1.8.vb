@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Partial Module Module1
-	Declare Function WinHelpByStr Lib "user32" Alias "WinHelpA" (ByVal hWnd As Integer, ByVal lpHelpFile As String, ByVal wCommand As Integer, ByVal dwData As String) As Integer
 
         ''' <summary>
         ''' Field order and types follow the Win32 layouts; reordering them changes the memory

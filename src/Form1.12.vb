@@ -513,12 +513,12 @@ Partial Friend Class Form1
 
         ' Both distance samples use the time shifted by STRJISA hours, so the difference covers
         ' only the 3 seconds added next.
-        svdate = DateAdd(DateInterval.Hour, STRJISA, svdate)
+        svdate = DateAdd(DateInterval.Hour, CDbl(STRJISA), svdate)
         Call kyori_keisan(EISEI_NAME, E_SOKUDO2)
         E_SOKUDO1 = E_SOKUDO2
         ' The rate is the distance difference over this 3 second step. The divisor 3 used below in
         ' the label, Text7 and DOPPLER must change together with this step.
-        svdate = DateAdd(DateInterval.Second, "3", svdate)
+        svdate = DateAdd(DateInterval.Second, 3, svdate)
         Call kyori_keisan(EISEI_NAME, E_SOKUDO2)
         now_time_sw = 1
 

@@ -279,7 +279,7 @@ I_OLG:  MsgBox("計算不能！")
         For i = 1 To 1440
             Call kidou_keisan(EISEI_NAME)
             kasi_tbl_set(EISEI_NAME, i)
-            svdate = DateAdd(DateInterval.Minute, "1", svdate)
+            svdate = DateAdd(DateInterval.Minute, 1, svdate)
             time_list_sw = 1
         Next i
         If time_list_sw = 1 Then

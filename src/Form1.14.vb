@@ -157,8 +157,8 @@ Partial Friend Class Form1
         Call hour12_up()
         Call KASOKU_up()
         Call remove_time()
-        svdate = DateAdd(DateInterval.Hour, STRJISA, svdate)
-        svdate = DateAdd(DateInterval.Minute, "-10", svdate)
+        svdate = DateAdd(DateInterval.Hour, CDbl(STRJISA), svdate)
+        svdate = DateAdd(DateInterval.Minute, -10, svdate)
 
 
 
@@ -166,7 +166,7 @@ Partial Friend Class Form1
         ' After the 10-minute rewind, 61 steps of 10 s plot from 9 min 50 s before the present to
         ' 10 s after it.
         For ZZZ = 0 To 60
-            svdate = DateAdd(DateInterval.Second, "10", svdate)
+            svdate = DateAdd(DateInterval.Second, 10, svdate)
 
             Call kidou_keisan(EISEI_NAME)
             Call kiseki_irotuke(iro)
@@ -180,7 +180,7 @@ Partial Friend Class Form1
         Call remove_time()
 
 
-        svdate = DateAdd(DateInterval.Hour, STRJISA, svdate)
+        svdate = DateAdd(DateInterval.Hour, CDbl(STRJISA), svdate)
 
         ' Only the selected satellite gets revolutions ahead; the others show only the last ten
         ' minutes.
@@ -216,7 +216,7 @@ Partial Friend Class Form1
         Call remove_time()
 
 
-        svdate = DateAdd(DateInterval.Hour, STRJISA, svdate)
+        svdate = DateAdd(DateInterval.Hour, CDbl(STRJISA), svdate)
 
         Call kidou_keisan(EISEI_NAME)
 
@@ -234,13 +234,13 @@ Partial Friend Class Form1
             ' The wrap must come first because the start value already meets the second test,
             ' which would otherwise end at once.
             Do Until SIN_KINTENKAKU < 10
-                svdate = DateAdd(DateInterval.Minute, "2", svdate)
+                svdate = DateAdd(DateInterval.Minute, 2, svdate)
                 Call kidou_keisan(EISEI_NAME)
                 Call kiseki_irotuke(iro)
             Loop
 
             Do Until SIN_KINTENKAKU >= bk_kintenkaku
-                svdate = DateAdd(DateInterval.Minute, "2", svdate)
+                svdate = DateAdd(DateInterval.Minute, 2, svdate)
                 Call kidou_keisan(EISEI_NAME)
                 Call kiseki_irotuke(iro)
             Loop
@@ -248,12 +248,12 @@ Partial Friend Class Form1
             ' A start of 0 to 10 already passes "< 10", so the angle must first pass 180 before it
             ' can drop below 10 again.
             Do Until SIN_KINTENKAKU > 180
-                svdate = DateAdd(DateInterval.Minute, "2", svdate)
+                svdate = DateAdd(DateInterval.Minute, 2, svdate)
                 Call kidou_keisan(EISEI_NAME)
                 Call kiseki_irotuke(iro)
             Loop
             Do Until SIN_KINTENKAKU < 10
-                svdate = DateAdd(DateInterval.Minute, "2", svdate)
+                svdate = DateAdd(DateInterval.Minute, 2, svdate)
                 Call kidou_keisan(EISEI_NAME)
                 Call kiseki_irotuke(iro)
             Loop
@@ -261,12 +261,12 @@ Partial Friend Class Form1
             ' A start of 350 or more, or a negative one, works the same way in mirror: first go
             ' below 180, then wait to climb over 350.
             Do Until SIN_KINTENKAKU < 180
-                svdate = DateAdd(DateInterval.Minute, "2", svdate)
+                svdate = DateAdd(DateInterval.Minute, 2, svdate)
                 Call kidou_keisan(EISEI_NAME)
                 Call kiseki_irotuke(iro)
             Loop
             Do Until SIN_KINTENKAKU > 350
-                svdate = DateAdd(DateInterval.Minute, "2", svdate)
+                svdate = DateAdd(DateInterval.Minute, 2, svdate)
                 Call kidou_keisan(EISEI_NAME)
                 Call kiseki_irotuke(iro)
             Loop

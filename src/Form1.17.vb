@@ -302,7 +302,7 @@ Partial Friend Class Form1
                 If Hour(L10_SVDATE) < 12 Then
                     ' Before noon on the day held in sv_day, nothing is selected and the search is
                     ' skipped entirely.
-                    If sv_day = Day(L10_SVDATE) Then
+                    If sv_day = DateAndTime.Day(L10_SVDATE) Then
                         List1.SelectedIndex = -1
                         Exit Sub
                     End If

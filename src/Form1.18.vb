@@ -532,6 +532,7 @@ Partial Friend Class Form1
 
     End Sub
 
+    Dim a As Short
     ''' <summary>
     ''' Each call alternates Label33 between red and black.
     ''' </summary>

@@ -136,7 +136,7 @@ Partial Friend Class Form1
         Dim data_set1() As String
 
 
-        db_cnt = GetCntCSV("zenteto.csv")
+        db_cnt = Form2.GetCntCSV("zenteto.csv")
 
         ' With a count below 1 the file is never opened.
         If db_cnt < 1 Then

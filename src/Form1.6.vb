@@ -123,7 +123,7 @@ Partial Friend Class Form1
 		
 		NOW_YY = Year(Now)
 		NOW_MM = Month(Now)
-		NOW_DD = Day(Now)
+		NOW_DD = DateAndTime.Day(Now)
 		
 		YMD2MJD(NOW_YY, NOW_MM, NOW_DD, NOW_mjd)
 		

@@ -97,7 +97,7 @@ Friend Class Form11
             Call kidou_keisan_aite(SEL_EISEI, kyoku_keido(KYOKU_TBL_INX), kyoku_ido(KYOKU_TBL_INX), kyoku_kaibatu(KYOKU_TBL_INX), kyoku_jisa(KYOKU_TBL_INX), sv_Adbleaz, sv_Adbleel)
 
             Call w_kasi_tbl_set(EISEI_NAME, i, inx)
-            svdate = DateAdd(Microsoft.VisualBasic.DateInterval.Minute, "1", svdate)
+            svdate = DateAdd(Microsoft.VisualBasic.DateInterval.Minute, 1, svdate)
         Next i
 
 		Call w_time_list_set(SEL_EISEI, inx)

@@ -87,7 +87,7 @@ Friend Class Form6
         w_nowdate = Date.FromOADate(dbl_a)
         ' Only svdate is shifted by STRJISA hours. w_date and w_nowdate keep the unshifted
         ' midnight for the labels and list.
-        svdate = DateAdd(DateInterval.Hour, STRJISA, svdate)
+        svdate = DateAdd(DateInterval.Hour, CDbl(STRJISA), svdate)
 
         For i = 1 To 1440
             ' w_kasi_tbl_set reads dblEel, dblEaz, l and SQA after this call for the current

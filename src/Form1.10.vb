@@ -162,7 +162,7 @@ star_chk2:
 		End If
 		If LOCAL_MAP_NAME2 = "" Then
 		Else
-			Form13.Picture1.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\" & LOCAL_MAP_NAME2)
+			Form13.Picture1.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/" & LOCAL_MAP_NAME2)
 		End If
 		If kyoku_keido(i) < 0 Then
 			LOCAL_KEIDO2_AITE = kyoku_keido(i) + 360

@@ -523,16 +523,16 @@ Partial Friend Class Form1
         ' example, a date stored 12 days ago gives 1 and one stored 3 days ago gives 0.
         If mjd2 - j >= 10 Then kidoukousin_sw = 1 Else kidoukousin_sw = 0
 
-        Picture2.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\" & dk_map)
-        Picture4.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\" & reda_map)
-        Form14.Picture2.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\" & WORD_MAP)
+        Picture2.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/" & dk_map)
+        Picture4.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/" & reda_map)
+        Form14.Picture2.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/" & WORD_MAP)
 
         ' A missing or unreadable picture is skipped and leaves that box unchanged. The three
         ' background maps above have no such trap, so a missing map file raises an error.
         On Error Resume Next
-        Picture6.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\sun1.bmp")
-        Picture7.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\moon1.bmp")
-        Picture8.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\kaseix.bmp")
+        Picture6.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/sun1.bmp")
+        Picture7.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/moon1.bmp")
+        Picture8.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/kaseix.bmp")
         ' Normal error raising is restored here, so parse errors in the sections below are not
         ' silently skipped.
         On Error GoTo 0

@@ -24,10 +24,10 @@ Friend Class Form13
         Else
             ' Image.FromFile keeps the file locked while the image is in use, and throws if the
             ' file is missing.
-            Picture1.BackgroundImage = Image.FromFile((My.Application.Info.DirectoryPath & "\" & LOCAL_MAP_NAME2))
+            Picture1.BackgroundImage = Image.FromFile((My.Application.Info.DirectoryPath & "/" & LOCAL_MAP_NAME2))
         End If
 
-		Picture2.Image = Image.FromFile((My.Application.Info.DirectoryPath & "\iss91.bmp"))
+		Picture2.Image = Image.FromFile((My.Application.Info.DirectoryPath & "/iss91.bmp"))
 	End Sub
 
 	Private Sub LABEL1_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label1.MouseMove

@@ -45,8 +45,8 @@ Friend Class Form14
 		End If
         ' Replaces the designer's background with the file named in the INI, so the map image can
         ' be swapped without rebuilding.
-        Me.Picture2.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\" & WORD_MAP)
-        Me.Picture1.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\" & "iss91.bmp")
+        Me.Picture2.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/" & WORD_MAP)
+        Me.Picture1.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/" & "iss91.bmp")
         Call form_pos_ini()
 	End Sub
 	
@@ -282,7 +282,7 @@ Friend Class Form14
         ' An empty map name keeps Form13's current image.
         If LOCAL_MAP_NAME2 = "" Then
         Else
-            Form13.Picture1.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\" & LOCAL_MAP_NAME2)
+            Form13.Picture1.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/" & LOCAL_MAP_NAME2)
         End If
         If kyoku_keido(i) < 0 Then
             local_k_rong = kyoku_keido(i) + 360

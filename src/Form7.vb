@@ -54,7 +54,7 @@ Friend Class Form7
             Check2.CheckState = 1
         End If
 
-        picture1.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\" & HIRU)
+        picture1.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/" & HIRU)
 
         ' eisei_color must run before kidou_byouga: it sets inx and iro, which the drawing uses.
         eisei_color()
@@ -428,13 +428,13 @@ Friend Class Form7
         ' The background follows sun elevation: day at 10 degrees or more, twilight above 0, and
         ' night at or below 0, with red text.
         If s_gyoukaku >= 10 Then
-            picture1.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\" & HIRU)
+            picture1.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/" & HIRU)
             picture1.ForeColor = Color.Black
         ElseIf s_gyoukaku > 0 Then
-            picture1.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\" & YUUGATA)
+            picture1.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/" & YUUGATA)
             picture1.ForeColor = Color.Black
         Else
-            picture1.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\" & YORU)
+            picture1.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/" & YORU)
             picture1.ForeColor = Color.Red
         End If
 

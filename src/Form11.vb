@@ -11,8 +11,6 @@ Friend Class Form11
 	'    ' 機能   : ２局間の週間可視情報                                             ';
 	
 	Private Declare Function GetTickCount Lib "KERNEL32" () As Integer
-	Private Declare Function GetCurrentProcess Lib "KERNEL32" () As Integer
-	Private Declare Function SetPriorityClass Lib "KERNEL32" (ByVal hProcess As Integer, ByVal dwPriorityClass As Integer) As Integer
 	
 	''' <summary>
 	''' Indexed as (day row, minute). Only rows 0 to 6 and minutes 1 to 1440 are used, so index 0 of

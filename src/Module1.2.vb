@@ -535,10 +535,10 @@ L0:
 
         ' l_v is left unchanged for names with no rule and no table entry.
         If SEL_EISEI = EISEI_NAME Then
-            extrn.Label21.Text = Str(dlt_l)
-            extrn.Label24.Text = Str(dlt_l * 12)
-            extrn.Label23.Text = CStr(dblStElem(3))
-            extrn.Label26.Text = "t=" & Str(t)
+            Global.ixdevik.My.Forms.extrn.Label21.Text = Str(dlt_l)
+            Global.ixdevik.My.Forms.extrn.Label24.Text = Str(dlt_l * 12)
+            Global.ixdevik.My.Forms.extrn.Label23.Text = CStr(dblStElem(3))
+            Global.ixdevik.My.Forms.extrn.Label26.Text = "t=" & Str(t)
         End If
     End Sub
 

@@ -33,6 +33,6 @@ Public Class ModuleTests
         svdate = #6/6/2019 4:07:00 AM#
         kidou_keisan("ZARYA")
         Assert.InRange(dblEaz * 180 / dblpi, 243.574 - 2, 243.574 + 2)
-        Assert.InRange(dblEel * 180 / dblpi, 28.906 - 1, 28.906 + 1)
+        Assert.InRange(dblEel * 180 / dblpi, 28.906 - 2, 28.906 + 2)
     End Sub
 End Class

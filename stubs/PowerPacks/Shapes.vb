@@ -86,6 +86,8 @@ Namespace Microsoft.VisualBasic.PowerPacks
         End Function
 
         Friend MustOverride Sub Draw(ByVal g As Graphics)
+
+        Friend MustOverride Sub Scale(ByVal f As SizeF)
     End Class
 
     Public MustInherit Class SimpleShape
@@ -187,6 +189,10 @@ Namespace Microsoft.VisualBasic.PowerPacks
             End Set
         End Property
 
+        Friend Overrides Sub Scale(ByVal f As SizeF)
+            m_Bounds = New Rectangle(CInt(m_Bounds.X * f.Width), CInt(m_Bounds.Y * f.Height), CInt(m_Bounds.Width * f.Width), CInt(m_Bounds.Height * f.Height))
+        End Sub
+
         ' The back colour first (opaque only), the fill over it (solid only), then the border.
         Friend Overrides Sub Draw(ByVal g As Graphics)
             If m_BackStyle = BackStyle.Opaque Then
@@ -252,6 +258,11 @@ Namespace Microsoft.VisualBasic.PowerPacks
             End Set
         End Property
 
+        Friend Overrides Sub Scale(ByVal f As SizeF)
+            m_X1 = CInt(m_X1 * f.Width) : m_X2 = CInt(m_X2 * f.Width)
+            m_Y1 = CInt(m_Y1 * f.Height) : m_Y2 = CInt(m_Y2 * f.Height)
+        End Sub
+
         Friend Overrides Sub Draw(ByVal g As Graphics)
             Dim p As Pen = BorderPen()
             If p Is Nothing Then Exit Sub
@@ -299,6 +310,14 @@ Namespace Microsoft.VisualBasic.PowerPacks
                 Return m_Shapes
             End Get
         End Property
+
+        ' The shapes follow the form's font scaling, as the other controls do.
+        Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified)
+            For Each s As Shape In m_Shapes
+                s.Scale(factor)
+            Next
+        End Sub
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)

@@ -1,0 +1,44 @@
+Option Strict Off
+Option Explicit On
+' Forms and Module1's globals are shared by the whole program, so the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' What several tests need: the shipped settings put back, the main window started once, the
+' message loop turned for a while.
+Friend Module TestSupport
+
+    Friend ReadOnly Property ProgramDir As String
+        Get
+            Return My.Application.Info.DirectoryPath
+        End Get
+    End Property
+
+    Friend ReadOnly Property IniPath As String
+        Get
+            Return ProgramDir & "\zenteto.ini"
+        End Get
+    End Property
+
+    ' zenteto.ini back as shipped in src/.
+    Friend Sub ResetIni()
+        IO.File.Copy(IO.Path.Combine(ProgramDir, "..", "..", "src", "zenteto.ini"), IO.Path.Combine(ProgramDir, "zenteto.ini"), True)
+    End Sub
+
+    ' The main window as the program starts it (Form1_Load run once).
+    Friend Function StartForm1() As ixdevik.Form1
+        Dim f As ixdevik.Form1 = ixdevik.My.MyProject.Forms.Form1
+        If Not f.Visible Then
+            f.Show()
+            DoEventsFor(200)
+        End If
+        Return f
+    End Function
+
+    Friend Sub DoEventsFor(ByVal ms As Integer)
+        Dim t As Date = Now.AddMilliseconds(ms)
+        Do While Now < t
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+End Module

@@ -91,7 +91,7 @@ Partial Friend Class Form1
         End If
         d4x = keido2 * p2altx
         '        描画色の設定
-        myBrush1 = New SolidBrush(ColorTranslator.FromOle(iro))
+        myBrush1 = New SolidBrush(ColorTranslator.FromOle(star_iro))
         erax = d4x - 3.5
         eryy = d4y - 3.5
         p1.FillEllipse(myBrush1, erax, eryy, 7, 7)

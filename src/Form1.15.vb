@@ -191,7 +191,7 @@ Partial Friend Class Form1
                         y2 = (y1 * 2 * -1 + 180) * Form14.Picture2.Height / 360
 
                     End If
-                    x2 = x1 * 2 * Form14.Picture2.Height / 360
+                    x2 = x1 * 2 * Form14.Picture2.Width / 720
                     x = 0
                     Terra_KANSOU2.DrawLine(pen1, x2, y, x, y2)
 

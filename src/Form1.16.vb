@@ -28,6 +28,7 @@ Partial Friend Class Form1
         ' Latitude is doubled into map units, so 35° gives 70. The map spans 360 units, from 90°
         ' north at the top to 90° south at the bottom.
         reda_eisei_ido = (sveido / 30) * 60
+        map_keido = svekeido
         REM 前は +360 してるんだ?  -20000704-
         If START_TIZU = "1" Then
             ' With START_TIZU "1" the map starts at 0°, and western longitudes are wrapped by 360.
@@ -165,8 +166,8 @@ Partial Friend Class Form1
         'Form12 地図の裏に出現する白い点の表示CTRL_minimap	
         If EISEI_NAME = "ISS" Or EISEI_NAME = "ISSDG" Then
             Dim pic_x, pic_y As Single
-            pic_x = ((map_keido - Form12_Picture1_ScaleLeft) * F12_H_PIX) / (My.Forms.Form12.Picture1.ClientRectangle.Width) - 15
-            pic_y = ((Form12_Picture1_ScaleTop - sveido) * F12_V_PIX) / (-1 * My.Forms.Form12.Picture1.ClientRectangle.Height) - 10
+            pic_x = ((map_keido - Form12_Picture1_ScaleLeft) * F12_H_PIX) / post - 15
+            pic_y = ((Form12_Picture1_ScaleTop - sveido) * F12_V_PIX) / post - 10
             pic_plus(My.Forms.Form12.Picture2, My.Forms.Form12.Picture1, pic_x, pic_y)
         End If
         yoko = xx + 12
@@ -200,8 +201,8 @@ Partial Friend Class Form1
         'Form13 地図の裏に出現する白い点の表示CTRL_minimap	
         If EISEI_NAME = "ISS" Or EISEI_NAME = "ISSDG" Then
             Dim pic_x, pic_y As Single
-            pic_x = ((map_keido - Form13_Picture1_ScaleLeft) * F13_H_PIX) / (My.Forms.Form13.Picture1.ClientRectangle.Width) - 15
-            pic_y = ((Form13_Picture1_ScaleTop - sveido) * F13_V_PIX) / (-1 * My.Forms.Form13.Picture1.ClientRectangle.Height) - 10
+            pic_x = ((map_keido - Form13_Picture1_ScaleLeft) * F13_H_PIX) / 30 - 15
+            pic_y = ((Form13_Picture1_ScaleTop - sveido) * F13_V_PIX) / 30 - 10
             pic_plus(My.Forms.Form13.Picture2, My.Forms.Form13.Picture1, pic_x, pic_y)
         End If
 

@@ -267,6 +267,7 @@ Partial Module Module1
         ' Revolutions since epoch, including the drift term. l_hosei may replace this value per
         ' satellite.
         l = dblStElem(8) * t + dblStElem(9) * t * t
+        dblE = dblStElem(5)
         Call l_hosei(EISEI_NAME, l)
         L4k = l + lngStRev
         L7k = dblStElem(3) / 180 * dblpi
@@ -274,7 +275,6 @@ Partial Module Module1
         ' The whole revolutions are dropped. The fraction becomes degrees and is added to the
         ' epoch mean anomaly.
         l = (l - Int(l)) * 360.0 + dblStElem(7)
-        dblE = dblStElem(5)
         dblmk = l / 180 * dblpi
 
         Dim kepEk0 As Double

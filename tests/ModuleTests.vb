@@ -35,4 +35,21 @@ Public Class ModuleTests
         Assert.InRange(dblEaz * 180 / dblpi, 243.574 - 2, 243.574 + 2)
         Assert.InRange(dblEel * 180 / dblpi, 28.906 - 2, 28.906 + 2)
     End Sub
+
+    ' l_hosei reads the eccentricity of the satellite being computed, not of the one before.
+    <Fact>
+    Public Sub kidou_keisan_of_a_satellite_does_not_depend_on_the_one_computed_before()
+        StartForm1()
+        Dim sel As String = SEL_EISEI
+        SEL_EISEI = ""
+        now_time_sw = 0
+        svdate = #6/6/2019 4:07:00 AM#
+        kidou_keisan("ISS")
+        Dim alone As Double = dblEaz
+        kidou_keisan("VANGUARD 1")
+        svdate = #6/6/2019 4:07:00 AM#
+        kidou_keisan("ISS")
+        SEL_EISEI = sel
+        Assert.Equal(alone, dblEaz)
+    End Sub
 End Class

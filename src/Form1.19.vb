@@ -26,17 +26,17 @@ Partial Class Form1
         End If
 
 
-        For i = 0 To 4
+        For i = 0 To 6
             ' A group triggers only on a rising edge: below zero now and zero or above five
             ' minutes later.
-            If (gyoukaku_tbl(i, fmin) * 180 / saka) < 0 Then
+            If (gyoukaku_tbl(i, fmin + 1) * 180 / saka) < 0 Then
                 ' This keeps fmin + 5 inside the day's 1440 minutes. In the last five minutes of
                 ' the day no warning can fire, and the latch is reset.
                 If (fmin + 5) < 24 * 60 Then
-                    If (gyoukaku_tbl(i, fmin + 5) * 180 / saka) >= 0 Then
+                    If (gyoukaku_tbl(i, fmin + 6) * 180 / saka) >= 0 Then
                         ' The latch makes the sound play once per crossing. Any other result
                         ' clears it, so the next crossing sounds again. The array must already
-                        ' hold five elements.
+                        ' hold seven elements.
                         If five_minutes_sw(i) = 0 Then
                             five_minutes_sw(i) = 1
                             sound_before_five_minutes()

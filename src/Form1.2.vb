@@ -14,7 +14,7 @@ Partial Friend Class Form1
         ' same index can be used in both.
         aos_time = New Single(50) {}
         eos_time = New Single(50) {}
-        five_minutes_sw = New Short(4) {}
+        five_minutes_sw = New Short(6) {}
         music_rec = New String(50) {}
         kasi_en_dot = 2
         'この呼び出しは Windows フォーム デザイナで必要です。

@@ -70,7 +70,10 @@ Partial Friend Class Form1
             Next j
         Next i
         svdate = bk_svdate
-        If tray_msg <> "" And KASI_EISEI_DISP_SW <> "0" Then Call tray_msg_set(tray_msg)
+        If tray_msg <> "" And KASI_EISEI_DISP_SW <> "0" Then
+            Call tray_msg_set(tray_msg)
+            Call win_check()
+        End If
     End Sub
 
     Public Sub Command12_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command12.Click

@@ -46,6 +46,120 @@ Partial Class Form1
         If D3 > 5 Then D3 = 1
     End Sub
 
+    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
+        '選択衛星の未来軌道を１周ずつ追加
+        BYOUGA_KAISUU = BYOUGA_KAISUU + 1
+    End Sub
+
+    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command3.Click
+        EISEI_TBL_INX = EISEI_TBL_INX - 1
+        If EISEI_TBL_INX < 0 Then EISEI_TBL_INX = 4
+        Call group_chg()
+    End Sub
+
+    Private Sub Command5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command5.Click
+        EISEI_TBL_INX = EISEI_TBL_INX + 1
+        If EISEI_TBL_INX > 4 Then EISEI_TBL_INX = 0
+        Call group_chg()
+    End Sub
+
+    '衛星グループの切り替え
+    Private Sub group_chg()
+        SEL_EISEI = EISEI_TBL(EISEI_TBL_INX, 0)
+        Call eisei_group_disp()
+        Call TBL_EISEI_PIC2_CLEAR()
+        Call Label12_Click(Label12, New System.EventArgs())
+        Call jikan_chg()
+    End Sub
+
+    Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command4.Click
+        day_cnt = 0 : hour12_cnt = 0 : SHIFT_SW = 0 : KASOKU_CNT = 0
+        remove_time_sw = 0 : remove_time_value = 0
+        Command4.BackColor = Color.Yellow
+        Call jikan_chg()
+    End Sub
+
+    Private Sub Command10_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command10.Click
+        day_cnt = day_cnt + 1
+        Command4.BackColor = System.Drawing.ColorTranslator.FromOle(FORM_BackColor_IRO)
+        Call jikan_chg()
+    End Sub
+
+    Private Sub Command20_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command20.Click
+        day_cnt = day_cnt - 1
+        Command4.BackColor = System.Drawing.ColorTranslator.FromOle(FORM_BackColor_IRO)
+        Call jikan_chg()
+    End Sub
+
+    Private Sub Command14_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command14.Click
+        '時間軸を１２時間ずらす（正午から翌日正午まで）
+        SHIFT_SW = 1 - SHIFT_SW
+        sv_day = VB.Day(Now)
+        Call jikan_chg()
+    End Sub
+
+    Private Sub Command13_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command13.Click
+        'タイマーごとに KASOKU_RITU 分ずつ進める
+        KASOKU_CNT = 1
+        Command4.BackColor = System.Drawing.ColorTranslator.FromOle(FORM_BackColor_IRO)
+    End Sub
+
+    '日付・時間軸を変えたときは可視時間グラフと一覧を再計算する
+    Private Sub jikan_chg()
+        group_chg_sw = 1 : kasi_jikan_sw = 0 : time_list_sw = 1 : frst_sw = 0
+        sun_in_out_calc(DateAdd(DateInterval.Day, day_cnt, Now), SHIFT_SW)
+        SUN_LINE_DISP()
+    End Sub
+
+    Private Sub Command15_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command15.Click
+        If music_cnt = 0 Then Exit Sub
+        Call StopSound(SoundFileName)
+        music_inx = music_inx - 1
+        If music_inx < 0 Then music_inx = music_cnt - 1
+        music_sw = 1
+        Call music_set()
+    End Sub
+
+    Private Sub Command16_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command16.Click
+        If music_cnt = 0 Then Exit Sub
+        Call StopSound(SoundFileName)
+        music_inx = music_inx + 1
+        If music_inx >= music_cnt Then music_inx = 0
+        music_sw = 1
+        Call music_set()
+    End Sub
+
+    Private Sub Command17_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command17.Click
+        '運用情報サイト（メニューで選択：1=oscar 2=amsat 3=両方）
+        If unyou_oscar_amsat_sw = "1" Or unyou_oscar_amsat_sw = "3" Then
+            Call URL_READ("http://www.jamsat.or.jp/")
+        End If
+        If unyou_oscar_amsat_sw = "2" Or unyou_oscar_amsat_sw = "3" Then
+            Call URL_READ("https://www.amsat.org/status/")
+        End If
+    End Sub
+
+    Private Sub Check1_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check1.CheckStateChanged
+        koukaon_ck1 = IIf(Check1.CheckState = CheckState.Checked, "1", "0")
+        SetINIValue(koukaon_ck1, "KOUKAON_CK1", "SOUND", My.Application.Info.DirectoryPath & "\zenteto.ini")
+    End Sub
+
+    Private Sub Check2_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check2.CheckStateChanged
+        music_ck2 = IIf(Check2.CheckState = CheckState.Checked, "1", "0")
+        SetINIValue(music_ck2, "MUSIC_CK2", "SOUND", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        music_sw = 1
+        Call music_set()
+    End Sub
+
+    Private Sub Check3_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check3.CheckStateChanged
+        kouka5_ck3 = IIf(Check3.CheckState = CheckState.Checked, "1", "0")
+        SetINIValue(kouka5_ck3, "KOUKA5_CK3", "SOUND", My.Application.Info.DirectoryPath & "\zenteto.ini")
+    End Sub
+
     Private Sub form_pos_ini()
 
         POS_X = GetINIValue("ZENTETO_X", "WIN_POS", My.Application.Info.DirectoryPath & "\zenteto.ini")

@@ -398,6 +398,11 @@ ERR_TRAP1:
 		End If
 
 
+		Call eisei_group_disp()
+	End Sub
+
+	'グループの衛星名を表示する
+	Private Sub eisei_group_disp()
 		Select Case EISEI_TBL_INX
 			Case 0 'GROUP-A
 				Frame1.Text = "GROUP-A"

@@ -213,7 +213,7 @@ Partial Friend Class Form1
         Form14.Show()
 
 
-        menu_gsiza_max.Checked = True
+        menu_gsiza_max.Checked = False
         menu_gsiza_max_map.Checked = True
         menu_gsiza_min_map.Checked = False
         menu_gsize_min_rada.Checked = False
@@ -599,13 +599,9 @@ Partial Friend Class Form1
         Form3.Show()
     End Sub
 
-    ''' <summary>
-    ''' End stops the program at once, and the FormClosing and FormClosed events of open forms are
-    ''' not raised.
-    ''' </summary>
     Public Sub menuend_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles menuend.Click
 
-        End
+        Me.Close()
 
     End Sub
 

@@ -55,19 +55,6 @@ Partial Friend Class Form1
     '値の取得の場合lpFileNameだけ指定すればOK
     '値を保管する場合lpFileNameと保管するlpReturnedString必要
 
-    Private Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
-    ''' <summary>
-    ''' OpenIcon restores a minimized window. Use it when IsIconic returns nonzero, before any
-    ''' z-order change, so the restored window is the one brought forward.
-    ''' </summary>
-    Private Declare Function OpenIcon Lib "user32" (ByVal hWnd As Integer) As Integer
-    Private Declare Function IsIconic Lib "user32" (ByVal hWnd As Integer) As Integer
-    ''' <summary>
-    ''' X, Y, cx and cy only matter when the flags lack SWP_NOMOVE and SWP_NOSIZE. hWndInsertAfter
-    ''' takes a window handle or one of the HWND_ values below.
-    ''' </summary>
-    Private Declare Function SetWindowPos Lib "user32" (ByVal hWnd As Integer,
-        ByVal hWndInsertAfter As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal wFlags As Integer) As Integer
 
     'タイマー
     Private Declare Function GetTickCount Lib "KERNEL32" () As Integer

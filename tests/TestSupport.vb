@@ -41,4 +41,8 @@ Friend Module TestSupport
             Threading.Thread.Sleep(10)
         Loop
     End Sub
+    ' A click on a control as the user gives it, hidden or not.
+    Friend Sub ClickOn(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
 End Module

@@ -1,8 +1,11 @@
 ' Stand-in for the Windows DLL functions (kernel32, user32, winmm) that the program's jobs reach:
-' real INI reading and writing, Sleep, GetTickCount and the process priority; WinHelp and the sound
-' device (sndPlaySound, MCI) are plain stand-ins that keep the state the program asks about.
+' real INI reading and writing, Sleep, GetTickCount, the process priority and the program's own
+' windows (found by title, restored, brought forward); WinHelp and the sound device (sndPlaySound,
+' MCI) are plain stand-ins that keep the state the program asks about.
 Imports System.Collections.Generic
 Imports System.IO
+Imports System.Drawing
+Imports System.Windows.Forms
 
 Public Module Win32
 
@@ -121,6 +124,44 @@ Public Module Win32
         Catch
             Return 0
         End Try
+    End Function
+
+    ' A window handle is the Handle of one of the program's open forms.
+    Private Function FormOf(ByVal hWnd As Integer) As Form
+        For Each f As Form In Application.OpenForms
+            If f.Handle.ToInt32() = hWnd Then Return f
+        Next
+        Return Nothing
+    End Function
+
+    Public Function FindWindow(ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
+        For Each f As Form In Application.OpenForms
+            If f.Text = lpWindowName Then Return f.Handle.ToInt32()
+        Next
+        Return 0
+    End Function
+
+    Public Function IsIconic(ByVal hWnd As Integer) As Integer
+        Dim f As Form = FormOf(hWnd)
+        Return If(f IsNot Nothing AndAlso f.WindowState = FormWindowState.Minimized, 1, 0)
+    End Function
+
+    Public Function OpenIcon(ByVal hWnd As Integer) As Integer
+        Dim f As Form = FormOf(hWnd)
+        If f Is Nothing Then Return 0
+        f.WindowState = FormWindowState.Normal
+        Return 1
+    End Function
+
+    ' -1 puts the window on top of all, -2 takes that back; flag 1 keeps the size, 2 the place.
+    Public Function SetWindowPos(ByVal hWnd As Integer, ByVal hWndInsertAfter As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal wFlags As Integer) As Integer
+        Dim f As Form = FormOf(hWnd)
+        If f Is Nothing Then Return 0
+        If hWndInsertAfter = -1 Then f.TopMost = True
+        If hWndInsertAfter = -2 Then f.TopMost = False
+        If (wFlags And 2) = 0 Then f.Location = New Point(X, Y)
+        If (wFlags And 1) = 0 Then f.Size = New Size(cx, cy)
+        Return 1
     End Function
 
     ' WinHelp is not here: the call is taken and answered as done.

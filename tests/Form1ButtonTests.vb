@@ -90,4 +90,35 @@ Public Class Form1ButtonTests
         CallPrivate(f, "before_five_minutes_check")
         Assert.Equal(1S, sw(6))
     End Sub
+
+    Private Shared Sub SetField(ByVal o As Object, ByVal name As String, ByVal v As Object)
+        o.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(o, v)
+    End Sub
+
+    ' zenteto.csv is the playlist; music plays while a satellite is up and Check2 is on.
+    <Fact>
+    Public Sub Music_steps_through_the_playlist_while_a_satellite_is_up()
+        ResetIni()
+        Dim f As ixdevik.Form1 = StartForm1()
+        IO.File.WriteAllLines(IO.Path.Combine(ProgramDir, "zenteto.csv"), {"/tmp/a.wav", "/tmp/b.wav", "/tmp/c.wav"})
+        Try
+            CallPrivate(f, "music_data_get")
+            SetField(f, "e1_music", 1S)
+            f.Check2.CheckState = CheckState.Checked
+            Assert.Equal("1", GetINIValue("MUSIC_CK2", "SOUND", IniPath))
+            Assert.Equal("1", f.Label45.Text)
+            ClickOn(f.Command15)
+            Assert.Equal("3", f.Label45.Text)
+            Assert.Equal("PLAYING", GetSoundStatus("/tmp/c.wav"))
+            Assert.Equal("STOPPED", GetSoundStatus("/tmp/a.wav"))
+            ClickOn(f.Command16)
+            Assert.Equal("1", f.Label45.Text)
+            f.Check2.CheckState = CheckState.Unchecked
+            Assert.Equal("0", GetINIValue("MUSIC_CK2", "SOUND", IniPath))
+        Finally
+            SetField(f, "e1_music", 0S)
+            IO.File.Delete(IO.Path.Combine(ProgramDir, "zenteto.csv"))
+            ResetIni()
+        End Try
+    End Sub
 End Class

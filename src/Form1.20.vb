@@ -73,8 +73,16 @@ Partial Friend Class Form1
         If tray_msg <> "" And KASI_EISEI_DISP_SW <> "0" Then Call tray_msg_set(tray_msg)
     End Sub
 
+    Public Sub Command11_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command11.Click
+        Form6.Show()
+    End Sub
+
     Public Sub Command12_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command12.Click
         form8.Show()
+    End Sub
+
+    Public Sub Command18_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command18.Click
+        Form11.Show()
     End Sub
 
     Public Sub Command19_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command19.Click

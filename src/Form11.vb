@@ -470,9 +470,9 @@ Friend Class Form11
 		h = 0 'ピクチャーのスタート（左上)
 		w = Picture1.Width 'ピクチャーの終端（左上)
         Dim l As Double
-		l = Panel1.Height / 21
-		m = Panel1.Height / 21
-		k = Panel1.Height / 7
+		l = Picture1.Height / 21
+		m = Picture1.Height / 21
+		k = Picture1.Height / 7
 		dx = (w - h) / 24
 		
         yl_pen = New System.Drawing.Pen(System.Drawing.Color.White)
@@ -503,7 +503,7 @@ Friend Class Form11
 		blue_pen.Dispose()
 		
 		cl_pen = New System.Drawing.Pen(System.Drawing.Color.White)
-		For j = 0 To 25
+		For j = 0 To 24
 			cl_pen.Width = 1
 			X0 = h + dx * j
 			y0 = 0

@@ -28,12 +28,12 @@ Friend Class Form12
 	End Sub
 
 	Private Sub Form12_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		If LOCAL_MAP_NAME <> "" And System.IO.File.Exists(My.Application.Info.DirectoryPath & "\" & LOCAL_MAP_NAME) Then
-			Picture1.BackgroundImage = Image.FromFile((My.Application.Info.DirectoryPath & "\" & LOCAL_MAP_NAME))
+		If LOCAL_MAP_NAME <> "" And System.IO.File.Exists(My.Application.Info.DirectoryPath & "/" & LOCAL_MAP_NAME) Then
+			Picture1.BackgroundImage = Image.FromFile((My.Application.Info.DirectoryPath & "/" & LOCAL_MAP_NAME))
 		End If
 
-		If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\iss91.bmp") Then
-			Picture2.Image = Image.FromFile((My.Application.Info.DirectoryPath & "\iss91.bmp"))
+		If System.IO.File.Exists(My.Application.Info.DirectoryPath & "/iss91.bmp") Then
+			Picture2.Image = Image.FromFile((My.Application.Info.DirectoryPath & "/iss91.bmp"))
 		End If
 	End Sub
 

@@ -89,6 +89,7 @@ Partial Class Form13
         Me.Shape7.BackColor = System.Drawing.SystemColors.Window
         Me.Shape7.BorderColor = System.Drawing.SystemColors.WindowText
         Me.Shape7.FillColor = System.Drawing.Color.Black
+        Me.Shape7.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
         Me.Shape7.Location = New System.Drawing.Point(290, 1)
         Me.Shape7.Name = "Shape7"
         Me.Shape7.Size = New System.Drawing.Size(43, 27)
@@ -98,6 +99,7 @@ Partial Class Form13
         Me.Shape6.BackColor = System.Drawing.SystemColors.Window
         Me.Shape6.BorderColor = System.Drawing.SystemColors.WindowText
         Me.Shape6.FillColor = System.Drawing.Color.Black
+        Me.Shape6.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
         Me.Shape6.Location = New System.Drawing.Point(244, 1)
         Me.Shape6.Name = "Shape6"
         Me.Shape6.Size = New System.Drawing.Size(41, 27)
@@ -107,6 +109,7 @@ Partial Class Form13
         Me.Shape5.BackColor = System.Drawing.SystemColors.Window
         Me.Shape5.BorderColor = System.Drawing.SystemColors.WindowText
         Me.Shape5.FillColor = System.Drawing.Color.Black
+        Me.Shape5.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
         Me.Shape5.Location = New System.Drawing.Point(196, 1)
         Me.Shape5.Name = "Shape5"
         Me.Shape5.Size = New System.Drawing.Size(43, 28)
@@ -116,6 +119,7 @@ Partial Class Form13
         Me.Shape4.BackColor = System.Drawing.SystemColors.Window
         Me.Shape4.BorderColor = System.Drawing.SystemColors.WindowText
         Me.Shape4.FillColor = System.Drawing.Color.Black
+        Me.Shape4.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
         Me.Shape4.Location = New System.Drawing.Point(148, 1)
         Me.Shape4.Name = "Shape4"
         Me.Shape4.Size = New System.Drawing.Size(43, 28)
@@ -125,6 +129,7 @@ Partial Class Form13
         Me.Shape3.BackColor = System.Drawing.SystemColors.Window
         Me.Shape3.BorderColor = System.Drawing.SystemColors.WindowText
         Me.Shape3.FillColor = System.Drawing.Color.Black
+        Me.Shape3.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
         Me.Shape3.Location = New System.Drawing.Point(100, 1)
         Me.Shape3.Name = "Shape3"
         Me.Shape3.Size = New System.Drawing.Size(43, 28)
@@ -134,6 +139,7 @@ Partial Class Form13
         Me.Shape2.BackColor = System.Drawing.SystemColors.Window
         Me.Shape2.BorderColor = System.Drawing.SystemColors.WindowText
         Me.Shape2.FillColor = System.Drawing.Color.Black
+        Me.Shape2.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
         Me.Shape2.Location = New System.Drawing.Point(50, 2)
         Me.Shape2.Name = "Shape2"
         Me.Shape2.Size = New System.Drawing.Size(45, 28)
@@ -143,6 +149,7 @@ Partial Class Form13
         Me.Shape1.BackColor = System.Drawing.SystemColors.Window
         Me.Shape1.BorderColor = System.Drawing.SystemColors.WindowText
         Me.Shape1.FillColor = System.Drawing.Color.Black
+        Me.Shape1.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
         Me.Shape1.Location = New System.Drawing.Point(3, 2)
         Me.Shape1.Name = "Shape1"
         Me.Shape1.Size = New System.Drawing.Size(44, 28)

@@ -204,7 +204,9 @@ Friend Class Form14
                 LOCAL_MAP_SW = 1
                 ' Form12's view starts 15 degrees north and west of the local position.
                 Form12_Picture1_ScaleTop = LOCAL_IDO + 15
+                Form12_Picture1_Top_ido = LOCAL_IDO + 15
                 Form12_Picture1_ScaleLeft = LOCAL_KEIDO - 15
+                Form12_Picture1_Left_keido = LOCAL_KEIDO - 15
                 Form12.Command2.Visible = False
                 Form12.Command3.Visible = True
                 Form12.Command2.Enabled = False
@@ -276,13 +278,15 @@ Friend Class Form14
         End If
         aite_inx = i
         Form13_Picture1_ScaleTop = kyoku_map_ido(i) + 15
+        Form13_Picture1_Top_ido = kyoku_map_ido(i) + 15
         Form13_Picture1_ScaleLeft = LOCAL_KEIDO2 - 15
+        Form13_Picture1_Left_keido = LOCAL_KEIDO2 - 15
         LOCAL_MAP_NAME2 = kyoku_map(i)
 
         ' An empty map name keeps Form13's current image.
         If LOCAL_MAP_NAME2 = "" Then
         Else
-            Form13.Picture1.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/" & LOCAL_MAP_NAME2)
+            Form13.Picture1.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/" & LOCAL_MAP_NAME2)
         End If
         If kyoku_keido(i) < 0 Then
             local_k_rong = kyoku_keido(i) + 360
@@ -291,10 +295,10 @@ Friend Class Form14
         End If
         myBrush = New System.Drawing.SolidBrush(System.Drawing.Color.Cyan)
         myPen = New System.Drawing.Pen(System.Drawing.Color.White)
-        X = local_k_rong
-        Y = kyoku_ido(i)
+        X = (local_k_rong - Form13_Picture1_Left_keido) * Form13.Picture1.Width / 30
+        Y = (Form13_Picture1_Top_ido - kyoku_ido(i)) * Form13.Picture1.Height / 30
 
-        ' Draws a 1-unit dot at the station in Form13's own scale.
+        ' Draws a 1-pixel dot at the station's place on Form13's 30-degree map.
         grph.FillEllipse(myBrush, X, Y, 1, 1)
         grph.DrawEllipse(myPen, X, Y, 1, 1)
         myBrush.Dispose()

@@ -184,10 +184,10 @@ Friend Class Form6
         w_h = Int(i / 60)
         w_m = i - (Int(i / 60) * 60)
 
-        ' Name padded or cut to 7 characters, then the day serial (Str adds a leading space),
+        ' Name padded or cut to 7 characters, then the date as yyyy/MM/dd,
         ' time, azimuth from radians to degrees, and MA rescaled from 360 to 256 units (90 gives
         ' 064.0). rec stays open until w_eos_set appends to it.
-        rec = rec & Mid(SEL_EISEI & "       ", 1, 7) & Str(w_nowdate.ToOADate) & "  " & VB6.Format(w_h, "00:") & VB6.Format(w_m, "00") & "  " & VB6.Format(w_houi_tbl(inx, i) * 180 / dblPI, "000.0") & "  " & VB6.Format(w_ma_tbl(inx, i) * 256 / 360, "000.0") & "     "
+        rec = rec & Mid(SEL_EISEI & "       ", 1, 7) & w_nowdate.ToString("yyyy/MM/dd") & "  " & VB6.Format(w_h, "00:") & VB6.Format(w_m, "00") & "  " & VB6.Format(w_houi_tbl(inx, i) * 180 / dblPI, "000.0") & "  " & VB6.Format(w_ma_tbl(inx, i) * 256 / 360, "000.0") & "     "
     End Sub
 
     'EL MAXとLOSを編集してリストに追加
@@ -548,7 +548,7 @@ Friend Class Form6
         Dim wc As Short
         Dim lp_max As Short
 
-        Dim myPrn2 As New Printer
+        myPrn2 = New Printer
         Dim myPrinter2 As Printer
         Dim PP2 As String = myPrn2.DeviceName
         ' myPrn2 is replaced by the Printers entry whose DeviceName matches its own.
@@ -578,7 +578,7 @@ Friend Class Form6
 
             Y = 75
             LocY = 3
-            Y_String = "作成日　" & Str(Today.ToOADate)
+            Y_String = "作成日　" & Today.ToString("yyyy/MM/dd")
             Call Locate(Y, LocY, Y_String, FontSize)
 
             FontSize = 9

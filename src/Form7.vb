@@ -459,7 +459,7 @@ Friend Class Form7
         End If
 
         ' When Label8 reads zero or more, the elevation readouts turn blue.
-        If Label8.Text >= 0 Then
+        If Val(Label8.Text) >= 0 Then
 
             Label6.ForeColor = Color.Blue
             Label8.ForeColor = Color.Blue

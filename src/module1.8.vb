@@ -173,8 +173,10 @@ LOGFILE_OPEN1_FALSE:
         MsgBox("TESTlogtmp.LOGファイルがオープンできません")
     End Sub
 
+    Public myPrn2 As Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6.Printer
+
     Public Sub draw_line(ByRef s_gyou As Single, ByRef s_col As Single, ByRef e_gyou As Single, ByRef e_col As Single, ByRef line_t As Short)
-        Dim screenX As New Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6.Printer
+        Dim screenX As Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6.Printer = myPrn2
 		' A width of 0 means draw nothing.
 		If line_t = 0 Then
             Exit Sub
@@ -188,7 +190,7 @@ LOGFILE_OPEN1_FALSE:
     End Sub
 
     Public Sub Locate(ByRef X As Single, ByRef Y As Single, ByRef myStr As String, ByRef point As Short)
-        Dim screenX As New Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6.Printer
+        Dim screenX As Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6.Printer = myPrn2
 
         ' A point size of zero or less prints nothing.
         If point <= 0 Then

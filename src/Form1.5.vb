@@ -91,9 +91,9 @@ Partial Friend Class Form1
         FileClose(intFile)
         FileClose(outFile)
         ' The original is deleted only after both files are closed. Then the temp file takes its
-        ' name. Windows names ignore case, so "ZENTETO.tmp" is the "ZENTETO.TMP" written above.
+        ' name.
         Kill(My.Application.Info.DirectoryPath & "\ZENTETO.ELM")
-        Rename(My.Application.Info.DirectoryPath & "\ZENTETO.tmp", My.Application.Info.DirectoryPath & "\ZENTETO.ELM")
+        Rename(My.Application.Info.DirectoryPath & "\ZENTETO.TMP", My.Application.Info.DirectoryPath & "\ZENTETO.ELM")
         On Error Resume Next
         intFile = FreeFile()
         FileOpen(intFile, My.Application.Info.DirectoryPath & "\ZENTETO_NORAD.ELM", OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
@@ -227,8 +227,8 @@ Partial Friend Class Form1
         outFile = FreeFile
         FileOpen(outFile, My.Application.Info.DirectoryPath & "\zenteto_solid.tmp", OpenMode.Output, OpenAccess.Default, OpenShare.Default, 32000)
         Do While Not EOF(intFile)
-            ' Reads name lines until one does not end in "DG". Each "DG" line is dropped together
-            ' with the two lines after it. Only names ending in "DG" are dropped this way.
+            ' Reads name lines until one does not end in "DG" or "TR". Each such line is dropped
+            ' together with the two lines after it.
             Do
                 Err.Clear()
                 elem_dat3 = LineInput(intFile) '0 403 
@@ -237,7 +237,7 @@ Partial Friend Class Form1
                     ' Jumps past the outer loop so that both files are still closed and swapped.
                     GoTo solid_end
                 End If
-                If Strings.Right(elem_dat3, 2) = "DG" Then
+                If Strings.Right(elem_dat3, 2) = "DG" Or Strings.Right(elem_dat3, 2) = "TR" Then
                     elem_dat3 = LineInput(intFile)
                     elem_dat3 = LineInput(intFile)
 

@@ -109,15 +109,15 @@ Friend Class Form4
 
         ' The file must be closed before the Kill and Rename below can succeed on it.
         FileClose(1)
-        ' If ZENTETO.ELM does not exist, Kill raises and jumps to L0. ZENTETO.tmp is then left without
-        ' being renamed.
+        On Error Resume Next
         Kill(My.Application.Info.DirectoryPath & "\" & "ZENTETO.ELM")
+        On Error GoTo L0
         Rename(My.Application.Info.DirectoryPath & "\" & "ZENTETO.tmp", My.Application.Info.DirectoryPath & "\" & "ZENTETO.ELM")
         'process finish 
         Label3.Text = "軌道要素正常取得（ＡＭＳＡＴ）"
         Form17.Label1.Text = "軌道要素の取得開始（インターネット接続中）" & Label3.Text
          
-        temp = CDate(KIDOU_YMD)
+        If IsDate(KIDOU_YMD) Then temp = CDate(KIDOU_YMD)
         ' DateAdd keeps the fractional part for hours, so 2.1 adds 2 h 6 min. If the last update
         ' was 10:00, the NORAD sources are fetched again only after 12:06.
         temp = DateAdd(DateInterval.Hour, 2.1, temp)
@@ -185,7 +185,7 @@ L0:
                 Sata = Sata + 1
             Loop Until Sata > 256
             List1.Items.Add(data_1line)
-            If InStr(data_1line, norad_head) >= 0 Then
+            If InStr(data_1line, norad_head) > 0 Then
                 Exit Do
             End If
             Kyori_check = Kyori_check + 1
@@ -286,7 +286,7 @@ L1:
                 Sata = Sata + 1
             Loop Until Sata > 256
             List1.Items.Add(data_1line)
-            If InStr(data_1line, norad_head) >= 0 Then
+            If InStr(data_1line, norad_head) > 0 Then
                 Exit Do
             End If
             Kyori_check = Kyori_check + 1
@@ -382,13 +382,13 @@ L1:
                 Sata = Sata + 1
             Loop Until Sata > 256
             List1.Items.Add(data_1line)
-            If InStr(data_1line, norad_head) >= 0 Then
+            If InStr(data_1line, norad_head) > 0 Then
                 Exit Do
             End If
             Kyori_check = Kyori_check + 1
             data_1line = ""
             If Kyori_check > 16 Then
-                MsgBox("軌道要素データ(NORAD_NEW)が正常に取得できませんでした。（データNORADの更新はされませんでした）")
+                MsgBox("軌道要素データ(ZENTETO_SOLID)が正常に取得できませんでした。（データZENTETO_SOLIDの更新はされませんでした）")
                 Exit Sub
             End If
         Loop
@@ -477,7 +477,7 @@ L1:
 		F4_MENU_AUTO_RESET.Checked = True
 		F4_MENU_AUTO_SET.Checked = False
 		F4_MENU_FILE.Checked = False
-		Form1.ToolTip1.SetToolTip(Form1.Label13, "クリックすると軌道要素更新へ移動")
+		Form1.ToolTip1.SetToolTip(Form1.Label33, "クリックすると軌道要素更新へ移動")
 		elm_auto_sw = "0"
 	End Sub
 	
@@ -485,7 +485,7 @@ L1:
 		F4_MENU_AUTO_RESET.Checked = False
 		F4_MENU_AUTO_SET.Checked = True
 		F4_MENU_FILE.Checked = False
-		Form1.ToolTip1.SetToolTip(Form1.Label13, "クリックすると軌道要素更新へ移動")
+		Form1.ToolTip1.SetToolTip(Form1.Label33, "クリックすると軌道要素更新へ移動")
 		elm_auto_sw = "1"
 	End Sub
 	
@@ -493,7 +493,7 @@ L1:
 		F4_MENU_AUTO_RESET.Checked = False
 		F4_MENU_AUTO_SET.Checked = False
 		F4_MENU_FILE.Checked = True
-		Form1.ToolTip1.SetToolTip(Form1.Label13, "zenteto_solid.elmの軌道要素ファイルを参照中")
+		Form1.ToolTip1.SetToolTip(Form1.Label33, "zenteto_solid.elmの軌道要素ファイルを参照中")
 		elm_auto_sw = "2"
 	End Sub
 	

@@ -22,25 +22,32 @@ Public Class ModuleTests
     ' az 243.574, el 28.906 at 04:07 UTC from 139.7E 35.7N 40 m.
     <Fact>
     Public Sub kidou_keisan_agrees_with_an_independent_propagator()
-        elem_dat(1) = "ZARYA"
-        elem_dat(2) = "1 25544U 98067A   19157.10000000  .00003075  00000-0  59442-4 0  9992"
-        elem_dat(3) = "2 25544  51.6433  59.2583 0008217  16.4489 347.6017 15.51174618173442"
-        elm_cnt = 3
-        mkeido = 139.7 : mido = 35.7 : mtakasa = 40
-        dblpi = 4 * Math.Atan(1)
-        now_time_sw = 0
-        SEL_EISEI = ""
-        svdate = #6/6/2019 4:07:00 AM#
-        kidou_keisan("ZARYA")
-        Assert.InRange(dblEaz * 180 / dblpi, 243.574 - 2, 243.574 + 2)
-        Assert.InRange(dblEel * 180 / dblpi, 28.906 - 2, 28.906 + 2)
+        Dim keep() As String = {elem_dat(1), elem_dat(2), elem_dat(3)}
+        Dim n As Short = elm_cnt, sel As String = SEL_EISEI, sw As Short = now_time_sw
+        Try
+            elem_dat(1) = "ZARYA"
+            elem_dat(2) = "1 25544U 98067A   19157.10000000  .00003075  00000-0  59442-4 0  9992"
+            elem_dat(3) = "2 25544  51.6433  59.2583 0008217  16.4489 347.6017 15.51174618173442"
+            elm_cnt = 3
+            mkeido = 139.7 : mido = 35.7 : mtakasa = 40
+            dblpi = 4 * Math.Atan(1)
+            now_time_sw = 0
+            SEL_EISEI = ""
+            svdate = #6/6/2019 4:07:00 AM#
+            kidou_keisan("ZARYA")
+            Assert.InRange(dblEaz * 180 / dblpi, 243.574 - 2, 243.574 + 2)
+            Assert.InRange(dblEel * 180 / dblpi, 28.906 - 2, 28.906 + 2)
+        Finally
+            elem_dat(1) = keep(0) : elem_dat(2) = keep(1) : elem_dat(3) = keep(2)
+            elm_cnt = n : SEL_EISEI = sel : now_time_sw = sw
+        End Try
     End Sub
 
     ' l_hosei reads the eccentricity of the satellite being computed, not of the one before.
     <Fact>
     Public Sub kidou_keisan_of_a_satellite_does_not_depend_on_the_one_computed_before()
         StartForm1()
-        Dim sel As String = SEL_EISEI
+        Dim sel As String = SEL_EISEI, sw As Short = now_time_sw
         SEL_EISEI = ""
         now_time_sw = 0
         svdate = #6/6/2019 4:07:00 AM#
@@ -49,7 +56,7 @@ Public Class ModuleTests
         kidou_keisan("VANGUARD 1")
         svdate = #6/6/2019 4:07:00 AM#
         kidou_keisan("ISS")
-        SEL_EISEI = sel
+        SEL_EISEI = sel : now_time_sw = sw
         Assert.Equal(alone, dblEaz)
     End Sub
 End Class

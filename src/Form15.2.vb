@@ -596,7 +596,11 @@ Err_hand1:
 
             If SAT_SEL_OK = 0 Then
                 If DEBUG_FLG = "0" Then
-                    MsgBox("人工衛星の情報確認してください！　送信／受信　周波数の確認。サテライトメモリの確認をしてください ")
+                    If schedule_mode_sw = 0 Then
+                        MsgBox("人工衛星の情報確認してください！　送信／受信　周波数の確認。サテライトメモリの確認をしてください ")
+                    Else
+                        Form21.Label12.Text = SEL_EISEI & ":人工衛星の情報確認してください！　送信／受信　周波数の確認。サテライトメモリの確認をしてください"
+                    End If
                     ' Same as above: the flag is raised so TS2000CAT_END really closes the port.
                     TS2000CAT_SW = 1
                     Call TS2000CAT_END()
@@ -625,7 +629,11 @@ Err_hand1:
 
 OPEN_ERR:
 
-        MsgBox("ＣＯＭポート　" & TS2000CAT_PORT & " のオープンができませんでした。")
+        If schedule_mode_sw = 0 Then
+            MsgBox("ＣＯＭポート　" & TS2000CAT_PORT & " のオープンができませんでした。")
+        Else
+            Form21.Label12.Text = SEL_EISEI & ":ＣＯＭポート　" & TS2000CAT_PORT & " のオープンができませんでした"
+        End If
         Me.Close()
 
 

@@ -250,7 +250,11 @@ Partial Friend Class Form18
 		Exit Sub
 
 ERR_TRAP:
-		MsgBox("ＣＯＭポート　" & IC910CAT_PORT & " のオープンができませんでした。")
+		If schedule_mode_sw = 0 Then
+			MsgBox("ＣＯＭポート　" & IC910CAT_PORT & " のオープンができませんでした。")
+		Else
+			Form21.Label12.Text = SEL_EISEI & ":ＣＯＭポート　" & IC910CAT_PORT & " のオープンができませんでした"
+		End If
 		Me.Close()
 	End Sub
 

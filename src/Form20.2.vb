@@ -370,7 +370,11 @@ Partial Friend Class Form20
         End If
         Exit Sub
 MyErrorHandler:
-        MsgBox("ＣＯＭポート　" & FT736CAT_PORT & " のオープンができませんでした。")
+        If schedule_mode_sw = 0 Then
+            MsgBox("ＣＯＭポート　" & FT736CAT_PORT & " のオープンができませんでした。")
+        Else
+            Form21.Label12.Text = SEL_EISEI & ":ＣＯＭポート　" & FT736CAT_PORT & " のオープンができませんでした"
+        End If
         form8.Visible = False
     End Sub
 

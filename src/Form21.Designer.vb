@@ -37,6 +37,7 @@
 	Public WithEvents Command2 As System.Windows.Forms.Button
 	Public WithEvents List1 As System.Windows.Forms.ListBox
 	Public WithEvents Label12 As System.Windows.Forms.Label
+	Public WithEvents Timer1 As System.Windows.Forms.Timer
 	'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
 	'Windows フォーム デザイナを使用して変更できます。
 	'コード エディタを使って変更しないでください。
@@ -63,6 +64,7 @@
 		Me.Command2 = New System.Windows.Forms.Button()
 		Me.List1 = New System.Windows.Forms.ListBox()
 		Me.Label12 = New System.Windows.Forms.Label()
+		Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
 		Me.SuspendLayout()
 		'
 		'Label1
@@ -312,6 +314,11 @@
 		Me.Label12.Size = New System.Drawing.Size(488, 17)
 		Me.Label12.TabIndex = 19
 		Me.Label12.Text = ""
+		'
+		'Timer1
+		'
+		Me.Timer1.Enabled = True
+		Me.Timer1.Interval = 1000
 		'
 		'Form21
 		'

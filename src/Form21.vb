@@ -43,4 +43,48 @@ Friend Class Form21
 	Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
 		Me.Close()
 	End Sub
+
+	' Closing the window ends schedule registration and schedule mode.
+	Private Sub Form21_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+		schedule_sw = 0
+		schedule_mode_sw = 0
+	End Sub
+
+	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
+		schedule_check(Now)
+	End Sub
+
+	' A List1 line is "group satellite AOS LOS max-elevation"; the times are read from the end,
+	' as satellite names may hold spaces. At a pass's AOS the CAT of the rig in Combo3 starts in
+	' schedule mode, at its LOS it stops.
+	Public Sub schedule_check(ByVal jikan As Date)
+		Dim cnt As Short
+		Dim tmp() As String
+
+		For cnt = 0 To List1.Items.Count - 1
+			tmp = Split(List1.Items(cnt), " ")
+			If schedule_mode_sw = 0 And tmp(UBound(tmp) - 2) = Format(jikan, "HH:mm") Then
+				schedule_mode_sw = 1
+				Call rig_cat(1)
+			ElseIf schedule_mode_sw = 1 And tmp(UBound(tmp) - 1) = Format(jikan, "HH:mm") Then
+				Call rig_cat(0)
+				schedule_mode_sw = 0
+			End If
+		Next
+	End Sub
+
+	' Each rig window's Command2 starts its CAT, or stops it when running; sw is the CAT state
+	' wanted (1 running, 0 stopped).
+	Private Sub rig_cat(ByVal sw As Short)
+		Select Case Combo3.Text
+			Case "FT847"
+				If FT847CAT_SW <> sw Then form8.Show() : form8.Command2.PerformClick()
+			Case "IC910"
+				If IC910CAT_SW <> sw Then Form18.Show() : Form18.Command2.PerformClick()
+			Case "TS2000"
+				If TS2000CAT_SW <> sw Then Form15.Show() : Form15.Command2.PerformClick()
+			Case "FT736"
+				If FT736CAT_SW <> sw Then Form20.Show() : Form20.Command2.PerformClick()
+		End Select
+	End Sub
 End Class

@@ -493,13 +493,21 @@ Partial Friend Class form8
 		' In split operation, or for ISSDG, "000000004E" is not sent and the transmit frequency is
 		' set by hand.
 		If SEL_EISEI = "ISSDG" Or split_sw = 1 Then
-			MsgBox("ＳＰＬＩＴ運用に設定してください" & vbCrLf & "送信周波数は手動設定になります。")
+			If schedule_mode_sw = 0 Then
+				MsgBox("ＳＰＬＩＴ運用に設定してください" & vbCrLf & "送信周波数は手動設定になります。")
+			Else
+				Form21.Label12.Text = SEL_EISEI & ":ＳＰＬＩＴ運用に設定してください　送信周波数は手動設定になります"
+			End If
 		Else
 			msg = "000000004E"
 			Call data_put(msg, msg2)
 		End If
 		If SEL_EISEI = "GO-32" Then
-			MsgBox("ＦＴ８４７のメニュー２３のデジタルモードの設定を９６００ＢＰＳに設定変更してください。！！", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
+			If schedule_mode_sw = 0 Then
+				MsgBox("ＦＴ８４７のメニュー２３のデジタルモードの設定を９６００ＢＰＳに設定変更してください。！！", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
+			Else
+				Form21.Label12.Text = SEL_EISEI & ":ＦＴ８４７のメニュー２３のデジタルモードの設定を９６００ＢＰＳに設定変更してください"
+			End If
 		End If
 		Command2.BackColor = System.Drawing.Color.Lime
 		Command2.Text = "FT847CAT運用終了"
@@ -509,7 +517,11 @@ Partial Friend Class form8
 		Exit Sub
 		
 ERR_TRAP: 
-		MsgBox("ＣＯＭポート　" & FT847CAT_PORT & " のオープンができませんでした。")
+		If schedule_mode_sw = 0 Then
+			MsgBox("ＣＯＭポート　" & FT847CAT_PORT & " のオープンができませんでした。")
+		Else
+			Form21.Label12.Text = SEL_EISEI & ":ＣＯＭポート　" & FT847CAT_PORT & " のオープンができませんでした"
+		End If
 		Me.Visible = False
 	End Sub
 End Class

@@ -38,7 +38,7 @@ Partial Friend Class Form20
         End If
         ' Recomputes the receive side immediately so the converter setting takes effect without
         ' waiting for the timer. For example, CONVERTER_HOSEI 116 shows "- 116MHZ".
-        HScroll2_Change(0)
+        HScroll2_Change(HScroll2.Value)
     End Sub
 
 
@@ -63,7 +63,7 @@ Partial Friend Class Form20
             Label26.Enabled = False
             HScroll3.Enabled = False
             ' Recomputes at once so that automatic tracking starts from the current state.
-            HScroll2_Change(0)
+            HScroll2_Change(HScroll2.Value)
         Else
             rx_auto_sw = 0
             f20_rx_auto_sw = 0
@@ -123,7 +123,7 @@ Partial Friend Class Form20
             Command14.Visible = False
             HScroll4.Enabled = False
             Label28.Enabled = False
-            HScroll1_Change(0)
+            HScroll1_Change(HScroll1.Value)
         Else
             tx_auto_sw = 0
             Shape15.BackColor = System.Drawing.Color.White
@@ -205,7 +205,7 @@ Partial Friend Class Form20
         If hannten <> "0" Then
             rx_base = CStr(rx_sum)
         End If
-        HScroll2_Change(0)
+        HScroll2_Change(HScroll2.Value)
 
     End Sub
     Private Sub sousin_syuuhasuu_set()
@@ -214,7 +214,7 @@ Partial Friend Class Form20
         If hannten <> "0" Then
             tx_base = CStr(tx_sum)
         End If
-        HScroll1_Change(0)
+        HScroll1_Change(HScroll1.Value)
 
     End Sub
 
@@ -329,9 +329,8 @@ Partial Friend Class Form20
             ' The port number is the fourth character of FT736CAT_PORT, so "COM3" gives 3. Only
             ' one digit is read: "COM12" gives 1.
             .CommPort = CShort(Val(Mid(FT736CAT_PORT, 4, 1)))
-            ' The baud text is joined directly to "n,8,2", so FT736CAT_BRT must carry its own
-            ' trailing comma, as in "4800," giving "4800,n,8,2".
-            .Settings = FT736CAT_BRT & "n,8,2"
+            ' The baud text is the bare rate, as in "4800" giving "4800,n,8,2".
+            .Settings = FT736CAT_BRT & ",n,8,2"
             .Handshaking = MSCommLib.HandshakeConstants.comNone
             .RThreshold = 5
             .SThreshold = 1
@@ -371,7 +370,7 @@ Partial Friend Class Form20
         Exit Sub
 MyErrorHandler:
         MsgBox("ＣＯＭポート　" & FT736CAT_PORT & " のオープンができませんでした。")
-        form8.Visible = False
+        Me.Visible = False
     End Sub
 
     ''' <summary>
@@ -382,12 +381,12 @@ MyErrorHandler:
         Dim p, p2 As Short
         Dim p_data, res As String
         Dim x As Integer
+        Picture1.Image = CType(Nothing, System.Drawing.Image)
+        Picture2.Image = CType(Nothing, System.Drawing.Image)
         Using gg As System.Drawing.Graphics = AutoGraphics(Picture1)
             Using gg2 As System.Drawing.Graphics = AutoGraphics(Picture2)
                 ' While wait_sw is 1, nothing is redrawn or shut down.
                 If wait_sw = 1 Then Exit Sub
-                Picture1.Image = CType(Nothing, System.Drawing.Image)
-                Picture2.Image = CType(Nothing, System.Drawing.Image)
                 Using pens As New System.Drawing.Pen(System.Drawing.Color.Black, 1.0!)
                     For p = 1 To 31
                         x = CInt(Picture1.Width / 32 * p)

@@ -57,7 +57,7 @@ Partial Friend Class Form20
 			
 			
 			For d = 1 To 31
-				X = Picture1.Width / 32 * d
+				X = Picture2.Width / 32 * d
 				gr2.DrawLine(p, X, 0, X, Picture2.Height)
 			Next 
 			
@@ -160,7 +160,7 @@ Partial Friend Class Form20
 		
 		TMP_DATA = CStr(MSComm1.Input)
 		
-		RDATA = System.Text.Encoding.Unicode.GetBytes(TMP_DATA)
+		RDATA = System.Text.Encoding.GetEncoding(932).GetBytes(TMP_DATA)
 		
 		Label15.Text = TEST
 		
@@ -174,6 +174,7 @@ Partial Friend Class Form20
 		For d = 0 To LenB(TMP_DATA) - 1
 			Label15.Text = Label15.Text & Str(RDATA(d))
 		Next d
+		If TX_RX_SW = 0 Then Call signal_string_set(RDATA(0))
 		
 	End Sub
 	
@@ -212,9 +213,8 @@ Partial Friend Class Form20
 				rx_base = rx_sum
 			End If
 			
-			' A zero offset forces the offset and base frequency to be recomputed for the new
-			' reading.
-			HScroll2_Change(0)
+			' The offset and base frequency are recomputed for the new reading.
+			HScroll2_Change(HScroll2.Value)
 			
 		ElseIf TX_RX_SW = 3 Then 
 			
@@ -227,7 +227,7 @@ Partial Friend Class Form20
 				tx_base = tx_sum
 			End If
 			
-			HScroll1_Change(0)
+			HScroll1_Change(HScroll1.Value)
 		End If
 	End Sub
 	
@@ -264,9 +264,9 @@ Partial Friend Class Form20
 				rx_keisiki = "2"
 			Case &H1
 				rx_keisiki = "1"
-			Case &H53
+			Case &H2, &H82
 				rx_keisiki = "3"
-			Case &H58
+			Case &H8, &H88
 				rx_keisiki = "4"
 		End Select
 		
@@ -300,9 +300,9 @@ Partial Friend Class Form20
 				tx_keisiki = "2"
 			Case &H1
 				tx_keisiki = "1"
-			Case &H53
+			Case &H2, &H82
 				tx_keisiki = "3"
-			Case &H58
+			Case &H8, &H88
 				tx_keisiki = "4"
 		End Select
 		
@@ -313,13 +313,12 @@ Partial Friend Class Form20
 		Dim X As Integer
 		Dim pw_c As Byte
 		
+		' 初期化
+		Picture1.Image = Nothing
 		Using gr As Graphics = AutoGraphics(Picture1)
 			' The low five bits give 0 to 31 cells of a 32-cell meter. Example: width 320 with
 			' level 10 fills 100 pixels.
 			pw_c = RX_STATUS And &H1FS
-			
-			' 初期化
-			Picture1.Image = Nothing
 			
 			X = Picture1.Width / 32 * pw_c
 			
@@ -342,10 +341,9 @@ Partial Friend Class Form20
 		Dim X As Integer
 		Dim pw_c As Byte
 		
+		' 初期化
+		Picture2.Image = Nothing
 		Using gr As Graphics = AutoGraphics(Picture2)
-			
-			' 初期化
-			Picture2.Image = Nothing
 			
 			Using p As Pen = New Pen(Color.Black, 1)
 				' When bit 7 is set only the grid is drawn and no power bar. Exit Sub still
@@ -391,11 +389,11 @@ Partial Friend Class Form20
 		' In mode "4" one scroll step is 1 kHz. Otherwise it is 1/20000 MHz, which is 50 Hz, so
 		' the label shows the value times 50. Example: 3 steps give 0.00015 MHz, shown as 150 HZ.
 		If tx_keisiki = "4" Then
-			tx_hosei_freq = newScrollValue / 1000
+			tx_hosei_freq = amix_hosei / 1000
 			Label29.Text = VB6.Format(val1, "#####0")
 			Label31.Text = "KHZ"
 		Else
-			tx_hosei_freq = newScrollValue / 20000
+			tx_hosei_freq = amix_hosei / 20000
 			Label29.Text = VB6.Format(val1 * 50, "#####0")
 			Label31.Text = "HZ"
 		End If
@@ -429,7 +427,7 @@ Partial Friend Class Form20
 		End If
 		
 		If rx_keisiki = "4" Then
-			rx_hosei_freq = newScrollValue / 1000
+			rx_hosei_freq = amix_hosei / 1000
 			'+converter-hosei
 			If Check1.CheckState = System.Windows.Forms.CheckState.Checked Then
 				rx_hosei_freq = rx_hosei_freq - CONVERTER_HOSEI
@@ -437,7 +435,7 @@ Partial Friend Class Form20
 			Label27.Text = VB6.Format(val1, "##0")
 			Label30.Text = "KHZ"
 		Else
-			rx_hosei_freq = newScrollValue / 20000
+			rx_hosei_freq = amix_hosei / 20000
 			'+converter-hosei
 			If Check1.CheckState = System.Windows.Forms.CheckState.Checked Then
 				rx_hosei_freq = rx_hosei_freq - CONVERTER_HOSEI

@@ -123,12 +123,14 @@ Partial Friend Class Form20
         ' well as the bar.
         tx_freq = 0
         HScroll1.Value = 0
+        HScroll1_Change(0)
     End Sub
 
     '下り周波数Clear
     Private Sub Label24_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Label24.Click
         rx_freq = 0
         HScroll2.Value = 0
+        HScroll2_Change(0)
     End Sub
 
     'タイマー処理
@@ -151,6 +153,7 @@ Partial Friend Class Form20
             ' mode_set sends mode commands only when a mode has changed, so calling it every tick
             ' does not repeat them.
             Call mode_set()
+            Call rst_set()
 
             If hannten = 0 Then
                 '反転なし

@@ -49,19 +49,19 @@ Partial Friend Class form8
 			Label35.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
 		End If
 		
-		' Every toggle runs HScroll2_Change(0) with the new check state.
-		Call HScroll2_Change(0)
+		' Every toggle runs HScroll2_Change with the new check state.
+		Call HScroll2_Change(HScroll2.Value)
 	End Sub
 	
 	
 	Private Sub Check2_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check2.CheckStateChanged
 		
-		Call HScroll1_Change(0)
+		Call HScroll1_Change(HScroll1.Value)
 	End Sub
 	
 	Private Sub Check3_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check3.CheckStateChanged
 		
-		Call HScroll2_Change(0)
+		Call HScroll2_Change(HScroll2.Value)
 	End Sub
 	
 	Private Sub Command10_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command10.Click
@@ -99,7 +99,7 @@ Partial Friend Class form8
 			Command11.Text = "自動"
 			Command13.Enabled = False
 			Command18.Enabled = False
-			Call HScroll2_Change(0)
+			Call HScroll2_Change(HScroll2.Value)
 		Else
 			rx_auto_sw = 0
 			f8_rx_auto_sw = 0
@@ -124,7 +124,7 @@ Partial Friend Class form8
 			Command12.Text = "自動"
 			' Manual transmit (Command14) is unavailable while transmit auto mode is on.
 			Command14.Enabled = False
-			Call HScroll1_Change(0)
+			Call HScroll1_Change(HScroll1.Value)
 		Else
 			tx_auto_sw = 0
 			Shape15.BackColor = System.Drawing.Color.White
@@ -449,8 +449,8 @@ Partial Friend Class form8
 		
 		' Only the fourth character is read, e.g. "COM3" gives port 3.
 		MSComm1.CommPort = Val(Mid(FT847CAT_PORT, 4, 1))
-		' FT847CAT_BRT must end with a comma, e.g. "4800," gives "4800,n,8,1".
-		MSComm1.Settings = FT847CAT_BRT & "n,8,1"
+		' FT847CAT_BRT is the bare rate, e.g. "4800" gives "4800,n,8,1".
+		MSComm1.Settings = FT847CAT_BRT & ",n,8,1"
 		MSComm1.Handshaking = 0
 		MSComm1.RThreshold = 1
 		MSComm1.SThreshold = 1

@@ -23,6 +23,9 @@ Partial Friend Class form8
 	Private Sub ft847cat_end()
 		
 		
+		'目盛削除
+		Picture1.Image = Nothing
+		Picture2.Image = Nothing
 		Dim g As Graphics = AutoGraphics(Picture1)
 		Try
 			Dim g2 As Graphics = AutoGraphics(Picture2)
@@ -31,9 +34,6 @@ Partial Friend Class form8
 				' Exit Sub here still runs both Finally blocks, so the graphics objects are
 				' disposed.
 				If wait_sw = 1 Then Exit Sub
-				'目盛削除
-				Picture1.Image = Nothing
-				Picture2.Image = Nothing
 				
 				Using pen = New Pen(Color.Black, 1)
 					For adr As Short = 1 To 31
@@ -59,7 +59,7 @@ Partial Friend Class form8
 				Call data_put("0000000088", "")
 				Command16.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
 				
-				Call data_put("2A0000008A", "")
+				Call data_put("8A0000002A", "")
 				Call data_put("000000008E", "")
 				Call data_put("0000000080", "")
 				
@@ -265,7 +265,7 @@ Partial Friend Class form8
 					Next adr
 					
 					For adr As Short = 1 To 31
-						Dim X As Integer = Picture1.Width / 32 * adr
+						Dim X As Integer = Picture2.Width / 32 * adr
 						g2.DrawLine(pen, X, 0, X, Picture2.Height)
 					Next adr
 				End Using
@@ -419,7 +419,7 @@ Partial Friend Class form8
 			Else
 				rx_base = CStr(rx_sum)
 			End If
-			Call HScroll2_Change(0)
+			Call HScroll2_Change(HScroll2.Value)
 		ElseIf TX_RX_SW = 3 Then
 			tx_freq = 0
 			
@@ -428,7 +428,7 @@ Partial Friend Class form8
 			Else
 				tx_base = CStr(tx_sum)
 			End If
-			Call HScroll1_Change(0)
+			Call HScroll1_Change(HScroll1.Value)
 		End If
 		
 	End Sub
@@ -457,7 +457,7 @@ Partial Friend Class form8
 	End Sub
 	
 	''' <summary>
-	''' Mode bytes other than 0, 1, 83 and 88 leave the previous mode code unchanged.
+	''' Mode bytes other than LSB 00, USB 01, CW 02/82 and FM 08/88 leave the previous mode code unchanged.
 	''' </summary>
 	Private Sub rx_keisiki_get(ByRef rdata As Byte)
 		Select Case rdata
@@ -465,9 +465,9 @@ Partial Friend Class form8
 				rx_keisiki = "2"
 			Case 1
 				rx_keisiki = "1"
-			Case 83
+			Case 2, &H82
 				rx_keisiki = "3"
-			Case 88
+			Case 8, &H88
 				rx_keisiki = "4"
 		End Select
 	End Sub
@@ -496,9 +496,9 @@ Partial Friend Class form8
 				tx_keisiki = "2"
 			Case 1
 				tx_keisiki = "1"
-			Case 83
+			Case 2, &H82
 				tx_keisiki = "3"
-			Case 88
+			Case 8, &H88
 				tx_keisiki = "4"
 		End Select
 		
@@ -510,13 +510,13 @@ Partial Friend Class form8
 		
 		Dim X As Integer
 		
+		Picture1.Image = Nothing
 		Dim g As Graphics = AutoGraphics(Picture1)
 		Try
 			Dim DATA_LCD As Byte
 			' Only the low five bits are used, giving 0–31 cells. A value of 16 fills half the
 			' width.
 			DATA_LCD = RX_STATUS And &H1F
-			Picture1.Image = Nothing
 			X = Picture1.Width / 32 * DATA_LCD
 			
 			Using brush = New SolidBrush(Color.Lime)
@@ -541,9 +541,9 @@ Partial Friend Class form8
 		
 		Dim X As Integer
 		
+		Picture2.Image = Nothing
 		Dim g As Graphics = AutoGraphics(Picture2)
 		Try
-			Picture2.Image = Nothing
 			
 			'目盛描画
 			Using pen = New Pen(Color.Black, 1)

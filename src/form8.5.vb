@@ -126,11 +126,13 @@ Partial Friend Class form8
         ' Clearing the added offset and its scroll bar together keeps them in step.
         tx_freq = 0#
         HScroll1.Value = 0
+        HScroll1_Change(0)
     End Sub
 
     Private Sub Label24_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Label24.Click
         rx_freq = 0#
         HScroll2.Value = 0
+        HScroll2_Change(0)
     End Sub
 
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
@@ -379,7 +381,7 @@ mode_label1:
             data_put("2A0000002A", vbNullString)
         Else
             If SAT_TONE_CTL = "なし" Then
-                data_put("2A0000008A", vbNullString)
+                data_put("8A0000002A", vbNullString)
                 Command15.Visible = False
                 Label25.Text = ""
             Else
@@ -454,7 +456,7 @@ mode_label1:
             data_put("2A0000002A", vbNullString)
         Else
             If SAT_TONE_CTL = "なし" Then
-                data_put("2A0000008A", vbNullString)
+                data_put("8A0000002A", vbNullString)
                 Command15.Visible = False
                 Label25.Text = ""
             Else

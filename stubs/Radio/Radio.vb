@@ -1,0 +1,196 @@
+' Stand-in for the satellite transceiver at the far end of the CAT cable: a Yaesu FT-847 or FT-736
+' (5-byte frames). It opens the radio end of a socat pseudo-terminal pair as a file, keeps the
+' frequencies and modes it is sent, answers the reads and meter polls, and prints each frame it gets
+' on standard output. Lines on standard input turn its knobs: "<VFO> <MHz>" tunes a VFO (MAIN,
+' SAT-RX, SAT-TX), "S <n>" sets the signal level, "PO <n>" the output power.
+'   Radio ft847|ft736 <device>
+Imports System.Collections.Generic
+Imports System.Globalization
+Imports System.IO
+Imports System.Threading
+
+Module Radio
+    Dim proto As String
+    Dim port As FileStream
+    Dim lk As New Object
+    Dim freq As New Dictionary(Of String, Double)
+    Dim mode As New Dictionary(Of String, Byte)
+    Dim s_level As Integer
+    Dim po_level As Integer
+    Dim cat_on As Boolean
+    Dim ptt As Boolean
+    ' The three VFOs of the Yaesu frames, by the high nibble of the opcode.
+    ReadOnly vfo_name() As String = {"MAIN", "SAT-RX", "SAT-TX"}
+
+    Sub Main(ByVal args() As String)
+        proto = args(0).ToLowerInvariant()
+        For Each v As String In vfo_name
+            freq(v) = 0
+            mode(v) = 0
+        Next
+        port = New FileStream(args(1), FileMode.Open, FileAccess.Write, FileShare.ReadWrite)
+        Dim reader As New FileStream(args(1), FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+        Dim th As New Thread(AddressOf Knobs)
+        th.IsBackground = True
+        th.Start()
+        Say("", "READY " & proto)
+
+        Dim frame As New List(Of Byte)
+        Dim buf(255) As Byte
+        Do
+            Dim n As Integer
+            Try
+                n = reader.Read(buf, 0, buf.Length)
+            Catch ex As IOException
+                Exit Do
+            End Try
+            If n <= 0 Then Exit Do
+            For i As Integer = 0 To n - 1
+                frame.Add(buf(i))
+                If frame.Count = 5 Then
+                    SyncLock lk
+                        If proto = "ft847" Then Ft847(frame.ToArray()) Else Ft736(frame.ToArray())
+                    End SyncLock
+                    frame.Clear()
+                End If
+            Next
+        Loop
+        Say("", "CLOSED")
+    End Sub
+
+    ' One line per frame: its bytes in hex, then what the radio made of it.
+    Sub Say(ByVal hex As String, ByVal what As String)
+        Console.WriteLine((hex & "  " & what).Trim())
+    End Sub
+
+    Function HexOf(ByVal b() As Byte) As String
+        Return BitConverter.ToString(b).Replace("-", " ")
+    End Function
+
+    Sub Answer(ByVal b() As Byte)
+        port.Write(b, 0, b.Length)
+        port.Flush()
+    End Sub
+
+    Function Mhz(ByVal f As Double) As String
+        Return f.ToString("0.00000", CultureInfo.InvariantCulture)
+    End Function
+
+    Function Bcd(ByVal b As Byte) As Integer
+        Return (b >> 4) * 10 + (b And &HF)
+    End Function
+
+    Function ToBcd(ByVal n As Long) As Byte
+        Return CByte((n \ 10) * 16 + n Mod 10)
+    End Function
+
+    Function ModeName(ByVal m As Byte) As String
+        Select Case m
+            Case &H0 : Return "LSB"
+            Case &H1 : Return "USB"
+            Case &H2 : Return "CW"
+            Case &H3 : Return "CWR"
+            Case &H4 : Return "AM"
+            Case &H8 : Return "FM"
+            Case &H82 : Return "CW-N"
+            Case &H83 : Return "CWR-N"
+            Case &H84 : Return "AM-N"
+            Case &H88 : Return "FM-N"
+        End Select
+        Return "?" & Hex(m)
+    End Function
+
+    ' FT-847: P1-P4 then the opcode; frequencies are 4 packed BCD bytes from 100 MHz down to 10 Hz.
+    Sub Ft847(ByVal b() As Byte)
+        Dim op As Byte = b(4)
+        Dim v As String = vfo_name(Math.Min(op >> 4, 2))
+        If Not cat_on AndAlso op <> &H0 Then
+            Say(HexOf(b), "IGNORED (CAT OFF)")
+            Return
+        End If
+        Select Case op
+            Case &H0 : cat_on = True : Say(HexOf(b), "CAT ON")
+            Case &H80 : cat_on = False : Say(HexOf(b), "CAT OFF")
+            Case &H4E : Say(HexOf(b), "SAT ON")
+            Case &H8E : Say(HexOf(b), "SAT OFF")
+            Case &H8 : ptt = True : Say(HexOf(b), "PTT ON")
+            Case &H88 : ptt = False : Say(HexOf(b), "PTT OFF")
+            Case &H1, &H11, &H21
+                freq(v) = Bcd(b(0)) * 10 + Bcd(b(1)) / 10 + Bcd(b(2)) / 1000 + Bcd(b(3)) / 100000
+                Say(HexOf(b), "FREQ " & v & " " & Mhz(freq(v)))
+            Case &H7, &H17, &H27
+                mode(v) = b(0)
+                Say(HexOf(b), "MODE " & v & " " & ModeName(b(0)))
+            Case &HA, &H1A, &H2A
+                Say(HexOf(b), "CTCSS " & v & " " & If(b(0) = &H8A, "OFF", "ON"))
+            Case &HB, &H1B, &H2B
+                Say(HexOf(b), "TONE " & v & " " & Hex(b(0)).PadLeft(2, "0"c))
+            Case &H3, &H13, &H23
+                Dim d As Long = CLng(Math.Round(freq(v) * 100000))
+                Answer(New Byte() {ToBcd(d \ 1000000), ToBcd((d \ 10000) Mod 100), ToBcd((d \ 100) Mod 100), ToBcd(d Mod 100), mode(v)})
+                Say(HexOf(b), "READ " & v & " " & Mhz(freq(v)) & " " & ModeName(mode(v)))
+            Case &HE7
+                Answer(New Byte() {CByte(s_level And &H1F)})
+                Say(HexOf(b), "POLL RX S" & s_level)
+            Case &HF7
+                ' Bit 7 set: not transmitting; the low five bits are the output power.
+                Answer(New Byte() {CByte(If(ptt, po_level And &H1F, &H80))})
+                Say(HexOf(b), "POLL TX")
+            Case Else
+                Say(HexOf(b), "UNKNOWN")
+        End Select
+    End Sub
+
+    ' FT-736: like the FT-847, but the satellite VFOs are set by 1E/2E, and in the 1200 MHz band the
+    ' first byte is C and the tens digit after 120.
+    Sub Ft736(ByVal b() As Byte)
+        Dim op As Byte = b(4)
+        Dim v As String = vfo_name(Math.Min(op >> 4, 2))
+        If Not cat_on AndAlso op <> &H0 Then
+            Say(HexOf(b), "IGNORED (CAT OFF)")
+            Return
+        End If
+        Select Case op
+            Case &H0 : cat_on = True : Say(HexOf(b), "CAT ON")
+            Case &H80 : cat_on = False : Say(HexOf(b), "CAT OFF")
+            Case &HE : Say(HexOf(b), "SAT ON")
+            Case &H8E : Say(HexOf(b), "SAT OFF")
+            Case &H8 : ptt = True : Say(HexOf(b), "PTT ON")
+            Case &H88 : ptt = False : Say(HexOf(b), "PTT OFF")
+            Case &H1, &H1E, &H2E
+                Dim tens As Integer = If((b(0) >> 4) = &HC, 120 + (b(0) And &HF), Bcd(b(0)))
+                freq(v) = tens * 10 + Bcd(b(1)) / 10 + Bcd(b(2)) / 1000 + Bcd(b(3)) / 100000
+                Say(HexOf(b), "FREQ " & v & " " & Mhz(freq(v)))
+            Case &H7, &H17, &H27
+                mode(v) = b(0)
+                Say(HexOf(b), "MODE " & v & " " & ModeName(b(0)))
+            Case &HFA
+                Say(HexOf(b), "TONE " & Hex(b(0)).PadLeft(2, "0"c))
+            Case &HF7
+                ' The meter answer is five bytes, each the signal level.
+                Dim s As Byte = CByte(s_level And &H1F)
+                Answer(New Byte() {s, s, s, s, s})
+                Say(HexOf(b), "POLL S" & s_level)
+            Case Else
+                Say(HexOf(b), "UNKNOWN")
+        End Select
+    End Sub
+
+    ' The operator's hands: tune a VFO, set the signal level or the output power.
+    Sub Knobs()
+        Do
+            Dim l As String = Console.ReadLine()
+            If l Is Nothing Then Exit Do
+            Dim w() As String = l.Trim().ToUpperInvariant().Split(" "c)
+            If w.Length < 2 Then Continue Do
+            SyncLock lk
+                Select Case w(0)
+                    Case "S" : s_level = CInt(w(1))
+                    Case "PO" : po_level = CInt(w(1))
+                    Case Else : freq(w(0)) = Double.Parse(w(1), CultureInfo.InvariantCulture)
+                End Select
+                Say("", "KNOB " & String.Join(" ", w))
+            End SyncLock
+        Loop
+    End Sub
+End Module

@@ -1,0 +1,234 @@
+Option Strict Off
+Option Explicit On
+Imports System.Collections.Generic
+' The rig windows driving the stand-in radio (stubs/Radio) over a socat pseudo-terminal pair.
+Public Class RigTests
+
+    ' The stand-in radio on the far end of a socat pair; port n of the MSComm stand-in is the near end.
+    Private Class RadioLink
+        Implements IDisposable
+        Private ReadOnly dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "rig" & Guid.NewGuid().ToString("N"))
+        Private ReadOnly socat As Process
+        Private ReadOnly radio As Process
+        Private ReadOnly lines As New List(Of String)
+
+        Sub New(ByVal proto As String, ByVal com As Integer)
+            IO.Directory.CreateDirectory(dir)
+            socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & dir & "/com pty,raw,echo=0,link=" & dir & "/radio") With {.UseShellExecute = False})
+            Dim t As Date = Now.AddSeconds(5)
+            Do Until IO.File.Exists(dir & "/radio") AndAlso IO.File.Exists(dir & "/com") OrElse Now > t
+                Threading.Thread.Sleep(20)
+            Loop
+            Dim psi As New ProcessStartInfo("mono", IO.Path.Combine(ProgramDir, "Radio.exe") & " " & proto & " " & dir & "/radio")
+            psi.UseShellExecute = False
+            psi.RedirectStandardInput = True
+            psi.RedirectStandardOutput = True
+            radio = Process.Start(psi)
+            AddHandler radio.OutputDataReceived, Sub(s, e)
+                                                     If e.Data Is Nothing Then Exit Sub
+                                                     SyncLock lines
+                                                         lines.Add(e.Data)
+                                                     End SyncLock
+                                                 End Sub
+            radio.BeginOutputReadLine()
+            WaitFor("READY")
+            Environment.SetEnvironmentVariable("COM" & com, dir & "/com")
+        End Sub
+
+        ' Lines the radio has printed so far; a mark for the later calls.
+        ReadOnly Property Count As Integer
+            Get
+                SyncLock lines
+                    Return lines.Count
+                End SyncLock
+            End Get
+        End Property
+
+        ' The last line from the mark on that contains text, waiting (with the message loop turning)
+        ' until it comes.
+        Function WaitFor(ByVal text As String, Optional ByVal from As Integer = 0, Optional ByVal ms As Integer = 6000) As String
+            Dim t As Date = Now.AddMilliseconds(ms)
+            Do
+                SyncLock lines
+                    For i As Integer = lines.Count - 1 To from Step -1
+                        If lines(i).Contains(text) Then Return lines(i)
+                    Next
+                End SyncLock
+                If Now > t Then Return ""
+                DoEventsFor(30)
+            Loop
+        End Function
+
+        ' The frequency of the last "FREQ <vfo>" frame from the mark on.
+        Function Freq(ByVal vfo As String, ByVal from As Integer) As Double
+            Dim l As String = WaitFor("FREQ " & vfo & " ", from)
+            Assert.NotEqual("", l)
+            Return Val(l.Substring(l.LastIndexOf(" "c) + 1))
+        End Function
+
+        Sub Knob(ByVal l As String)
+            radio.StandardInput.WriteLine(l)
+            Assert.NotEqual("", WaitFor("KNOB " & l.ToUpperInvariant()))
+        End Sub
+
+        Sub Dispose() Implements IDisposable.Dispose
+            For Each p As Process In {radio, socat}
+                Try
+                    p.Kill()
+                    p.WaitForExit(2000)
+                Catch
+                End Try
+            Next
+            IO.Directory.Delete(dir, True)
+        End Sub
+    End Class
+
+    ' The main window with its tracking stopped, so DOPPLER stays as a test sets it.
+    Private Function Main(ByVal sat_info As String) As ixdevik.Form1
+        ResetIni()
+        SetINIValue(sat_info, "ISS", "SAT-INFO", IniPath)
+        Dim f As ixdevik.Form1 = StartForm1()
+        f.Timer1.Enabled = False
+        SEL_EISEI = "ISS"
+        Return f
+    End Function
+
+    Private Function Pixel(ByVal p As PictureBox, ByVal x As Integer) As Integer
+        Return CType(p.Image, Bitmap).GetPixel(x, p.Image.Height \ 2).ToArgb()
+    End Function
+
+    ' Inverting transponder, tracked from the downlink: the receiver stays on the downlink base and
+    ' the uplink is base - downlink/DOPPLER, back through DOPPLER.
+    <Fact>
+    Public Sub FT847_start_track_read_and_stop_over_CAT()
+        Dim f As ixdevik.Form1 = Main("435.800:435.100:2:145.900:1::1:,:0,0:0:")
+        Dim f8 As ixdevik.form8 = ixdevik.My.MyProject.Forms.form8
+        Using r As New RadioLink("ft847", 1)
+            Try
+                DOPPLER = 1.00001
+                f.Command12_Click(Nothing, Nothing)
+                Assert.True(f8.Visible)
+                f8.form8_Load(Nothing, EventArgs.Empty)
+                f8.Command2_Click(Nothing, Nothing)
+                Assert.Equal("FT847CAT運用終了", f8.Command2.Text)
+                Assert.NotEqual("", r.WaitFor("00 00 00 00 00  CAT ON"))
+                Assert.NotEqual("", r.WaitFor("00 00 00 00 4E  SAT ON"))
+                Assert.NotEqual("", r.WaitFor("MODE SAT-RX USB"))
+                Assert.NotEqual("", r.WaitFor("MODE SAT-TX LSB"))
+
+                ' A tick: the meters are polled and both frequencies sent.
+                r.Knob("S 16")
+                Dim m As Integer = r.Count
+                Dim up As Double = (435.1 + 145.9 - 145.9 / DOPPLER) / DOPPLER
+                Assert.InRange(r.Freq("SAT-TX", m), up - 0.00002, up + 0.00001)
+                Assert.Equal(145.9, r.Freq("SAT-RX", m))
+                Assert.NotEqual("", r.WaitFor("POLL RX S16", m))
+                Assert.InRange(Val(f8.Label1.Text), up - 0.00001, up + 0.00001)
+                Assert.Equal("145.90000", f8.Label2.Text)
+                Assert.Equal(Color.Lime.ToArgb(), Pixel(f8.Picture1, 2))
+
+                ' Receiver by hand: the operator tunes, Command13 reads it back as the new base.
+                f8.Command11_Click(Nothing, Nothing)
+                r.Knob("SAT-RX 145.95")
+                m = r.Count
+                f8.Command13.PerformClick()
+                Assert.NotEqual("", r.WaitFor("READ SAT-RX 145.95000 USB", m))
+                up = (435.1 + 145.9 - 145.95 / DOPPLER) / DOPPLER
+                m = r.Count
+                Assert.InRange(r.Freq("SAT-TX", m), up - 0.00002, up + 0.00001)
+                Assert.Equal("145.95000", f8.Label2.Text)
+
+                ' Stop: PTT, tone, SAT and CAT off; the offsets go into [SAT-INFO].
+                f8.HScroll1.Value = 10
+                f8.HScroll2.Value = -4
+                m = r.Count
+                f8.Command2_Click(Nothing, Nothing)
+                For Each l As String In {"PTT OFF", "CTCSS SAT-TX OFF", "SAT OFF", "CAT OFF"}
+                    Assert.NotEqual("", r.WaitFor(l, m))
+                Next
+                Assert.False(f8.MSComm1.PortOpen)
+                Assert.Equal("435.800:435.100:2:145.900:1::1:,: 10,-4: 0:", GetINIValue("ISS", "SAT-INFO", IniPath))
+            Finally
+                f8.Command1_Click(Nothing, Nothing)
+                f.Timer1.Enabled = True
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FT736_start_track_meter_and_stop_over_CAT()
+        Dim f As ixdevik.Form1 = Main("435.800:435.100:2:145.900:1::1:,:0,0:0:")
+        Dim f20 As ixdevik.Form20 = Nothing
+        Using r As New RadioLink("ft736", 4)
+            Try
+                DOPPLER = 0.99998
+                f.Command23_Click(Nothing, Nothing)
+                f20 = ixdevik.My.MyProject.Forms.Form20
+                Assert.True(f20.Visible)
+                f20.Command2_Click(Nothing, Nothing)
+                Assert.Equal("FT736CAT運用終了", f20.Command2.Text)
+                Assert.NotEqual("", r.WaitFor("00 00 00 00 00  CAT ON"))
+                Assert.NotEqual("", r.WaitFor("00 00 00 00 0E  SAT ON"))
+                Assert.NotEqual("", r.WaitFor("MODE SAT-RX USB"))
+                Assert.NotEqual("", r.WaitFor("MODE SAT-TX LSB"))
+
+                r.Knob("S 20")
+                Dim m As Integer = r.Count
+                Dim up As Double = (435.1 + 145.9 - 145.9 / DOPPLER) / DOPPLER
+                Assert.InRange(r.Freq("SAT-TX", m), up - 0.00002, up + 0.00001)
+                Assert.Equal(145.9, r.Freq("SAT-RX", m))
+                Assert.NotEqual("", r.WaitFor("POLL S20", m))
+                Assert.Equal(Color.Lime.ToArgb(), Pixel(f20.Picture1, 2))
+                Assert.Equal("145.90000", f20.Label2.Text)
+
+                f20.HScroll1.Value = -7
+                m = r.Count
+                f20.Command2_Click(Nothing, Nothing)
+                For Each l As String In {"PTT OFF", "SAT OFF", "CAT OFF"}
+                    Assert.NotEqual("", r.WaitFor(l, m))
+                Next
+                Assert.False(f20.MSComm1.PortOpen)
+                Assert.Equal("435.800:435.100:2:145.900:1::1:,:-7, 0: 0:", GetINIValue("ISS", "SAT-INFO", IniPath))
+            Finally
+                If f20 IsNot Nothing Then f20.Command1_Click(Nothing, Nothing)
+                f.Timer1.Enabled = True
+            End Try
+        End Using
+    End Sub
+
+    ' Fixed transponder (FM both ways): uplink base*(2-DOPPLER), downlink base*DOPPLER.
+    ' Non-inverting L band (CW): receiver on the downlink base, uplink (down/DOPPLER + up - down)/DOPPLER,
+    ' sent with the 1200 MHz first byte C and the tens digit.
+    <Fact>
+    Public Sub FT736_frames_follow_the_transponder_rules()
+        Dim f As ixdevik.Form1 = Main("0:435.100:4:145.900:4::0:,:0,0:0:")
+        Dim f20 As ixdevik.Form20 = Nothing
+        Using r As New RadioLink("ft736", 4)
+            Try
+                DOPPLER = 1.00002
+                f.Command23_Click(Nothing, Nothing)
+                f20 = ixdevik.My.MyProject.Forms.Form20
+                f20.Command2_Click(Nothing, Nothing)
+                Dim m As Integer = r.Count
+                Assert.InRange(r.Freq("SAT-TX", m), 435.1 * (2 - DOPPLER) - 0.00002, 435.1 * (2 - DOPPLER) + 0.00001)
+                Assert.InRange(r.Freq("SAT-RX", m), 145.9 * DOPPLER - 0.00002, 145.9 * DOPPLER + 0.00001)
+                Assert.NotEqual("", r.WaitFor("08 00 00 00 17  MODE SAT-RX FM"))
+                Assert.NotEqual("", r.WaitFor("08 00 00 00 27  MODE SAT-TX FM"))
+
+                SetINIValue("0:1269.500:3:435.900:3::2:,:0,0:0:", "ISS", "SAT-INFO", IniPath)
+                m = r.Count
+                f20.Form20_Load(Nothing, EventArgs.Empty)
+                Dim up As Double = (435.9 / DOPPLER + 1269.5 - 435.9) / DOPPLER
+                Assert.InRange(r.Freq("SAT-TX", m), up - 0.00002, up + 0.00001)
+                Assert.StartsWith("C6 ", r.WaitFor("FREQ SAT-TX", m))
+                Assert.InRange(r.Freq("SAT-RX", m), 435.9 - 0.00002, 435.9 + 0.00001)
+                Assert.NotEqual("", r.WaitFor("02 00 00 00 17  MODE SAT-RX CW", m))
+                Assert.NotEqual("", r.WaitFor("02 00 00 00 27  MODE SAT-TX CW", m))
+                f20.Command2_Click(Nothing, Nothing)
+            Finally
+                If f20 IsNot Nothing Then f20.Command1_Click(Nothing, Nothing)
+                f.Timer1.Enabled = True
+            End Try
+        End Using
+    End Sub
+End Class

@@ -72,13 +72,13 @@ Partial Friend Class Form18
         Dim i As Short
         Dim X As Integer
         Dim dougen As Byte
+        Me.Picture1.Image = Nothing   ' Clears first.
         G = AutoGraphics(Me.Picture1)  ' Instantiates graphics object.
         Try
             ' 32 cells times 10.6667 is about 341, so a reading of about 341 fills the bar.
             ' Example: "160" gives 15 cells. The Byte overflows above about 2725, and non-numeric
             ' text gives 0.
             dougen = Val(RX_STATUS) / 10.666666666666666
-            Me.Picture1.Image = Nothing   ' Clears first.
             ' The / operator divides as floating point and the result is rounded into Integer.
             ' Example: width 320 gives 10 px per cell.
             X = Me.Picture1.Width / 32 * dougen
@@ -105,9 +105,9 @@ Partial Friend Class Form18
         Dim X As Integer
         Dim dougen As Byte
 
+        Me.Picture2.Image = Nothing   ' Clears first.
         G = AutoGraphics(Me.Picture2)  ' Instantiates graphics object.
         Try
-            Me.Picture2.Image = Nothing   ' Clears first.
 
             Using p As New Pen(Color.Black, 1)
                 If (TX_STATUS And &H80) = &H80 Then

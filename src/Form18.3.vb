@@ -129,6 +129,7 @@ Partial Friend Class Form18
         Label1.BackColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 255, 0))
         Label6.BackColor = System.Drawing.ColorTranslator.FromOle(&H80FF80)
         Label2.BackColor = System.Drawing.ColorTranslator.FromOle(&H80FF80)
+        tx_base = send_freq - tx_hosei_freq
         syori_sw = 1
         ' Mirrored in Module1 so that code outside this form can read which side is the reference.
         Module1.f18_syori_sw = 1
@@ -140,6 +141,7 @@ Partial Friend Class Form18
         Label2.BackColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 255, 0))
         Label5.BackColor = System.Drawing.ColorTranslator.FromOle(&H80C0FF)
         Label1.BackColor = System.Drawing.ColorTranslator.FromOle(&H80C0FF)
+        rx_base = recive_freq - rx_hosei_freq
         syori_sw = 2
         Module1.f18_syori_sw = 2
         sat_info_set_rx()
@@ -149,11 +151,13 @@ Partial Friend Class Form18
 		' Clears the transmit offset and puts the scroll bar back in step with it.
 		tx_freq = 0
 		HScroll1.Value = 0
+		HScroll1_Change(0)
 	End Sub
 
 	Private Sub Label24_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Label24.Click
 		rx_freq = 0
 		HScroll2.Value = 0
+		HScroll2_Change(0)
 	End Sub
 
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
@@ -199,7 +203,7 @@ Partial Friend Class Form18
         If recive_freq <= 460.0# Then
             Dim CMD_STR As String
             Dim res As String
-            CMD_STR = "FEFE60E01502FD"
+            CMD_STR = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "1502FD"
             data_put(CMD_STR, res)
             WaitTimer(0.25)
         End If
@@ -216,8 +220,8 @@ Partial Friend Class Form18
         Dim Send_cmd(10) As Byte
         Send_cmd(0) = &HFE
         Send_cmd(1) = &HFE
-        Send_cmd(2) = &H60
-        Send_cmd(3) = &HE0
+        Send_cmd(2) = Val("&H" & IC910CAT_RXAD)
+        Send_cmd(3) = Val("&H" & IC910CAT_TXAD)
         Send_cmd(4) = &H5
         ' Splits the MHz value into five BCD bytes, least significant in Send_cmd(5): 145.98765
         ' gives bytes 5 to 9 = 50 76 98 45 01. Values outside 140 to 1300 MHz, or with tx_auto_sw
@@ -241,10 +245,10 @@ Partial Friend Class Form18
                 Send_cmd(10) = &HFD
                 ' The D1 frame comes before every transmit-side frequency or mode frame and D0
                 ' before every receive-side one. Keep that pairing and order.
-                put_data0 = "FEFE60E007D1FD"
+                put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "07D1FD"
                 data_put(put_data0, res)
                 WaitTimer(0.1)
-                put_data0 = "FEFE60E007D1FD"
+                put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "07D1FD"
                 data_put(put_data0, res)
 
                 i = 11
@@ -272,10 +276,10 @@ Partial Friend Class Form18
                 freq_dec5 = Int(s4 * 100)
                 Call dec2hex(freq_dec5, Send_cmd(5))
                 Send_cmd(10) = &HFD
-                put_data0 = "FEFE60E007D0FD"
+                put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "07D0FD"
                 data_put(put_data0, res)
                 WaitTimer(0.1)
-                put_data0 = "FEFE60E007D0FD"
+                put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "07D0FD"
                 data_put(put_data0, res)
                 i = 11
                 MSComm1.Output() = VB6.CopyArray(Send_cmd)
@@ -324,10 +328,10 @@ Partial Friend Class Form18
                         CMD_STR = "05"
                 End Select
                 '（キャッチコマンド含む）モードセット
-                put_data0 = "FEFE60E007D0FD"
+                put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "07D0FD"
                 data_put(put_data0, res)
                 '（キャッチコマンド含む）モードセット
-                CMD_STR = "FEFE60E006" & CMD_STR & "FD"
+                CMD_STR = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "06" & CMD_STR & "FD"
                 data_put(CMD_STR, res)
                 WaitTimer(0.3)
                 data_put(CMD_STR, res)
@@ -348,10 +352,10 @@ Partial Friend Class Form18
                 Case "4"
                     CMD_STR = "05"
             End Select
-            put_data0 = "FEFE60E007D1FD"
+            put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "07D1FD"
             data_put(put_data0, res)
             '（キャッチコマンド含む）モードセット
-            CMD_STR = "FEFE60E006" & CMD_STR & "FD"
+            CMD_STR = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "06" & CMD_STR & "FD"
             data_put(CMD_STR, res)
             WaitTimer(0.3)
             data_put(CMD_STR, res)
@@ -385,10 +389,10 @@ Partial Friend Class Form18
                     CMD_STR = "05"
             End Select
             '（キャッチコマンド含む）モードセット
-            put_data0 = "FEFE60E007D0FD"
+            put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "07D0FD"
             Call data_put(put_data0, res)
             '（キャッチコマンド含む）モードセット
-            CMD_STR = "FEFE60E006" & CMD_STR & "FD"
+            CMD_STR = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "06" & CMD_STR & "FD"
             data_put(CMD_STR, res)
             WaitTimer(0.3)
             data_put(CMD_STR, res)
@@ -405,10 +409,10 @@ Partial Friend Class Form18
                 Case "4"
                     CMD_STR = "05"
             End Select
-            put_data0 = "FEFE60E007D1FD"
+            put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "07D1FD"
             Call data_put(put_data0, res)
             '（キャッチコマンド含む）モードセット
-            CMD_STR = "FEFE60E006" & CMD_STR & "FD"
+            CMD_STR = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "06" & CMD_STR & "FD"
             data_put(CMD_STR, res)
             WaitTimer(0.3)
             data_put(CMD_STR, res)
@@ -437,10 +441,10 @@ Partial Friend Class Form18
         ' clears freq_chk_sw.
         freq_chk_sw = 1
         Dim CMD_STR As String
-        CMD_STR = "FEFE60E007D0FD"
+        CMD_STR = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "07D0FD"
         data_put(CMD_STR, res)
         '１０番
-        CMD_STR = "FEFE60E003FD"
+        CMD_STR = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "03FD"
         data_put(CMD_STR, res)
         '５００ｍｓｅｃタイマー
         WaitTimer(0.5)

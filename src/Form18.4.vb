@@ -18,15 +18,15 @@ Partial Friend Class Form18
 		Else
 			Check1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
 		End If
-		Call HScroll2_Change(0)
+		Call HScroll2_Change(HScroll2.Value)
 	End Sub
 
 	Private Sub Check2_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check2.CheckStateChanged
-		Call HScroll1_Change(0)
+		Call HScroll1_Change(HScroll1.Value)
 	End Sub
 
 	Private Sub Check3_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check3.CheckStateChanged
-		Call HScroll2_Change(0)
+		Call HScroll2_Change(HScroll2.Value)
 	End Sub
 
 	Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command3.Click
@@ -146,7 +146,7 @@ Partial Friend Class Form18
 			Shape14.BackColor = System.Drawing.Color.Red
 			Command11.Text = "自動"
 			Command13.Enabled = False
-			Call HScroll2_Change(0)
+			Call HScroll2_Change(HScroll2.Value)
 		Else
 			rx_auto_sw = 0
 			f18_rx_auto_sw = 0
@@ -166,7 +166,7 @@ Partial Friend Class Form18
 			Shape15.BackColor = System.Drawing.Color.Red
 			Command12.Text = "自動"
 			Command14.Enabled = False
-			Call HScroll1_Change(0)
+			Call HScroll1_Change(HScroll1.Value)
 		Else
 			tx_auto_sw = 0
 			Shape15.BackColor = System.Drawing.Color.White
@@ -185,9 +185,9 @@ Partial Friend Class Form18
 		Timer1.Enabled = False
 		TX_RX_SW = 2
 		D_CNT = 5
-		put_data0 = "FEFE60E007D0FD"
+		put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "07D0FD"
 		data_put(put_data0, res)
-		put_data0 = "FEFE60E003FD"
+		put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "03FD"
 		data_put(put_data0, res)
 		WaitTimer1(0.5)
 		Timer1.Enabled = True
@@ -203,9 +203,9 @@ Partial Friend Class Form18
 		Timer1.Enabled = False
 		TX_RX_SW = 3
 		D_CNT = 5
-		put_data0 = "FEFE60E007D1FD"
+		put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "07D1FD"
 		data_put(put_data0, res)
-		put_data0 = "FEFE60E003FD"
+		put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "03FD"
 		data_put(put_data0, res)
 		WaitTimer1(0.5)
 		Timer1.Enabled = True

@@ -125,6 +125,7 @@ error_proc:
         Dim x_cnt As Short
         Dim x As Integer
 
+        Call Form19.Form19_Load(Form19, New System.EventArgs())
         Label37.Text = Form19.Text1(5).Text
         CH_SW = 0
         channel_cnt = 5
@@ -164,7 +165,7 @@ error_proc:
                 aburu_g.DrawLine(p, x, 0, x, Picture1.Height)
             Next x_cnt
             For x_cnt = 1 To 31
-                x = (Picture1.Width / 32) * x_cnt
+                x = (Picture2.Width / 32) * x_cnt
                 aburu_w.DrawLine(p, x, 0, x, Picture2.Height)
             Next x_cnt
         End Using
@@ -283,11 +284,11 @@ error_proc:
         Call get_data_maezume()
     End Sub
     ''' <summary>
-    ''' Only frames starting FE FE E0 60 are decoded. The command byte is at characters 9 to 10.
+    ''' Only frames starting FE FE IC910CAT_TXAD IC910CAT_RXAD (E0 60 by default) are decoded. The command byte is at characters 9 to 10.
     ''' </summary>
     Private Sub fd_cmd(ByRef fd_ptr As Short, ByRef CMD_STR As String)
         ''FA FB
-        If Mid(CMD_STR, 1, 8) = "FEFEE060" Then
+        If Mid(CMD_STR, 1, 8) = "FEFE" & IC910CAT_TXAD & IC910CAT_RXAD Then
             If Mid(CMD_STR, 9, 4) = "1502" Then
                 Call signal_string_set(Mid(CMD_STR, 13, 4))
             ElseIf Mid(CMD_STR, 9, 4) = "1A01" Then
@@ -347,7 +348,7 @@ error_proc:
         Else
             rx_base = rx_sum
         End If
-        HScroll2_Change(0)
+        HScroll2_Change(HScroll2.Value)
 
         ' Radio mode codes 0, 1, 3 and 5 map to "2", "1", "3" and "4". Any other code leaves the
         ' mode as it was.
@@ -373,7 +374,7 @@ error_proc:
         Else
             tx_base = tx_sum
         End If
-        HScroll1_Change(0)
+        HScroll1_Change(HScroll1.Value)
 
         Select Case CShort(Val(Mid(CMD_STR, 53, 2)))
             Case 0
@@ -428,7 +429,7 @@ error_proc:
             Else
                 rx_base = rx_sum
             End If
-            HScroll2_Change(0)
+            HScroll2_Change(HScroll2.Value)
         ElseIf TX_RX_SW = 3 Then
             Call sousin_freq_get(rdata)
             tx_freq = 0
@@ -436,7 +437,7 @@ error_proc:
             Else
                 tx_base = tx_sum
             End If
-            HScroll1_Change(0)
+            HScroll1_Change(HScroll1.Value)
         End If
     End Sub
     Private Sub jyusin_freq_get(ByRef rdata As String)

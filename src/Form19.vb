@@ -3,7 +3,7 @@ Option Explicit On
 Friend Class Form19
 	Inherits System.Windows.Forms.Form
 
-	Private Sub Form19_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+	Public Sub Form19_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		Dim h As Short
 
 		For h = 0 To 19

@@ -1,6 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports System.Collections.Generic
+Imports System.Linq
 ' The rig windows driving the stand-in radio (stubs/Radio) over a socat pseudo-terminal pair.
 Public Class RigTests
 
@@ -12,14 +13,14 @@ Public Class RigTests
         Private ReadOnly radio As Process
         Private ReadOnly lines As New List(Of String)
 
-        Sub New(ByVal proto As String, ByVal com As Integer)
+        Sub New(ByVal proto As String, ByVal com As Integer, Optional ByVal civ_ad As String = "")
             IO.Directory.CreateDirectory(dir)
             socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & dir & "/com pty,raw,echo=0,link=" & dir & "/radio") With {.UseShellExecute = False})
             Dim t As Date = Now.AddSeconds(5)
             Do Until IO.File.Exists(dir & "/radio") AndAlso IO.File.Exists(dir & "/com") OrElse Now > t
                 Threading.Thread.Sleep(20)
             Loop
-            Dim psi As New ProcessStartInfo("mono", IO.Path.Combine(ProgramDir, "Radio.exe") & " " & proto & " " & dir & "/radio")
+            Dim psi As New ProcessStartInfo("mono", IO.Path.Combine(ProgramDir, "Radio.exe") & " " & proto & " " & dir & "/radio " & civ_ad)
             psi.UseShellExecute = False
             psi.RedirectStandardInput = True
             psi.RedirectStandardOutput = True
@@ -45,14 +46,13 @@ Public Class RigTests
         End Property
 
         ' The last line from the mark on that contains text, waiting (with the message loop turning)
-        ' until it comes.
-        Function WaitFor(ByVal text As String, Optional ByVal from As Integer = 0, Optional ByVal ms As Integer = 6000) As String
-            Dim t As Date = Now.AddMilliseconds(ms)
+        ' until it has come the given number of times.
+        Function WaitFor(ByVal text As String, Optional ByVal from As Integer = 0, Optional ByVal times As Integer = 1) As String
+            Dim t As Date = Now.AddSeconds(6)
             Do
                 SyncLock lines
-                    For i As Integer = lines.Count - 1 To from Step -1
-                        If lines(i).Contains(text) Then Return lines(i)
-                    Next
+                    Dim hits As List(Of String) = lines.Skip(from).Where(Function(l) l.Contains(text)).ToList()
+                    If hits.Count >= times Then Return hits.Last()
                 End SyncLock
                 If Now > t Then Return ""
                 DoEventsFor(30)
@@ -93,6 +93,15 @@ Public Class RigTests
         Return f
     End Function
 
+    ' Turns the message loop until cond holds (6 s at most); whether it does.
+    Private Function Until(ByVal cond As Func(Of Boolean)) As Boolean
+        Dim t As Date = Now.AddSeconds(6)
+        Do Until cond() OrElse Now > t
+            DoEventsFor(20)
+        Loop
+        Return cond()
+    End Function
+
     Private Function Pixel(ByVal p As PictureBox, ByVal x As Integer) As Integer
         Return CType(p.Image, Bitmap).GetPixel(x, p.Image.Height \ 2).ToArgb()
     End Function
@@ -125,7 +134,7 @@ Public Class RigTests
                 Assert.NotEqual("", r.WaitFor("POLL RX S16", m))
                 Assert.InRange(Val(f8.Label1.Text), up - 0.00001, up + 0.00001)
                 Assert.Equal("145.90000", f8.Label2.Text)
-                Assert.Equal(Color.Lime.ToArgb(), Pixel(f8.Picture1, 2))
+                Assert.True(Until(Function() Pixel(f8.Picture1, 2) = Color.Lime.ToArgb()))
 
                 ' Receiver by hand: the operator tunes, Command13 reads it back as the new base.
                 f8.Command11_Click(Nothing, Nothing)
@@ -178,7 +187,7 @@ Public Class RigTests
                 Assert.InRange(r.Freq("SAT-TX", m), up - 0.00002, up + 0.00001)
                 Assert.Equal(145.9, r.Freq("SAT-RX", m))
                 Assert.NotEqual("", r.WaitFor("POLL S20", m))
-                Assert.Equal(Color.Lime.ToArgb(), Pixel(f20.Picture1, 2))
+                Assert.True(Until(Function() Pixel(f20.Picture1, 2) = Color.Lime.ToArgb()))
                 Assert.Equal("145.90000", f20.Label2.Text)
 
                 f20.HScroll1.Value = -7
@@ -194,6 +203,71 @@ Public Class RigTests
                 f.Timer1.Enabled = True
             End Try
         End Using
+    End Sub
+
+    ' IC-910 at CI-V address 62 (as set in [IC910] CAT): downlink on the main band, uplink on the sub
+    ' band; the channel name comes from [IC910_CH] through Form19.
+    <Fact>
+    Public Sub IC910_start_track_refusal_and_stop_over_CI_V()
+        Dim f As ixdevik.Form1 = Main("435.800:435.100:2:145.900:1::1:,:0,0:0:")
+        SetINIValue("JAS-2", "CH05", "IC910_CH", IniPath)
+        Dim f18 As ixdevik.Form18 = Nothing
+        Using r As New RadioLink("civ", 2, "62")
+            Try
+                IC910CAT_RXAD = "62"
+                DOPPLER = 1.00001
+                f.Command19_Click(Nothing, Nothing)
+                f18 = ixdevik.My.MyProject.Forms.Form18
+                Assert.Equal("JAS-2", f18.Label37.Text)
+                f18.Command2.PerformClick()
+                Assert.Equal("IC910CAT運用終了", f18.Command2.Text)
+                For Each l As String In {"FE FE 62 E0 07 D0 FD  SELECT MAIN", "FE FE 62 E0 06 01 FD  MODE MAIN USB", "FE FE 62 E0 07 D1 FD  SELECT SUB", "FE FE 62 E0 06 00 FD  MODE SUB LSB"}
+                    Assert.NotEqual("", r.WaitFor(l))
+                Next
+
+                r.Knob("S 120")
+                Dim m As Integer = r.Count
+                Dim up As Double = (435.1 + 145.9 - 145.9 / DOPPLER) / DOPPLER
+                Assert.InRange(r.Freq("SUB", m), up - 0.00002, up + 0.00001)
+                Assert.Equal(145.9, r.Freq("MAIN", m))
+                Assert.NotEqual("", r.WaitFor("POLL S120", m))
+                Assert.True(Until(Function() Pixel(f18.Picture1, 2) = Color.Lime.ToArgb()))
+                Assert.Equal("正常", f18.Label15.Text)
+
+                ' A downlink outside the bands: the radio refuses both frames, the window asks for a check.
+                SetINIValue("0:435.100:2:147.000:1::1:,:0,0:0:", "ISS", "SAT-INFO", IniPath)
+                f18.Form18_Load(Nothing, EventArgs.Empty)
+                m = r.Count
+                Assert.NotEqual("", r.WaitFor("FREQ MAIN 147.00000 REFUSED", m, 2))
+                Assert.True(Until(Function() f18.Label36.Text = "メイン／サブの周波数確認してください"))
+
+                f18.HScroll1.Value = 3
+                f18.Command2.PerformClick()
+                Assert.False(f18.MSComm1.PortOpen)
+                Assert.Equal("0:435.100:2:147.000:1::1:,: 3, 0: 0:", GetINIValue("ISS", "SAT-INFO", IniPath))
+            Finally
+                IC910CAT_RXAD = "60"
+                If f18 IsNot Nothing Then f18.Close()
+                f.Timer1.Enabled = True
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Form19_edits_the_IC910_channel_names_in_the_ini()
+        ResetIni()
+        SetINIValue("FO-29", "CH03", "IC910_CH", IniPath)
+        Dim f19 As ixdevik.Form19 = ixdevik.My.MyProject.Forms.Form19
+        f19.Show()
+        Try
+            Assert.Equal("FO-29", f19.Text1(3).Text)
+            f19.Text1(3).Text = "AO-7"
+            f19.Command1.PerformClick()
+            Assert.Equal("AO-7", GetINIValue("CH03", "IC910_CH", IniPath))
+            Assert.Equal("AO-7", ic910_ch_name(3))
+        Finally
+            f19.Close()
+        End Try
     End Sub
 
     ' Fixed transponder (FM both ways): uplink base*(2-DOPPLER), downlink base*DOPPLER.

@@ -1,9 +1,10 @@
 ' Stand-in for the satellite transceiver at the far end of the CAT cable: a Yaesu FT-847 or FT-736
-' (5-byte frames). It opens the radio end of a socat pseudo-terminal pair as a file, keeps the
-' frequencies and modes it is sent, answers the reads and meter polls, and prints each frame it gets
-' on standard output. Lines on standard input turn its knobs: "<VFO> <MHz>" tunes a VFO (MAIN,
-' SAT-RX, SAT-TX), "S <n>" sets the signal level, "PO <n>" the output power.
-'   Radio ft847|ft736 <device>
+' (5-byte frames) or an Icom IC-910 (CI-V). It opens the radio end of a socat pseudo-terminal pair
+' as a file, keeps the frequencies and modes it is sent, answers the reads and meter polls, and
+' prints each frame it gets on standard output. Lines on standard input turn its knobs: "<VFO> <MHz>"
+' tunes a VFO (MAIN, SAT-RX, SAT-TX; IC-910: MAIN, SUB), "S <n>" sets the signal level, "PO <n>" the
+' output power.
+'   Radio ft847|ft736|civ <device> [CI-V address in hex, 60 if none]
 Imports System.Collections.Generic
 Imports System.Globalization
 Imports System.IO
@@ -21,10 +22,14 @@ Module Radio
     Dim ptt As Boolean
     ' The three VFOs of the Yaesu frames, by the high nibble of the opcode.
     ReadOnly vfo_name() As String = {"MAIN", "SAT-RX", "SAT-TX"}
+    ' IC-910: its CI-V address and the band (MAIN or SUB) that commands go to.
+    Dim civ_ad As Byte = &H60
+    Dim band As String = "MAIN"
 
     Sub Main(ByVal args() As String)
         proto = args(0).ToLowerInvariant()
-        For Each v As String In vfo_name
+        If args.Length > 2 Then civ_ad = Convert.ToByte(args(2), 16)
+        For Each v As String In {"MAIN", "SAT-RX", "SAT-TX", "SUB"}
             freq(v) = 0
             mode(v) = 0
         Next
@@ -46,10 +51,16 @@ Module Radio
             End Try
             If n <= 0 Then Exit Do
             For i As Integer = 0 To n - 1
+                ' A CI-V frame starts at FE and ends at FD; a Yaesu frame is five bytes.
+                If proto = "civ" AndAlso frame.Count = 0 AndAlso buf(i) <> &HFE Then Continue For
                 frame.Add(buf(i))
-                If frame.Count = 5 Then
+                If If(proto = "civ", buf(i) = &HFD, frame.Count = 5) Then
                     SyncLock lk
-                        If proto = "ft847" Then Ft847(frame.ToArray()) Else Ft736(frame.ToArray())
+                        Select Case proto
+                            Case "ft847" : Ft847(frame.ToArray())
+                            Case "ft736" : Ft736(frame.ToArray())
+                            Case "civ" : Civ(frame.ToArray())
+                        End Select
                     End SyncLock
                     frame.Clear()
                 End If
@@ -175,6 +186,86 @@ Module Radio
                 Say(HexOf(b), "UNKNOWN")
         End Select
     End Sub
+
+    ' IC-910 (CI-V): FE FE <radio> <controller> <command> [data] FD. The radio answers the controller
+    ' FE FE <controller> <radio> ... FD: FB done, FA refused, or the data asked for. Frequencies are 5
+    ' BCD bytes, 10 Hz/1 Hz first; the bands are 144-146, 430-440 and 1240-1300 MHz.
+    Sub Civ(ByVal b() As Byte)
+        If b.Length < 6 OrElse b(1) <> &HFE OrElse b(2) <> civ_ad Then
+            Say(HexOf(b), "NOT FOR ME")
+            Return
+        End If
+        Dim ctl As Byte = b(3)
+        Dim cmd As Byte = b(4)
+        Dim n As Integer = b.Length - 6
+        Dim ok As Boolean = True
+        Dim what As String
+        If cmd = &H7 AndAlso n = 1 AndAlso (b(5) = &HD0 OrElse b(5) = &HD1) Then
+            band = If(b(5) = &HD0, "MAIN", "SUB")
+            what = "SELECT " & band
+        ElseIf cmd = &H5 AndAlso n = 5 Then
+            Dim f As Double = 0
+            For i As Integer = 4 To 0 Step -1
+                f = f * 100 + Bcd(b(5 + i))
+            Next
+            f = f / 1000000
+            ok = (f >= 144 AndAlso f <= 146) OrElse (f >= 430 AndAlso f <= 440) OrElse (f >= 1240 AndAlso f <= 1300)
+            If ok Then freq(band) = f
+            what = "FREQ " & band & " " & Mhz(f)
+        ElseIf cmd = &H6 AndAlso (n = 1 OrElse n = 2) Then
+            mode(band) = b(5)
+            what = "MODE " & band & " " & CivModeName(b(5))
+        ElseIf cmd = &H3 AndAlso n = 0 Then
+            Dim d As Long = CLng(Math.Round(freq(band) * 1000000))
+            CivAnswer(ctl, {&H3, ToBcd(d Mod 100), ToBcd((d \ 100) Mod 100), ToBcd((d \ 10000) Mod 100), ToBcd((d \ 1000000) Mod 100), ToBcd(d \ 100000000)})
+            Say(HexOf(b), "READ " & band & " " & Mhz(freq(band)))
+            Return
+        ElseIf cmd = &H4 AndAlso n = 0 Then
+            CivAnswer(ctl, {&H4, mode(band), 1})
+            Say(HexOf(b), "READ MODE " & band & " " & CivModeName(mode(band)))
+            Return
+        ElseIf cmd = &H15 AndAlso n = 1 AndAlso b(5) = &H2 Then
+            CivAnswer(ctl, {&H15, &H2, ToBcd(s_level \ 100), ToBcd(s_level Mod 100)})
+            Say(HexOf(b), "POLL S" & s_level)
+            Return
+        ElseIf cmd = &H1A AndAlso n = 2 AndAlso b(5) = &H1 Then
+            ' A satellite memory: main frequency and mode, eight bytes of settings, sub frequency and
+            ' mode; it holds what the bands are set to now.
+            Dim a As New List(Of Byte)({&H1A, &H1, b(6)})
+            For Each v As String In {"MAIN", "SUB"}
+                Dim d As Long = CLng(Math.Round(freq(v) * 1000000))
+                a.AddRange({ToBcd(d Mod 100), ToBcd((d \ 100) Mod 100), ToBcd((d \ 10000) Mod 100), ToBcd((d \ 1000000) Mod 100), ToBcd(d \ 100000000), mode(v)})
+                If v = "MAIN" Then a.AddRange(New Byte(7) {})
+            Next
+            CivAnswer(ctl, a.ToArray())
+            Say(HexOf(b), "READ CHANNEL " & Hex(b(6)))
+            Return
+        Else
+            ok = False
+            what = "UNKNOWN"
+        End If
+        CivAnswer(ctl, {CByte(If(ok, &HFB, &HFA))})
+        Say(HexOf(b), what & If(ok, "", " REFUSED"))
+    End Sub
+
+    Sub CivAnswer(ByVal ctl As Byte, ByVal data() As Byte)
+        Dim a As New List(Of Byte)({&HFE, &HFE, ctl, civ_ad})
+        a.AddRange(data)
+        a.Add(&HFD)
+        Answer(a.ToArray())
+    End Sub
+
+    Function CivModeName(ByVal m As Byte) As String
+        Select Case m
+            Case &H0 : Return "LSB"
+            Case &H1 : Return "USB"
+            Case &H2 : Return "AM"
+            Case &H3 : Return "CW"
+            Case &H5 : Return "FM"
+            Case &H7 : Return "CWR"
+        End Select
+        Return "?" & Hex(m)
+    End Function
 
     ' The operator's hands: tune a VFO, set the signal level or the output power.
     Sub Knobs()

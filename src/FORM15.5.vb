@@ -202,6 +202,7 @@ Partial Friend Class Form15
 		' Resets the uplink fine offset together with its scrollbar so the two stay in step.
 		tx_freq = 0
 		HScroll1.Value = 0
+		HScroll1_Change(0)
 	End Sub
 	''' <summary>
 	''' Resets the downlink fine offset together with its scrollbar so the two stay in step.
@@ -209,6 +210,7 @@ Partial Friend Class Form15
 	Private Sub Label24_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Label24.Click
 		rx_freq = 0
 		HScroll2.Value = 0
+		HScroll2_Change(0)
 	End Sub
 	
 	Private Sub Label38_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Label38.Click
@@ -248,8 +250,8 @@ Partial Friend Class Form15
 		MENU_15_DEBUG_OFF.Checked = False
 	End Sub
 	Public Sub MENU_15_ITI_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MENU_15_ITI.Click
-		' Stored as "Top:Left", for example "120:340".
-		F15_TOP_LEFT = Trim(Str(Me.Top)) & ":" & Trim(Str(Me.Left))
+		' Stored as "Top:Left" in twips, for example "630:9780", as Form15_Load reads it.
+		F15_TOP_LEFT = Trim(Str(VB6.PixelsToTwipsY(Me.Top))) & ":" & Trim(Str(VB6.PixelsToTwipsX(Me.Left)))
 		SetINIValue((F15_TOP_LEFT), "F15_TOP_LEFT", "WIN_POSITION", My.Application.Info.DirectoryPath & "\zenteto.ini")
 	End Sub
 	

@@ -26,7 +26,7 @@ Partial Friend Class Form15
 
         End If
         ' The receive side is recalculated so it reflects the converter change.
-        Call HScroll2_Change(0)
+        Call HScroll2_Change(HScroll2.Value)
 
     End Sub
 
@@ -63,7 +63,7 @@ Partial Friend Class Form15
             Command11.Text = "自動"
             Command13.Enabled = False
             Command19.Enabled = False
-            Call HScroll2_Change(0)
+            Call HScroll2_Change(HScroll2.Value)
         Else
             rx_auto_sw = 0
             f15_rx_auto_sw = 0
@@ -91,7 +91,7 @@ Partial Friend Class Form15
             Shape15.BackColor = Color.Red
             Command12.Text = "自動"
             Command14.Enabled = False
-            Call HScroll1_Change(0)
+            Call HScroll1_Change(HScroll1.Value)
         Else
             tx_auto_sw = 0
             Shape15.BackColor = Color.White
@@ -104,10 +104,9 @@ Partial Friend Class Form15
     Private Sub Command13_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command13.Click
         Dim Ret_data As String
 
-        Command13.Enabled = False
-
         If rx_auto_sw = 1 Then Exit Sub
         If TS2000CAT_SW = 0 Then Exit Sub
+        Command13.Enabled = False
 
         ' Timer1 is stopped so its own commands do not interleave with this one on the serial
         ' link.
@@ -134,12 +133,12 @@ Partial Friend Class Form15
     Private Sub Command14_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command14.Click
         Dim Ret_data As String
 
-        Command14.Enabled = False
         If tx_auto_sw = 1 Then
             Exit Sub
         End If
 
         If TS2000CAT_SW = 0 Then Exit Sub
+        Command14.Enabled = False
 
         Timer1.Enabled = False
 
@@ -308,7 +307,7 @@ Partial Friend Class Form15
 
         ' The speed is sent as three digits, for example CW_SPEED 20 gives "KS020;". It is sent on
         ' both start and end.
-        Dim A_data As String = "KS" & Format(CW_SPEED, "000") & ";"
+        Dim A_data As String = "KS" & VB6.Format(CW_SPEED, "000") & ";"
         Dim Ret_data As String
 
         Call data_put(A_data, Ret_data)
@@ -373,7 +372,7 @@ Partial Friend Class Form15
         index = -1
 
         'イベントを発生したコントロールのIndexを取得する 
-        index = eventSender.tabindex
+        index = Array.IndexOf(command21, eventSender)
 
         command21(index).BackColor = Color.Cyan
         command21(index).Refresh()

@@ -580,7 +580,7 @@ Partial Friend Class Form15
                 Else
                     rx_base = rx_sum
                 End If
-                HScroll2_Change(0)
+                HScroll2_Change(HScroll2.Value)
 
             ElseIf TX_RX_SW = 3 Then
                 tx_freq = 0
@@ -589,7 +589,7 @@ Partial Friend Class Form15
                 Else
                     tx_base = tx_sum
                 End If
-                HScroll1_Change(0)
+                HScroll1_Change(HScroll1.Value)
             End If
         End If
 
@@ -631,7 +631,7 @@ Partial Friend Class Form15
 
                 ' The receive side is refreshed through HScroll2, the transmit side through
                 ' HScroll1.
-                HScroll2_Change(0)
+                HScroll2_Change(HScroll2.Value)
 
             End If
         End If
@@ -666,7 +666,7 @@ Partial Friend Class Form15
                     tx_base = tx_sum
                 End If
 
-                HScroll1_Change(0)
+                HScroll1_Change(HScroll1.Value)
             End If
         End If
     End Sub

@@ -1221,6 +1221,8 @@ Partial Class Form15
         'Slider1
         '
         Me.Slider1.Location = New System.Drawing.Point(6, 12)
+        Me.Slider1.Max = 60
+        Me.Slider1.Min = 10
         Me.Slider1.Name = "Slider1"
         Me.Slider1.OcxState = CType(resources.GetObject("Slider1.OcxState"), System.Windows.Forms.AxHost.State)
         Me.Slider1.Size = New System.Drawing.Size(85, 13)
@@ -1401,6 +1403,7 @@ Partial Class Form15
         'MSComm1
         '
         Me.MSComm1.Enabled = True
+        Me.MSComm1.InputMode = MSCommLib.InputModeConstants.comInputModeBinary
         Me.MSComm1.Location = New System.Drawing.Point(9, 120)
         Me.MSComm1.Name = "MSComm1"
         Me.MSComm1.OcxState = CType(resources.GetObject("MSComm1.OcxState"), System.Windows.Forms.AxHost.State)

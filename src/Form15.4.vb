@@ -37,7 +37,7 @@ Partial Friend Class Form15
         bx = (Picture1.Width / 32) * tune_level
         by = Picture1.Height
 
-        gpc.DrawLine(myPen, ax, ay, bx, by)
+        gpc.FillRectangle(myPen.Brush, ax, ay, bx, by)
         myPen.Dispose()
         Dim myPen2 As New Drawing.Pen(Drawing.Color.FromArgb(0, 0, 0))
         ' Separators at steps 1 to 31 split the box into 32 cells. They are drawn after the bar so
@@ -73,11 +73,11 @@ Partial Friend Class Form15
             Dim myPen As New Drawing.Pen(Drawing.Color.FromArgb(0, 0, 0))
 
             For s_level = 1 To 31
-                ax = (Picture1.Width / 32) * s_level
+                ax = (Picture2.Width / 32) * s_level
                 ay = 0
 
-                bx = (Picture1.Width / 32) * s_level
-                by = Picture1.Height
+                bx = (Picture2.Width / 32) * s_level
+                by = Picture2.Height
                 gpc.DrawLine(myPen, ax, ay, bx, by)
             Next
             myPen.Dispose()
@@ -93,16 +93,16 @@ Partial Friend Class Form15
             bx = (Picture2.Width / 32) * power
             by = Picture2.Height
 
-            gpc.DrawLine(myPen, ax, ay, bx, by)
+            gpc.FillRectangle(myPen.Brush, ax, ay, bx, by)
             myPen.Dispose()
 
             Dim myPen2 As New Drawing.Pen(Drawing.Color.FromArgb(0, 0, 0))
             For s_level = 1 To 31
-                ax = (Picture1.Width / 32) * s_level
+                ax = (Picture2.Width / 32) * s_level
                 ay = 0
 
-                bx = (Picture1.Width / 32) * s_level
-                by = Picture1.Height
+                bx = (Picture2.Width / 32) * s_level
+                by = Picture2.Height
                 gpc.DrawLine(myPen2, ax, ay, bx, by)
             Next s_level
             myPen2.Dispose()
@@ -353,6 +353,8 @@ Partial Friend Class Form15
 
             HScroll1.Value = Val(Mid(sat_info_keisiki, 1, InStr(sat_info_keisiki, ",") - 1))
             HScroll2.Value = Val(Mid(sat_info_keisiki, InStr(sat_info_keisiki, ",") + 1))
+            HScroll1_Change(HScroll1.Value)
+            HScroll2_Change(HScroll2.Value)
 
         End If
         SAT_INFO = Mid(SAT_INFO, InStr(SAT_INFO, ":") + 1)

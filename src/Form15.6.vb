@@ -167,7 +167,7 @@ Line_100:
 
         Label25.Text = "トーン信号" & sat_ts2000tone_cmd & "をセット"
 
-        send_cmd = "TN" & sat_ts2000tone_cmd & ";"
+        send_cmd = "TO1;"
 
         Call data_put(send_cmd, res)
         TO1_FLG = 1 'TO1発信中はFLG=1
@@ -358,7 +358,7 @@ line_150:
 
         Label25.Text = "トーン信号" & sat_ts2000tone_cmd & "をセット"
 
-        send_cmd = "TN" & sat_ts2000tone_cmd & ";"
+        send_cmd = "TO1;"
 
         Call data_put(send_cmd, res)
         TO1_FLG = 1 'TO1発信中はFLG=1

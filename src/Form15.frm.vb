@@ -145,6 +145,7 @@ ERR_LABEL:
         For h = 0 To 9
             ' All ten buttons share one Click handler, which receives the pressed button through
             ' its sender argument.
+            RemoveHandler command21(h).Click, AddressOf Me.Command21_Click
             AddHandler command21(h).Click, AddressOf Me.Command21_Click
         Next
 

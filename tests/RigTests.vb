@@ -11,7 +11,7 @@ Public Class RigTests
         Private ReadOnly dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "rig" & Guid.NewGuid().ToString("N"))
         Private ReadOnly socat As Process
         Private ReadOnly radio As Process
-        Private ReadOnly lines As New List(Of String)
+        Private ReadOnly said As New List(Of String)
 
         Sub New(ByVal proto As String, ByVal com As Integer, Optional ByVal civ_ad As String = "")
             IO.Directory.CreateDirectory(dir)
@@ -27,8 +27,8 @@ Public Class RigTests
             radio = Process.Start(psi)
             AddHandler radio.OutputDataReceived, Sub(s, e)
                                                      If e.Data Is Nothing Then Exit Sub
-                                                     SyncLock lines
-                                                         lines.Add(e.Data)
+                                                     SyncLock said
+                                                         said.Add(e.Data)
                                                      End SyncLock
                                                  End Sub
             radio.BeginOutputReadLine()
@@ -39,8 +39,8 @@ Public Class RigTests
         ' Lines the radio has printed so far; a mark for the later calls.
         ReadOnly Property Count As Integer
             Get
-                SyncLock lines
-                    Return lines.Count
+                SyncLock said
+                    Return said.Count
                 End SyncLock
             End Get
         End Property
@@ -50,13 +50,20 @@ Public Class RigTests
         Function WaitFor(ByVal text As String, Optional ByVal from As Integer = 0, Optional ByVal times As Integer = 1) As String
             Dim t As Date = Now.AddSeconds(6)
             Do
-                SyncLock lines
-                    Dim hits As List(Of String) = lines.Skip(from).Where(Function(l) l.Contains(text)).ToList()
+                SyncLock said
+                    Dim hits As List(Of String) = said.Skip(from).Where(Function(l) l.Contains(text)).ToList()
                     If hits.Count >= times Then Return hits.Last()
                 End SyncLock
                 If Now > t Then Return ""
                 DoEventsFor(30)
             Loop
+        End Function
+
+        ' The lines from the mark on.
+        Function Lines(ByVal from As Integer) As List(Of String)
+            SyncLock said
+                Return said.Skip(from).ToList()
+            End SyncLock
         End Function
 
         ' The frequency of the last "FREQ <vfo>" frame from the mark on.
@@ -251,6 +258,136 @@ Public Class RigTests
                 f.Timer1.Enabled = True
             End Try
         End Using
+    End Sub
+
+    ' TS-2000: the radio's VFOs hold another satellite, memory 1 this one; the record carries offsets
+    ' of 10 and -4 steps (50 Hz each) and the satellite a 88.5 Hz tone.
+    <Fact>
+    Public Sub TS2000_connect_finds_the_channel_tracks_reads_and_disconnects()
+        Dim f As ixdevik.Form1 = Main("435.800:435.100:2:145.900:1::1:,:10,-4:0:")
+        Dim f15 As ixdevik.Form15 = Nothing
+        Using r As New RadioLink("ts2000", 3)
+            Try
+                For Each l As String In {"A 29.4", "B 29.4", "MEM 1 145.9 435.1", "S 16", "PO 50"}
+                    r.Knob(l)
+                Next
+                SAT_TONE_CTL = "88.5"
+                DOPPLER = 0.99999
+                f.Command21_Click(Nothing, Nothing)
+                f15 = ixdevik.My.MyProject.Forms.Form15
+                f15.Command2_Click(Nothing, Nothing)
+                Assert.Equal("TS2000   運用終了", f15.Command2.Text)
+                Dim m As Integer = r.Count
+                For Each l As String In {"SA1010001;  SAT ON", "CH0;  CHANNEL MEMORY 1 145.90000 435.10000", "PC050;  POWER 050", "MD2;  MODE A USB", "FA00145900000;  FREQ A", "MD1;  MODE B LSB", "FB00435100000;  FREQ B", "TN08;  TONE 08", "TO1;  TONE ON"}
+                    Assert.NotEqual("", r.WaitFor(l))
+                Next
+
+                ' A tick with the offsets from the record: uplink +500 Hz, downlink -200 Hz.
+                m = r.Count
+                Dim up As Double = (435.1 + 145.9 - 145.9 / DOPPLER) / DOPPLER + 0.0005
+                Assert.InRange(r.Freq("B", m), up - 0.00001, up + 0.00001)
+                Assert.Equal(145.8998, r.Freq("A", m))
+                Assert.True(Until(Function() Pixel(f15.Picture1, 2) = Color.Lime.ToArgb() AndAlso Pixel(f15.Picture2, 2) = Color.Red.ToArgb()))
+
+                ' Receiver by hand: FA; reads the operator's tuning back as the downlink base.
+                f15.Command11_Click(Nothing, Nothing)
+                r.Knob("A 145.95")
+                f15.Command13.PerformClick()
+                Assert.True(Until(Function() f15.Label2.Text = "145.94980"))
+
+                f15.HScroll1.Value = 6
+                m = r.Count
+                f15.Command2_Click(Nothing, Nothing)
+                For Each l As String In {"TO0;  TONE OFF", "RX;  PTT OFF", "SA0000000;  SAT OFF"}
+                    Assert.NotEqual("", r.WaitFor(l, m))
+                Next
+                Assert.False(f15.MSComm1.PortOpen)
+                Assert.Equal("435.800:435.100:2:145.900:1::1:,: 6,-4: 0:", GetINIValue("ISS", "SAT-INFO", IniPath))
+                ' Not connected: the read button stays as it was.
+                f15.Command13.PerformClick()
+                Assert.True(f15.Command13.Enabled)
+            Finally
+                SAT_TONE_CTL = "なし"
+                If f15 IsNot Nothing Then f15.Command1_Click(Nothing, Nothing)
+                f.Timer1.Enabled = True
+            End Try
+        End Using
+    End Sub
+
+    ' The CW keyer: a memory goes out once as "KY " and 24 characters with %C and %S filled in, even
+    ' after the window has reloaded; the speed goes out as KS and three digits.
+    <Fact>
+    Public Sub TS2000_CW_keyer_sends_memories_and_speed()
+        Dim f As ixdevik.Form1 = Main("435.800:435.100:2:145.900:1::1:,:0,0:0:")
+        SetINIValue("%C 5NN %S", "CW_MESSAGE03", "CW", IniPath)
+        Dim f15 As ixdevik.Form15 = Nothing
+        Using r As New RadioLink("ts2000", 3)
+            Try
+                r.Knob("A 145.9")
+                r.Knob("B 435.1")
+                f.Command21_Click(Nothing, Nothing)
+                f15 = ixdevik.My.MyProject.Forms.Form15
+                f15.Command2_Click(Nothing, Nothing)
+                Assert.Equal("%C 5NN %S", CW_MESSAGE(3))
+                Dim m As Integer = r.Count
+                f15.Command20.PerformClick()
+                Assert.NotEqual("", r.WaitFor("KS030;  KEY SPEED 030", m))
+
+                f15.Form15_Load(Nothing, EventArgs.Empty)
+                f15.Text1.Text = "ja1abc"
+                f15.Combo3.Text = "599"
+                m = r.Count
+                f15._Command21_3.PerformClick()
+                Assert.NotEqual("", r.WaitFor("KY " & "JA1ABC 5NN 599".PadRight(24) & ";  CW JA1ABC 5NN 599", m))
+                DoEventsFor(300)
+                Assert.Equal(1, r.Lines(m).Where(Function(l) l.Contains("CW ")).Count())
+
+                f15.Slider1.Value = 25
+                GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f15.Slider1, {New KeyEventArgs(Keys.Left)})
+                Assert.NotEqual("", r.WaitFor("KS025;  KEY SPEED 025", m))
+                Assert.Equal("25", GetINIValue("SPEED", "CW", IniPath))
+            Finally
+                If f15 IsNot Nothing Then f15.Command1_Click(Nothing, Nothing)
+                f.Timer1.Enabled = True
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TS2000_window_position_is_saved_in_twips_as_it_is_read()
+        Dim f As ixdevik.Form1 = Main("435.800:435.100:2:145.900:1::1:,:0,0:0:")
+        f.Command21_Click(Nothing, Nothing)
+        Dim f15 As ixdevik.Form15 = ixdevik.My.MyProject.Forms.Form15
+        Try
+            f15.Top = 120
+            f15.Left = 340
+            f15.MENU_15_ITI_Click(Nothing, Nothing)
+            f15.Top = 0
+            f15.Form15_Load(Nothing, EventArgs.Empty)
+            Assert.Equal(120, f15.Top)
+            Assert.Equal(340, f15.Left)
+        Finally
+            f15.Command1_Click(Nothing, Nothing)
+            f.Timer1.Enabled = True
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Form22_edits_the_CW_messages_in_the_ini()
+        ResetIni()
+        SetINIValue("CQ SAT DE %C", "CW_MESSAGE00", "CW", IniPath)
+        Dim f22 As ixdevik.Form22 = ixdevik.My.MyProject.Forms.Form22
+        f22.Show()
+        Try
+            Assert.Equal("CQ SAT DE %C", f22.Text1(0).Text)
+            f22.Text1(9).Text = "TU 73"
+            f22.Command1.PerformClick()
+            Assert.Equal("TU 73", GetINIValue("CW_MESSAGE09", "CW", IniPath))
+            Assert.Equal("CQ SAT DE %C", GetINIValue("CW_MESSAGE00", "CW", IniPath))
+            Assert.Equal("TU 73", CW_MESSAGE(9))
+        Finally
+            f22.Close()
+        End Try
     End Sub
 
     <Fact>

@@ -1,10 +1,11 @@
 ' Stand-in for the satellite transceiver at the far end of the CAT cable: a Yaesu FT-847 or FT-736
-' (5-byte frames) or an Icom IC-910 (CI-V). It opens the radio end of a socat pseudo-terminal pair
-' as a file, keeps the frequencies and modes it is sent, answers the reads and meter polls, and
-' prints each frame it gets on standard output. Lines on standard input turn its knobs: "<VFO> <MHz>"
-' tunes a VFO (MAIN, SAT-RX, SAT-TX; IC-910: MAIN, SUB), "S <n>" sets the signal level, "PO <n>" the
-' output power.
-'   Radio ft847|ft736|civ <device> [CI-V address in hex, 60 if none]
+' (5-byte frames), an Icom IC-910 (CI-V) or a Kenwood TS-2000 (ASCII commands ending in ';'). It
+' opens the radio end of a socat pseudo-terminal pair as a file, keeps the frequencies and modes it
+' is sent, answers the reads and meter polls, and prints each frame it gets on standard output.
+' Lines on standard input turn its knobs: "<VFO> <MHz>" tunes a VFO (MAIN, SAT-RX, SAT-TX; IC-910:
+' MAIN, SUB; TS-2000: A, B), "S <n>" sets the signal level, "PO <n>" the output power, and
+' "MEM <n> <A MHz> <B MHz>" stores TS-2000 satellite memory n.
+'   Radio ft847|ft736|civ|ts2000 <device> [CI-V address in hex, 60 if none]
 Imports System.Collections.Generic
 Imports System.Globalization
 Imports System.IO
@@ -25,11 +26,15 @@ Module Radio
     ' IC-910: its CI-V address and the band (MAIN or SUB) that commands go to.
     Dim civ_ad As Byte = &H60
     Dim band As String = "MAIN"
+    ' TS-2000: the last SA setting, the satellite memory in use and the ten memories (A and B).
+    Dim sa As String = "0000000"
+    Dim mem_ch As Integer
+    Dim mem_a(9), mem_b(9) As Double
 
     Sub Main(ByVal args() As String)
         proto = args(0).ToLowerInvariant()
         If args.Length > 2 Then civ_ad = Convert.ToByte(args(2), 16)
-        For Each v As String In {"MAIN", "SAT-RX", "SAT-TX", "SUB"}
+        For Each v As String In {"MAIN", "SAT-RX", "SAT-TX", "SUB", "A", "B"}
             freq(v) = 0
             mode(v) = 0
         Next
@@ -54,12 +59,13 @@ Module Radio
                 ' A CI-V frame starts at FE and ends at FD; a Yaesu frame is five bytes.
                 If proto = "civ" AndAlso frame.Count = 0 AndAlso buf(i) <> &HFE Then Continue For
                 frame.Add(buf(i))
-                If If(proto = "civ", buf(i) = &HFD, frame.Count = 5) Then
+                If If(proto = "civ", buf(i) = &HFD, If(proto = "ts2000", buf(i) = &H3B, frame.Count = 5)) Then
                     SyncLock lk
                         Select Case proto
                             Case "ft847" : Ft847(frame.ToArray())
                             Case "ft736" : Ft736(frame.ToArray())
                             Case "civ" : Civ(frame.ToArray())
+                            Case "ts2000" : Ts2000(Text.Encoding.ASCII.GetString(frame.ToArray()))
                         End Select
                     End SyncLock
                     frame.Clear()
@@ -267,6 +273,89 @@ Module Radio
         Return "?" & Hex(m)
     End Function
 
+    ' TS-2000: two letters, parameters, ';'. Reads (no parameters) are answered in the same form;
+    ' settings are not answered; what it cannot take is answered "?;". SA p1-p7: p1 satellite mode,
+    ' p4 the band MD goes to (0 A, 1 B), p7 the satellite memories, stepped by CH0 (up) and CH1.
+    Sub Ts2000(ByVal c As String)
+        Dim cmd As String = Left(c, 2)
+        Dim p As String = Mid(c, 3, c.Length - 3)
+        Dim v As String = If(sa.Substring(3, 1) = "1", "B", "A")
+        Dim what As String
+        Select Case If(p = "", cmd & ";", cmd)
+            Case "FA;", "FB;"
+                TsAnswer(cmd & CLng(Math.Round(freq(Mid(cmd, 2)) * 1000000)).ToString("00000000000"))
+                what = "READ " & Mid(cmd, 2)
+            Case "FA", "FB"
+                If p.Length <> 11 OrElse Not IsNumeric(p) Then GoTo refused
+                freq(Mid(cmd, 2)) = CLng(p) / 1000000
+                what = "FREQ " & Mid(cmd, 2) & " " & Mhz(freq(Mid(cmd, 2)))
+            Case "MD;"
+                TsAnswer("MD" & mode(v))
+                what = "READ MODE " & v
+            Case "MD"
+                If p.Length <> 1 OrElse InStr("12345679", p) = 0 Then GoTo refused
+                mode(v) = CByte(p)
+                what = "MODE " & v & " " & {"", "LSB", "USB", "CW", "FM", "AM", "FSK", "CR", "", "FR"}(mode(v))
+            Case "SA;"
+                TsAnswer("SA" & sa)
+                what = "READ SAT"
+            Case "SA"
+                If p.Length <> 7 Then GoTo refused
+                Dim was_mem As Boolean = sa.Substring(6, 1) = "1"
+                sa = p
+                what = "SAT " & If(p.Substring(0, 1) = "1", "ON", "OFF") & " " & p
+                If Not was_mem AndAlso sa.Substring(6, 1) = "1" Then what &= MemLoad()
+            Case "CH"
+                If sa.Substring(6, 1) <> "1" OrElse (p <> "0" AndAlso p <> "1") Then GoTo refused
+                mem_ch = (mem_ch + If(p = "0", 1, 9)) Mod 10
+                what = "CHANNEL" & MemLoad()
+            Case "PC;"
+                TsAnswer("PC" & po_level.ToString("000"))
+                what = "POLL PO" & po_level
+            Case "PC"
+                If p.Length <> 3 OrElse Not IsNumeric(p) Then GoTo refused
+                po_level = CInt(p)
+                what = "POWER " & p
+            Case "SM"
+                If p <> "0" Then GoTo refused
+                TsAnswer("SM0" & s_level.ToString("0000"))
+                what = "POLL S" & s_level
+            Case "TX;", "RX;"
+                ptt = cmd = "TX"
+                what = "PTT " & If(ptt, "ON", "OFF")
+            Case "TN"
+                If p.Length <> 2 OrElse Not IsNumeric(p) OrElse CInt(p) < 1 OrElse CInt(p) > 39 Then GoTo refused
+                what = "TONE " & p
+            Case "TO"
+                If p <> "0" AndAlso p <> "1" Then GoTo refused
+                what = "TONE " & If(p = "1", "ON", "OFF")
+            Case "KS"
+                If p.Length <> 3 OrElse Not IsNumeric(p) OrElse CInt(p) < 10 OrElse CInt(p) > 60 Then GoTo refused
+                what = "KEY SPEED " & p
+            Case "KY"
+                If p.Length <> 25 OrElse p.Substring(0, 1) <> " " Then GoTo refused
+                what = "CW " & p.Substring(1)
+            Case Else
+                GoTo refused
+        End Select
+        Say("", c & "  " & what)
+        Return
+refused:
+        TsAnswer("?")
+        Say("", c & "  REFUSED")
+    End Sub
+
+    ' Memory mem_ch into A and B.
+    Function MemLoad() As String
+        freq("A") = mem_a(mem_ch)
+        freq("B") = mem_b(mem_ch)
+        Return " MEMORY " & mem_ch & " " & Mhz(freq("A")) & " " & Mhz(freq("B"))
+    End Function
+
+    Sub TsAnswer(ByVal a As String)
+        Answer(Text.Encoding.ASCII.GetBytes(a & ";"))
+    End Sub
+
     ' The operator's hands: tune a VFO, set the signal level or the output power.
     Sub Knobs()
         Do
@@ -276,6 +365,9 @@ Module Radio
             If w.Length < 2 Then Continue Do
             SyncLock lk
                 Select Case w(0)
+                    Case "MEM"
+                        mem_a(CInt(w(1))) = Double.Parse(w(2), CultureInfo.InvariantCulture)
+                        mem_b(CInt(w(1))) = Double.Parse(w(3), CultureInfo.InvariantCulture)
                     Case "S" : s_level = CInt(w(1))
                     Case "PO" : po_level = CInt(w(1))
                     Case Else : freq(w(0)) = Double.Parse(w(1), CultureInfo.InvariantCulture)

@@ -658,6 +658,8 @@ OPEN_ERR:
             Y2 = Picture2.Height
             Gh2.DrawLine(drawPen, X1, Y1, X2, Y2)
         Next I
+        Picture1.Invalidate()
+        Picture2.Invalidate()
 
         ' Everything below runs only while connected. This makes a second call, such as from
         ' FormClosed after Command1, stop after the redraw.

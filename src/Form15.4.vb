@@ -52,6 +52,7 @@ Partial Friend Class Form15
         Next s_level
 
         myPen2.Dispose()
+        Picture1.Invalidate()
     End Sub
     Private Sub power_string_set(ByRef CMD_STR As String)
         Dim s_level As Short
@@ -107,6 +108,7 @@ Partial Friend Class Form15
             Next s_level
             myPen2.Dispose()
         End If
+        Picture2.Invalidate()
 
     End Sub
     Private Sub HScroll1_Change(ByVal newScrollValue As Integer)

@@ -62,16 +62,17 @@ Public Class ScheduleTests
     Public Sub In_schedule_mode_a_port_that_does_not_open_is_reported_on_Form21_and_LOS_starts_nothing()
         ResetIni()
         Dim f As ixdevik.Form1 = StartForm1()
-        ' No COM1 device: the IC910 window named by RIGU cannot open its port.
-        Environment.SetEnvironmentVariable("COM1", Nothing)
+        ' No device for its port: the IC910 window named by RIGU cannot open it.
+        Environment.SetEnvironmentVariable(IC910CAT_PORT, Nothing)
         F21_RIGU = "IC910"
+        Dim cat_on As String = IC910CAT_ON
         IC910CAT_ON = "1"
         Try
             Dim tmp() As String = Touroku(f)
             Dim f21 As ixdevik.Form21 = ixdevik.My.MyProject.Forms.Form21
             f21.schedule_check(CDate(tmp(0)))
             Assert.Equal(1, schedule_mode_sw)
-            Assert.Equal("ISS:ＣＯＭポート　COM1 のオープンができませんでした", f21.Label12.Text)
+            Assert.Equal("ISS:ＣＯＭポート　" & IC910CAT_PORT & " のオープンができませんでした", f21.Label12.Text)
 
             f21.Label12.Text = ""
             f21.schedule_check(CDate(tmp(20)))
@@ -80,7 +81,7 @@ Public Class ScheduleTests
             Assert.Equal(0, schedule_mode_sw)
         Finally
             ixdevik.My.MyProject.Forms.Form21.Close()
-            IC910CAT_ON = "0"
+            IC910CAT_ON = cat_on
         End Try
     End Sub
 End Class

@@ -65,11 +65,22 @@ Friend Class Form21
 			tmp = Split(List1.Items(cnt), " ")
 			If schedule_mode_sw = 0 And tmp(UBound(tmp) - 2) = Format(jikan, "HH:mm") Then
 				schedule_mode_sw = 1
+				Call eisei_sentaku(List1.Items(cnt), tmp)
 				Call rig_cat(1)
 			ElseIf schedule_mode_sw = 1 And tmp(UBound(tmp) - 1) = Format(jikan, "HH:mm") Then
 				Call rig_cat(0)
 				schedule_mode_sw = 0
 			End If
+		Next
+	End Sub
+
+	' The pass's satellite is selected as a click on its label in Form1 does.
+	Private Sub eisei_sentaku(ByVal rec As String, ByVal tmp() As String)
+		Dim name As String
+		Dim lbl As Object
+		name = Mid(rec, Len(tmp(0)) + 2, Len(rec) - Len(tmp(0)) - Len(tmp(UBound(tmp) - 2)) - Len(tmp(UBound(tmp) - 1)) - Len(tmp(UBound(tmp))) - 4)
+		For Each lbl In New Object() {Form1.Label12, Form1.Label13, Form1.Label14, Form1.Label15, Form1.Label16, Form1.Label60, Form1.Label61}
+			If lbl.Text = name And name <> SEL_EISEI Then CallByName(Form1, lbl.Name & "_Click", CallType.Method, lbl, New System.EventArgs())
 		Next
 	End Sub
 

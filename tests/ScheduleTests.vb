@@ -23,6 +23,7 @@ Public Class ScheduleTests
         Dim f As ixdevik.Form1 = StartForm1()
         Dim pty As String = IO.Path.Combine(IO.Path.GetTempPath(), "ixdevik_sch_" & Process.GetCurrentProcess().Id)
         Dim socat As Process = Process.Start("socat", "pty,raw,echo=0,link=" & pty & "a pty,raw,echo=0,link=" & pty & "b")
+        Dim cat_on As String = FT847CAT_ON
         Try
             Do Until IO.File.Exists(pty & "a")
                 DoEventsFor(50)
@@ -31,6 +32,7 @@ Public Class ScheduleTests
             ' [SCHEDULE] RIGU and [FT847] CAT "1:COM1:9600:" as Form1 reads them; selecting ISS
             ' again sets up the rig window with them.
             F21_RIGU = "FT847"
+            cat_on = FT847CAT_ON
             FT847CAT_ON = "1"
             f.Label12_Click(Nothing, Nothing)
             Dim tmp() As String = Touroku(f)
@@ -39,7 +41,9 @@ Public Class ScheduleTests
             Assert.Equal(1, f21.List1.Items.Count)
             Assert.StartsWith("グループＡ ISS " & tmp(0) & " " & tmp(20) & " ", f21.List1.Items(0).ToString())
 
+            f.Label13_Click(Nothing, Nothing)
             f21.schedule_check(CDate(tmp(0)))
+            Assert.Equal("ISS", SEL_EISEI)
             Assert.Equal(1, schedule_mode_sw)
             Assert.Equal(1, FT847CAT_SW)
             Assert.True(f8.Visible)
@@ -51,7 +55,7 @@ Public Class ScheduleTests
         Finally
             ixdevik.My.MyProject.Forms.Form21.Close()
             ixdevik.My.MyProject.Forms.form8.Close()
-            FT847CAT_ON = "0"
+            FT847CAT_ON = cat_on
             Environment.SetEnvironmentVariable("COM1", Nothing)
             socat.Kill()
         End Try

@@ -30,6 +30,22 @@ Partial Class Form1
         Timer4.Start()
     End Sub
 
+    Private Sub Command22_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command22.Click
+        Try
+            If PROG_KLOG = "" Then
+                MsgBox("ＫＬＯＧのフルパスで設定されていません")
+                Exit Sub
+            End If
+
+            Shell("""" & PROG_KLOG & """", 1)
+        Catch ex As Exception
+            MsgBox(ex.ToString())
+        End Try
+
+        Timer5.Interval = 1000
+        Timer5.Start()
+    End Sub
+
     Private Sub Command7_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command7.Click
         ' Cycles through 1 to 5. The start values are set in Form1_Load.
         D1 = D1 + 1

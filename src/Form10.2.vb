@@ -276,7 +276,7 @@ Partial Friend Class Form10
                                                         Me.Close()
                                                     End If
                                                 Else
-                                                    MsgBox("エラーが発生しました CHK_ERR=" + CHK_ERR)
+                                                    MsgBox("エラーが発生しました CHK_ERR=" & CHK_ERR)
                                                 End If
                                             Else
                                                 MsgBox("エラーが発生しました CHK_ERR=" & Str(CHK_ERR))

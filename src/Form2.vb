@@ -215,6 +215,8 @@ Label11.Text = WORD_MAP
         Combo4.Text = IC910CAT_PORT
         Combo5.Text = IC910CAT_BRT
     End If
+    Text8.Text = IC910CAT_RXAD
+    Text9.Text = IC910CAT_TXAD
 
     TS2000CAT = GetINIValue("CAT", "TS2000", My.Application.Info.DirectoryPath & "\zenteto.ini")
         If TS2000CAT = "ERROR" Then TS2000CAT = "0:COM3:9600:"

@@ -57,10 +57,10 @@ Partial Friend Class Form3
 #End Region 
 	
 	Private Sub ColorDlg()
-		' Any error before alt_sw = 1 jumps to L0, so a failed dialog leaves the change flag as it
-		' was and falls back to ForColor.
+		' Any error before alt_sw = 1, or a cancelled dialog, jumps to L0, so the change flag stays
+		' as it was and the colour falls back to ForColor.
 		On Error GoTo L0
-		CommonDialog1Color.ShowDialog()
+		If CommonDialog1Color.ShowDialog() <> DialogResult.OK Then GoTo L0
 		' ToOle gives an OLE colour integer (BGR order), the form the colour settings here use.
 		UserColor = System.Drawing.ColorTranslator.ToOle(CommonDialog1Color.Color)
 		alt_sw = 1

@@ -457,9 +457,8 @@ L1:
             Text6.Text = "" : Text7.Text = ""
             ST_MA = -1 : ED_MA = -1
         Else
-            Text6.Text = Mid(SAT_INFO, 1, InStr(SAT_INFO, ",") - 1)
-            SAT_INFO = Mid(SAT_INFO, InStr(SAT_INFO, ",") + 1)
-            Text7.Text = Mid(SAT_INFO, 1, InStr(SAT_INFO, ":") - 1)
+            Text6.Text = Split(Mid(SAT_INFO, 1, InStr(SAT_INFO, ":") - 1) & ",", ",")(0)
+            Text7.Text = Split(Mid(SAT_INFO, 1, InStr(SAT_INFO, ":") - 1) & ",", ",")(1)
             ' Command1_Click always writes Text6 & "," & Text7, so a saved empty pair ",:" comes
             ' back as 0 and 0. Only a wholly empty field gives -1.
             ST_MA = Val(Text6.Text)
@@ -472,9 +471,8 @@ L1:
             WK_TX_HOSEI = "0"
             WK_RX_HOSEI = "0"
         Else
-            WK_TX_HOSEI = Mid(SAT_INFO, 1, InStr(SAT_INFO, ",") - 1) '送信用コンバータの補正値
-            SAT_INFO = Mid(SAT_INFO, InStr(SAT_INFO, ",") + 1)
-            WK_RX_HOSEI = Mid(SAT_INFO, 1, InStr(SAT_INFO, ":") - 1) '受信用コンバータの補正値
+            WK_TX_HOSEI = Split(Mid(SAT_INFO, 1, InStr(SAT_INFO, ":") - 1) & ",", ",")(0) '送信用コンバータの補正値
+            WK_RX_HOSEI = Split(Mid(SAT_INFO, 1, InStr(SAT_INFO, ":") - 1) & ",", ",")(1) '受信用コンバータの補正値
         End If
         SAT_INFO = Mid(SAT_INFO, InStr(SAT_INFO, ":") + 1)
         If InStr(SAT_INFO, ":") <= 1 Then

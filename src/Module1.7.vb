@@ -120,10 +120,10 @@ Partial Module Module1
 		
 		'**** é©âÆäpìx
 		a = InStr(VALUE, ",")
-        ' Unlike the other fields, the offset has no empty check. It needs a comma after it,
-        ' because Mid rejects a length of a - 1 below zero. An empty field gives Val("") = 0,
-        ' which replaces the reset offset 9 with 0.
-        Form10.Combo1.Text = Mid(VALUE, 1, a - 1)
+        ' Unlike the other fields, the offset has no empty check. With no comma after it, the
+        ' whole rest is taken. An empty field gives Val("") = 0, which replaces the reset offset 9
+        ' with 0.
+        Form10.Combo1.Text = Split(VALUE, ",")(0)
         kyoku_jisa(0) = VB.Val(Form10.Combo1.Text)
 
 		VALUE = Mid(VALUE, a + 1)
@@ -290,8 +290,8 @@ Partial Module Module1
 		
 		'**** é©âÆäpìx
 		a = InStr(VALUE, ",")
-        ' As for station 1, the offset has no empty check and needs a comma after it.
-        Form10.Combo2.Text = Mid(VALUE, 1, a - 1)
+        ' As for station 1, the offset has no empty check.
+        Form10.Combo2.Text = Split(VALUE, ",")(0)
 		kyoku_jisa(1) = VB.Val(Form10.Combo2.Text)
 		
         VALUE = Mid(VALUE, a + 1)
@@ -453,7 +453,7 @@ Partial Module Module1
         '**** é©âÆäpìx
         a = InStr(VALUE, ",")
         ' The offset has no empty check here either; an empty field stores 0.
-        Form10.Combo3.Text = Mid(VALUE, 1, a - 1)
+        Form10.Combo3.Text = Split(VALUE, ",")(0)
         kyoku_jisa(2) = VB.Val(Form10.Combo3.Text)
 
         VALUE = Mid(VALUE, a + 1)
@@ -608,7 +608,7 @@ Partial Module Module1
         '**** é©âÆäpìx
         a = InStr(VALUE, ",")
         ' The offset has no empty check here either; an empty field stores 0.
-        Form10.Combo4.Text = Mid(VALUE, 1, a - 1)
+        Form10.Combo4.Text = Split(VALUE, ",")(0)
         kyoku_jisa(3) = VB.Val(Form10.Combo4.Text)
 
         VALUE = Mid(VALUE, a + 1)
@@ -763,7 +763,7 @@ Partial Module Module1
         '**** é©âÆäpìx
         a = InStr(VALUE, ",")
         ' The offset has no empty check here either; an empty field stores 0.
-        Form10.Combo5.Text = Mid(VALUE, 1, a - 1)
+        Form10.Combo5.Text = Split(VALUE, ",")(0)
         kyoku_jisa(4) = VB.Val(Form10.Combo5.Text)
 
         VALUE = Mid(VALUE, a + 1)

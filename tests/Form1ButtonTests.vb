@@ -26,6 +26,10 @@ Public Class Form1ButtonTests
         ClickOn(f.Command5)
         Assert.Equal("GROUP-A", f.Frame1.Text)
         Assert.Equal("ISS", SEL_EISEI)
+        ' An empty group has no satellite information: form8 opened Form9 for it.
+        For Each w As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If TypeOf w Is ixdevik.Form9 Then w.Close()
+        Next
     End Sub
 
     ' The shipped ISS elements give a first pass at 11:12 JST on 2019-06-06.

@@ -77,6 +77,7 @@ Public Class LinkTests
     Public Sub The_log_button_starts_sending_the_logger_the_frequencies_and_modes()
         ResetIni()
         Dim f As ixdevik.Form1 = StartForm1()
+        f.Label12_Click(Nothing, Nothing)
         Dim chan As IpcServerChannel = server_start("zentetoLOG")
         Try
             PROG_KLOG = "/bin/true"

@@ -72,6 +72,10 @@ Public Class SettingsTests
     <Fact>
     Public Sub Form2_shows_the_site_of_the_ini()
         ResetIni()
+        Dim f1 As ixdevik.Form1 = Form1WithIss()
+        ' Form2's Load sets these globals from the ini: they go back after.
+        Dim m As Type = GetType(ixdevik.Form1).Assembly.GetType("ixdevik.Module1")
+        Dim kept = m.GetFields().Where(Function(fi) Not fi.FieldType.IsArray And Not fi.IsLiteral).Select(Function(fi) New KeyValuePair(Of Reflection.FieldInfo, Object)(fi, fi.GetValue(Nothing))).ToList()
         SetINIValue("JA1ABC", "CALL", "POSITION", IniPath)
         SetINIValue("35.65", "IDO", "POSITION", IniPath)
         SetINIValue("PM95VQ", "GURID", "POSITION", IniPath)
@@ -81,7 +85,6 @@ Public Class SettingsTests
         SetINIValue("ntpclient.exe,5,10", "NTP_ELM", "NTP_TIME", IniPath)
         Dim csv As String = IO.Path.Combine(ProgramDir, "zenteto.csv")
         IO.File.WriteAllText(csv, "ISS,25544,1" & vbCrLf & "AO-7,7530,2" & vbCrLf)
-        Dim f1 As ixdevik.Form1 = Form1WithIss()
         Dim shown As New Dictionary(Of String, String)
         Try
             During(Sub() f1.manuqth_Click(Nothing, Nothing), "Form2",
@@ -97,6 +100,9 @@ Public Class SettingsTests
                    End Sub)
         Finally
             IO.File.Delete(csv)
+            For Each k In kept
+                k.Key.SetValue(Nothing, k.Value)
+            Next
         End Try
         Assert.Equal("JA1ABC|35.65|139.7|40|PM95VQ|9", shown("site"))
         Assert.Equal("MAP1.BMP|japan95.bmp|140|40|True|True", shown("maps"))
@@ -113,7 +119,7 @@ Public Class SettingsTests
         Dim f1 As ixdevik.Form1 = Form1WithIss()
         f1.menueisei_Click(Nothing, Nothing)
         Dim f As ixdevik.Form3 = ixdevik.My.MyProject.Forms.Form3
-        f.Option2.PerformClick()
+        f.Option3.PerformClick()
         f.List1.SelectedIndex = f.List1.Items.IndexOf("VANGUARD 1")
         f.Command1.PerformClick()
         f.Text1.Text = "5"
@@ -121,11 +127,11 @@ Public Class SettingsTests
         ' Closing after a change saves, asks for a restart and Ends the program (the test run).
         f.Hide()
         f.Dispose()
-        Assert.Equal("VANGUARD 1,,,,,,", Ini("GROUP-B", "SATELITE"))
+        Assert.Equal("VANGUARD 1,,,,,,", Ini("GROUP-C", "SATELITE"))
         Assert.Equal("ISS,VANGUARD 1,DELTA 1 DEB,,,,", Ini("GROUP-A", "SATELITE"))
         Assert.Equal("5", Ini("KASOKU_RITU", "KASOKU"))
         Assert.Equal("5分加速処理", f1.Command13.Text)
-        eisei_get(Ini("GROUP-B", "SATELITE"))
+        eisei_get(Ini("GROUP-C", "SATELITE"))
         Assert.Equal("VANGUARD 1", item(0))
         Assert.Equal("", item(1))
     End Sub
@@ -235,6 +241,8 @@ Public Class SettingsTests
         Assert.Equal(1.5, sat_hosei_value(0))
         Assert.Equal("435.5", uplink)
         Assert.Equal("145.9", downlink)
+        ResetIni()
+        f1.sat_hosei_set()
     End Sub
 
     <Fact>
@@ -276,7 +284,7 @@ Public Class SettingsTests
                                End Sub))
         Assert.Equal(path, Ini("KANTCTL", "PROGURAM"))
         Assert.Equal(path, PROG_KANTCTL)
-        Assert.Equal("", Ini("KLOG", "PROGURAM"))
+        Assert.Equal("../../../stubs/IpcHost/bin/Debug/net48/KLOG.exe", Ini("KLOG", "PROGURAM"))
     End Sub
 
     <Fact>

@@ -24,12 +24,16 @@ Friend Module TestSupport
         IO.File.Copy(IO.Path.Combine(ProgramDir, "..", "..", "src", "zenteto.ini"), IO.Path.Combine(ProgramDir, "zenteto.ini"), True)
     End Sub
 
-    ' The main window as the program starts it (Form1_Load run once).
+    ' The main window as the program starts it on the shipped settings (Form1_Load run once,
+    ' whichever test comes first); the test's own settings are put back after.
     Friend Function StartForm1() As ixdevik.Form1
         Dim f As ixdevik.Form1 = ixdevik.My.MyProject.Forms.Form1
         If Not f.Visible Then
+            Dim own As String = IO.File.ReadAllText(IO.Path.Combine(ProgramDir, "zenteto.ini"))
+            ResetIni()
             f.Show()
             DoEventsFor(200)
+            IO.File.WriteAllText(IO.Path.Combine(ProgramDir, "zenteto.ini"), own)
         End If
         Return f
     End Function

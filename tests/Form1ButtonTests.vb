@@ -4,14 +4,6 @@ Option Explicit On
 ' the layout restored, and the 5-minute notice.
 Public Class Form1ButtonTests
 
-    Private Shared Function Field(ByVal o As Object, ByVal name As String) As Object
-        Return o.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o)
-    End Function
-
-    Private Shared Sub CallPrivate(ByVal o As Object, ByVal name As String)
-        o.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, Nothing)
-    End Sub
-
     <Fact>
     Public Sub The_group_buttons_switch_the_group_and_the_selected_satellite()
         ResetIni()
@@ -80,7 +72,7 @@ Public Class Form1ButtonTests
     <Fact>
     Public Sub The_5_minute_notice_fires_for_any_of_the_seven_satellites()
         Dim f As ixdevik.Form1 = StartForm1()
-        Dim sw() As Short = Field(f, "five_minutes_sw")
+        Dim sw() As Short = GetPrivate(f, "five_minutes_sw")
         SHIFT_SW = 0
         L10_SVDATE = #6/6/2019 10:00:00 AM#
         f.Check3.CheckState = CheckState.Checked
@@ -95,10 +87,6 @@ Public Class Form1ButtonTests
         Assert.Equal(1S, sw(6))
     End Sub
 
-    Private Shared Sub SetField(ByVal o As Object, ByVal name As String, ByVal v As Object)
-        o.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(o, v)
-    End Sub
-
     ' zenteto.csv is the playlist; music plays while a satellite is up and Check2 is on.
     <Fact>
     Public Sub Music_steps_through_the_playlist_while_a_satellite_is_up()
@@ -107,7 +95,7 @@ Public Class Form1ButtonTests
         IO.File.WriteAllLines(IO.Path.Combine(ProgramDir, "zenteto.csv"), {"/tmp/a.wav", "/tmp/b.wav", "/tmp/c.wav"})
         Try
             CallPrivate(f, "music_data_get")
-            SetField(f, "e1_music", 1S)
+            SetPrivate(f, "e1_music", 1S)
             f.Check2.CheckState = CheckState.Checked
             Assert.Equal("1", GetINIValue("MUSIC_CK2", "SOUND", IniPath))
             Assert.Equal("1", f.Label45.Text)
@@ -120,7 +108,7 @@ Public Class Form1ButtonTests
             f.Check2.CheckState = CheckState.Unchecked
             Assert.Equal("0", GetINIValue("MUSIC_CK2", "SOUND", IniPath))
         Finally
-            SetField(f, "e1_music", 0S)
+            SetPrivate(f, "e1_music", 0S)
             IO.File.Delete(IO.Path.Combine(ProgramDir, "zenteto.csv"))
             ResetIni()
         End Try

@@ -4,14 +4,6 @@ Option Explicit On
 ' selection, and the element and group rules they rest on.
 Public Class Form1Tests
 
-    Private Shared Sub CallPrivate(ByVal o As Object, ByVal name As String)
-        o.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, Nothing)
-    End Sub
-
-    Private Shared Sub SetPrivate(ByVal o As Object, ByVal name As String, ByVal v As Object)
-        o.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(o, v)
-    End Sub
-
     <Fact>
     Public Sub Start_up_on_the_shipped_data_reaches_the_end_of_Form1_Load()
         ResetIni()

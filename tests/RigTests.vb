@@ -343,7 +343,7 @@ Public Class RigTests
                 Assert.Equal(1, r.Lines(m).Where(Function(l) l.Contains("CW ")).Count())
 
                 f15.Slider1.Value = 25
-                GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f15.Slider1, {New KeyEventArgs(Keys.Left)})
+                Raise(f15.Slider1, "OnKeyUp", New KeyEventArgs(Keys.Left))
                 Assert.NotEqual("", r.WaitFor("KS025;  KEY SPEED 025", m))
                 Assert.Equal("25", GetINIValue("SPEED", "CW", IniPath))
             Finally

@@ -13,7 +13,7 @@ Public Class ScheduleTests
             DoEventsFor(100)
         Loop
         f.List1.SelectedIndex = 0
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.List1, New Object() {EventArgs.Empty})
+        Raise(f.List1, "OnDoubleClick", EventArgs.Empty)
         Return Split(f.List1.Items(0).ToString(), " ", 30)
     End Function
 

@@ -59,11 +59,6 @@ Public Class SettingsTests
         Return f1
     End Function
 
-    ' A click or a key release as the user's would raise it (the handlers are Private).
-    Private Shared Sub Raise(ByVal c As Control, ByVal onName As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(onName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {e})
-    End Sub
-
     Private Shared Sub TypeIn(ByVal t As TextBox, ByVal s As String)
         t.Text = s
         Raise(t, "OnKeyUp", New KeyEventArgs(Keys.D0))

@@ -45,8 +45,27 @@ Friend Module TestSupport
             Threading.Thread.Sleep(10)
         Loop
     End Sub
+    ' An event raised on a control as the user's action raises it (the handlers are Private),
+    ' e.g. Raise(c, "OnKeyUp", New KeyEventArgs(Keys.D0)).
+    Friend Sub Raise(ByVal c As Control, ByVal onName As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(onName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
+    End Sub
+
     ' A click on a control as the user gives it, hidden or not.
     Friend Sub ClickOn(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+        Raise(c, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ' A Private member of a form, reached as the program reaches it from inside.
+    Friend Sub CallPrivate(ByVal o As Object, ByVal name As String)
+        o.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, Nothing)
+    End Sub
+
+    Friend Function GetPrivate(ByVal o As Object, ByVal name As String) As Object
+        Return o.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o)
+    End Function
+
+    Friend Sub SetPrivate(ByVal o As Object, ByVal name As String, ByVal v As Object)
+        o.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(o, v)
     End Sub
 End Module

@@ -40,11 +40,6 @@ Public Class ViewTests
         aite = el * 180 / dblpi
     End Sub
 
-    ' Raises a control's event as a mouse or click would (OnClick, OnMouseMove, OnMouseDown).
-    Private Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
-    End Sub
-
     Private Function Mouse(ByVal x As Double, ByVal y As Double) As MouseEventArgs
         Return New MouseEventArgs(MouseButtons.Left, 1, CInt(x), CInt(y), 0)
     End Function

@@ -4,23 +4,7 @@ Friend Class Form16
 	Inherits System.Windows.Forms.Form
 
 	Private Sub Form16_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		URL1 = GetINIValue("URL1", "KIDOU_URL", My.Application.Info.DirectoryPath & "\" & INI_file)
-		If URL1 = "ERROR" Then
-			URL1 = "http://www.celestrak.com/NORAD/elements/tle-new.txt"
-		End If
-		URL2 = GetINIValue("URL2", "KIDOU_URL", My.Application.Info.DirectoryPath & "\" & INI_file)
-		If URL2 = "ERROR" Then
-			URL2 = "http://elements.example/zenteto/zenteto_solid.elm"
-		End If
-		URL3 = GetINIValue("URL3", "KIDOU_URL", My.Application.Info.DirectoryPath & "\" & INI_file)
-		If URL3 = "ERROR" Then
-			URL3 = "http://celestrak.org/NORAD/elements/gp.php?GROUP=amateur&FORMAT=tle"
-		End If
-		URL2_SW = GetINIValue("URL2_SW", "KIDOU_URL", My.Application.Info.DirectoryPath & "\" & INI_file)
-		If URL2_SW = "ERROR" Then
-			URL2_SW = "0"
-		End If
-
+		' The URLs as Form4 (or start-up) read them from [KIDOU_URL].
 		Text1.Text = URL1
 		Text2.Text = URL2
 		Text3.Text = URL3

@@ -152,6 +152,7 @@ L0:
         Dim norad_last As String
         Dim kyori As String
         Dim Kyori_check As Double
+        Dim norad_end As Double
         Dim Sata As Double
         ' An empty URL3 skips this source entirely, and no file is touched.
         If URL3 = "" Then
@@ -222,8 +223,9 @@ L0:
             List1.Items.Add(data_1line)
             Kyori_check = Kyori_check + 1
             PrintLine(2, data_1line)
-            ' The line containing norad_last is written before copying stops.
-            If InStr(data_1line, norad_last) > 0 Then
+            ' The set whose name line contains norad_last is written whole, with its two element lines, before copying stops.
+            If InStr(data_1line, norad_last) > 0 Then norad_end = Kyori_check + 2
+            If Kyori_check = norad_end Then
                 data_1line = ""
                 Exit Do
             End If
@@ -258,6 +260,7 @@ L1:
         Dim norad_last As String
         Dim kyori As String
         Dim Kyori_check As Double
+        Dim norad_end As Double
         Dim Sata As Double
         url = URL1
         kyori = My.Application.Info.DirectoryPath & "\" & "ZENTETO_NORAD_NEW.tmp"
@@ -320,7 +323,8 @@ L1:
             List1.Items.Add(data_1line)
             Kyori_check = Kyori_check + 1
             PrintLine(3, data_1line)
-            If InStr(data_1line, norad_last) > 0 Then
+            If InStr(data_1line, norad_last) > 0 Then norad_end = Kyori_check + 2
+            If Kyori_check = norad_end Then
                 data_1line = ""
                 Exit Do
             End If
@@ -354,6 +358,7 @@ L1:
         Dim norad_last As String
         Dim kyori As String
         Dim Kyori_check As Double
+        Dim norad_end As Double
         Dim Sata As Double
         url = URL2
         kyori = My.Application.Info.DirectoryPath & "\" & "zenteto_solid_new.tmp"
@@ -416,7 +421,8 @@ L1:
             List1.Items.Add(data_1line)
             Kyori_check = Kyori_check + 1
             PrintLine(4, data_1line)
-            If InStr(data_1line, norad_last) > 0 Then
+            If InStr(data_1line, norad_last) > 0 Then norad_end = Kyori_check + 2
+            If Kyori_check = norad_end Then
                 data_1line = ""
                 Exit Do
             End If

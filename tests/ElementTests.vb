@@ -10,12 +10,14 @@ Public Class ElementTests
     Const DELTA As String = "DELTA 1 DEB" & LF & "1 06251U 62025E   06176.82412014  .00008885  00000-0  12808-3 0  3985" & LF & "2 06251  58.0579  54.0425 0030035 139.1568 221.1854 15.56387291  6774" & LF
     Const ATS As String = "ATS 3" & LF & "1 03029U 67111A   19156.18352546 -.00000250  00000-0  00000+0 0  9991" & LF & "2 03029  14.2402 357.6590 0016528 339.5268 212.2312  1.00279389188009" & LF
     Const INTELSAT As String = "INTELSAT 37E" & LF & "1 42950U 17059A   19156.51053502 -.00000297  00000-0  00000+0 0  9994" & LF & "2 42950   0.0166 100.3930 0000889 234.5812 211.5493  1.00271446  6328" & LF
+    Const CUBESAT As String = "CUBESAT XI-IV" & LF & "1 27844U 03031C   19156.19439316  .00000037  00000-0  37282-4 0  9991" & LF & "2 27844  98.6961 163.7474 0010370 121.3617 238.8586 14.22060449825420" & LF
+    Const AURA As String = "AURA" & LF & "1 28376U 04026A   19156.51640905  .00000070  00000-0  25598-4 0  9995" & LF & "2 28376  98.2001 100.9587 0001154  88.0545 272.0791 14.57109216793417" & LF
 
     ' AMSAT's bulletin: header up to the "For more" line and the line after it, the sets, /EX.
     Const NASA As String = "SB KEPS @ AMSAT  $ORB24157.N" & LF & "2Line Orbital Elements 24157.AMSAT" & LF & "For more information visit the AMSAT web site" & LF & LF & ISS & VANGUARD & "/EX" & LF & DELTA
-    ' NORAD lists: a title line before the first set, the sets up to the end marker, more after it.
-    Const AMATEUR As String = "AMATEUR RADIO" & LF & ATS & DELTA & "CUBESAT XI-IV" & LF & ISS
-    Const NEWSATS As String = "LAUNCHES" & LF & INTELSAT & "AURA" & LF & ISS
+    ' NORAD lists: a title line before the first set, the sets up to and with the end marker's, more after it.
+    Const AMATEUR As String = "AMATEUR RADIO" & LF & ATS & DELTA & CUBESAT & ISS
+    Const NEWSATS As String = "LAUNCHES" & LF & INTELSAT & AURA & ISS
     Const SOLID As String = INTELSAT & DELTA
 
     ' The copies of the ISS set that Form1 adds for [ORBIT] DEGITAL_SAT=ISS.
@@ -32,8 +34,8 @@ Public Class ElementTests
             Try
                 f4.Command1.PerformClick()
                 Assert.Equal(ISS & VANGUARD, ReadElm("ZENTETO.ELM"))
-                Assert.Equal(ATS & DELTA & "CUBESAT XI-IV" & LF, ReadElm("ZENTETO_NORAD.ELM"))
-                Assert.Equal(INTELSAT & "AURA" & LF, ReadElm("ZENTETO_NORAD_NEW.ELM"))
+                Assert.Equal(ATS & DELTA & CUBESAT, ReadElm("ZENTETO_NORAD.ELM"))
+                Assert.Equal(INTELSAT & AURA, ReadElm("ZENTETO_NORAD_NEW.ELM"))
                 Assert.Equal(SOLID, ReadElm("zenteto_solid.elm"))
                 Assert.Equal("24157", ORBIT_INF)
                 Assert.Contains("3 For more information visit the AMSAT web site", f4.List1.Items.Cast(Of String)())
@@ -60,8 +62,8 @@ Public Class ElementTests
                 Assert.Equal("0000000000", KIDOU_YMD)
                 f4.Command1.PerformClick()
                 Assert.Equal(ISS & VANGUARD, ReadElm("ZENTETO.ELM"))
-                Assert.Equal(ATS & DELTA & "CUBESAT XI-IV" & LF, ReadElm("ZENTETO_NORAD.ELM"))
-                Assert.Equal(INTELSAT & "AURA" & LF, ReadElm("ZENTETO_NORAD_NEW.ELM"))
+                Assert.Equal(ATS & DELTA & CUBESAT, ReadElm("ZENTETO_NORAD.ELM"))
+                Assert.Equal(INTELSAT & AURA, ReadElm("ZENTETO_NORAD_NEW.ELM"))
                 Assert.False(IO.File.Exists(IO.Path.Combine(ProgramDir, "zenteto_solid.elm")))
                 Assert.Equal({"/nasa.all", "/amateur.txt", "/tle-new.txt"}, srv.Paths)
                 srv.Paths.Clear()
@@ -94,8 +96,8 @@ Public Class ElementTests
                 Loop
                 Assert.Equal(ISS & ISSDG & ISSTR & VANGUARD, ReadElm("ZENTETO.ELM"))
                 Assert.Equal(ISS & ISSDG & ISSTR & VANGUARD, ReadElm("zenteto_solid.elm"))
-                Assert.Equal(ATS & DELTA & "CUBESAT XI-IV" & LF, ReadElm("ZENTETO_NORAD.ELM"))
-                Assert.StartsWith(ISS & ISSDG & ISSTR & VANGUARD & ATS, ReadElm("ZENTETO_elm_put.TMP"))
+                Assert.Equal(ATS & DELTA & CUBESAT, ReadElm("ZENTETO_NORAD.ELM"))
+                Assert.Equal(ISS & ISSDG & ISSTR & VANGUARD & ATS & DELTA & CUBESAT & INTELSAT & AURA & ISS & ISSDG & ISSTR & VANGUARD, ReadElm("ZENTETO_elm_put.TMP"))
                 Assert.True(IsDate(GetINIValue("YYMMDD", "KIDOUKOUSIN", IniPath)))
                 Assert.Equal("24157", GetINIValue("ORBIT", "KIDOUKOUSIN", IniPath))
             Finally

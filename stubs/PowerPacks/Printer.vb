@@ -65,6 +65,7 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
         Public Sub EndDoc()
             Dim path As String = Environ("PRINTER_OUT")
             If path = "" Then path = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "printer_out.txt")
+            m_Pages.RemoveAll(Function(p) p.Count = 0)
             Using w As New System.IO.StreamWriter(path, True)
                 For i As Integer = 0 To m_Pages.Count - 1
                     w.WriteLine("PAGE " & (i + 1))

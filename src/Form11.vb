@@ -175,9 +175,9 @@ Friend Class Form11
 		w_sv_i_aos = i
 		w_sv_i = i
 		
-		' i is split by 60, so i = 135 prints as 02:15.
-		MIN_ = Int(i / 60)
-		SEC_ = i - Int(i / 60) * 60
+		' Sample i is minute i - 1, so i = 136 prints as 02:15.
+		MIN_ = Int((i - 1) / 60)
+		SEC_ = (i - 1) - Int((i - 1) / 60) * 60
         rec = rec & Mid(SEL_EISEI & "       ", 1, 7) & _
             w_nowdate.ToString("yyyy/MM/dd") & _
             "  " & _
@@ -209,8 +209,8 @@ Friend Class Form11
 		End If 
 		rec_a = ""
 		'*** EL MAX
-		MIN_ = Int(w_sv_i / 60)
-		SEC_ = w_sv_i - Int(w_sv_i / 60) * 60
+		MIN_ = Int((w_sv_i - 1) / 60)
+		SEC_ = (w_sv_i - 1) - Int((w_sv_i - 1) / 60) * 60
 		
 		rec_a = rec_a & VB6.Format(MIN_, "00:", vbSunday, vbFirstJan1) & VB6.Format(SEC_, "00", vbSunday, vbFirstJan1) & _
 		    "  " & _
@@ -221,8 +221,8 @@ Friend Class Form11
 		    VB6.Format(w_ma_tbl(inx, w_sv_i) * 256 / 360, "000.0", vbSunday, vbFirstJan1)
 
 		'*** LOS
-		L_MIN_ = Int(i / 60)
-		L_SEC_ = i - Int(i / 60) * 60
+		L_MIN_ = Int((i - 1) / 60)
+		L_SEC_ = (i - 1) - Int((i - 1) / 60) * 60
 		
         rec = rec & rec_a & "     " & VB6.Format(L_MIN_, "00:", vbSunday, vbFirstJan1) & VB6.Format(L_SEC_, "00", vbSunday, vbFirstJan1) & _
         "  " & _

@@ -180,9 +180,9 @@ Friend Class Form6
 
         w_sv_i_aos = i
         w_sv_i = i
-        ' Minute index to clock: i = 605 gives 10:05, and i = 1440 gives 24:00.
-        w_h = Int(i / 60)
-        w_m = i - (Int(i / 60) * 60)
+        ' Sample i is minute i - 1: i = 606 gives 10:05, and i = 1440 gives 23:59.
+        w_h = Int((i - 1) / 60)
+        w_m = (i - 1) - (Int((i - 1) / 60) * 60)
 
         ' Name padded or cut to 7 characters, then the date as yyyy/MM/dd,
         ' time, azimuth from radians to degrees, and MA rescaled from 360 to 256 units (90 gives
@@ -205,13 +205,13 @@ Friend Class Form6
         End If
 
         w_aos_msg = ""
-        w_h = Int(w_sv_i / 60)
-        w_m = w_sv_i - (Int(w_sv_i / 60) * 60)
+        w_h = Int((w_sv_i - 1) / 60)
+        w_m = (w_sv_i - 1) - (Int((w_sv_i - 1) / 60) * 60)
         w_aos_msg = w_aos_msg & VB6.Format(w_h, "00:") & VB6.Format(w_m, "00") & "  " & VB6.Format(w_houi_tbl(inx, w_sv_i) * 180 / dblPI, "000.0") & "  " & _
                                                                             VB6.Format(w_gyoukaku_tbl(inx, w_sv_i) * 180 / dblPI, "00.0") & "  " & VB6.Format(w_ma_tbl(inx, w_sv_i) * 256 / 360, "000.0")
 
-        w_h = Int(i / 60)
-        w_m = i - (Int(i / 60) * 60)
+        w_h = Int((i - 1) / 60)
+        w_m = (i - 1) - (Int((i - 1) / 60) * 60)
         ' Duration counts both ends: AOS 600 and LOS 611 give 012 minutes.
         rec = rec & w_aos_msg & "     " & VB6.Format(w_h, "00:") & VB6.Format(w_m, "00") & "  " & VB6.Format(w_houi_tbl(inx, i) * 180 / dblPI, "000.0") & _
                                       "  " & VB6.Format(w_ma_tbl(inx, i) * 256 / 360, "000.0") & "  " & VB6.Format((i - w_sv_i_aos) + 1, "000")

@@ -28,16 +28,38 @@ Public Class ViewTests
     End Function
 
     ' Elevations in degrees of the selected satellite from the own station and from partner 0 at
-    ' list minute i of day d (minute i is computed at midnight + i - 1 minutes, local time).
+    ' minute i (from midnight, local time) of day d.
     Private Sub Elevations(ByVal d As Date, ByVal i As Integer, ByRef own As Double, ByRef aite As Double)
         Dim az, el As Double
         now_time_sw = 0
-        svdate = d.AddMinutes(i - 1).AddHours(CDbl(STRJISA))
+        svdate = d.AddMinutes(i).AddHours(CDbl(STRJISA))
         kidou_keisan(SEL_EISEI)
         kidou_keisan_aite(SEL_EISEI, kyoku_keido(0), kyoku_ido(0), kyoku_kaibatu(0), kyoku_jisa(0), az, el)
         now_time_sw = 1
         own = dblEel * 180 / dblpi
         aite = el * 180 / dblpi
+    End Sub
+
+    ' AOS time, azimuth and MA of today's rows of a week list, beside those of the main window's
+    ' pass list, built for today as the program builds it.
+    Private Sub SameAosAsForm1(ByVal l As ListBox)
+        Dim f1 As Form1 = StartForm1()
+        SetPrivate(f1, "group_chg_sw", 1S)
+        SetPrivate(f1, "kasi_jikan_sw", 0S)
+        CallPrivate(f1, "eisei_grp_proc")
+        Dim main As New List(Of String)
+        For Each s As String In f1.List1.Items
+            main.Add(String.Join(" ", s.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries), 0, 3))
+        Next
+        Assert.NotEmpty(main)
+        Assert.Equal(main, Passes(l).Where(Function(p) p(1) = Today.ToString("yyyy/MM/dd")).Select(Function(p) String.Join(" ", p, 2, 3)))
+    End Sub
+
+    Private Sub WaitForPartner(ByVal f As Form11, ByVal kcall As String)
+        Dim t As Date = Now.AddSeconds(60)
+        Do While f.Label16.Text <> kcall AndAlso Now < t
+            DoEventsFor(100)
+        Loop
     End Sub
 
     Private Function Mouse(ByVal x As Double, ByVal y As Double) As MouseEventArgs
@@ -69,6 +91,7 @@ Public Class ViewTests
             Elevations(d, max, own, aite)
             Assert.Equal(CDbl(p(7)), Math.Round(own, 1), 1)
         Next
+        SameAosAsForm1(f.List1)
         f.Command1.PerformClick()
     End Sub
 
@@ -102,6 +125,7 @@ Public Class ViewTests
                     If l.StartsWith("TEXT 120,") AndAlso l.Split(" "c)(2) = "10" Then printed.Add(l.Substring(l.IndexOf(" 10 ") + 4))
                 Next
             Next
+            Assert.Equal((items.Count - 1) \ 58 + 1, pages.Count)
             Assert.Equal(items, printed)
         Finally
             Environment.SetEnvironmentVariable("PRINTER_OUT", Nothing)
@@ -130,22 +154,23 @@ Public Class ViewTests
                 Assert.True(own >= 0 AndAlso aite >= 0)
                 Elevations(d, los, own, aite)
                 Assert.True(own >= 0 AndAlso aite >= 0)
-                If aos > 1 Then
+                If aos > 0 Then
                     Elevations(d, aos - 1, own, aite)
                     Assert.True(own < 0 OrElse aite < 0)
                 End If
-                If los < 1440 Then
+                If los < 1439 Then
                     Elevations(d, los + 1, own, aite)
                     Assert.True(own < 0 OrElse aite < 0)
                 End If
             Next
-            ' A partner on the other side of the earth never sees the satellite with us; the timer
+            ' A partner at the own station sees the passes of the main window's list; the timer
             ' rebuilds the week for the new partner.
+            kyoku_call_sign(0) = "JA1AAA" : kyoku_keido(0) = 139.7 : kyoku_ido(0) = 35.7 : kyoku_kaibatu(0) = 40
+            WaitForPartner(f, "JA1AAA")
+            SameAosAsForm1(f.List1)
+            ' A partner on the other side of the earth never sees the satellite with us.
             kyoku_call_sign(0) = "ZL1AAA" : kyoku_keido(0) = -40.3 : kyoku_ido(0) = -35.7
-            Dim t As Date = Now.AddSeconds(60)
-            Do While f.Label16.Text <> "ZL1AAA" AndAlso Now < t
-                DoEventsFor(100)
-            Loop
+            WaitForPartner(f, "ZL1AAA")
             Assert.Equal(7, f.List1.Items.Count)
             Assert.Empty(Passes(f.List1))
             f.Command1.PerformClick()

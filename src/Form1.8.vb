@@ -200,17 +200,19 @@ ERR_TRAP1:
 	End Sub
 
 	''' <summary>
-	''' The visible-satellite notice choice is saved to zenteto.ini.
+	''' The visible-satellite notice switch is set in memory and also saved to zenteto.ini.
 	''' </summary>
 	Public Sub menu_kasieisei_hituuti_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles menu_kasieisei_hituuti.Click
 		menu_kasieisei_tuuti.Checked = False
 		menu_kasieisei_hituuti.Checked = True
+		KASI_EISEI_DISP_SW = "0"
 		SetINIValue("0", "DISP", "KASI_EISEI", My.Application.Info.DirectoryPath & "\zenteto.ini")
 	End Sub
 
 	Public Sub menu_kasieisei_tuuti_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles menu_kasieisei_tuuti.Click
 		menu_kasieisei_tuuti.Checked = True
 		menu_kasieisei_hituuti.Checked = False
+		KASI_EISEI_DISP_SW = "1"
 		SetINIValue("1", "DISP", "KASI_EISEI", My.Application.Info.DirectoryPath & "\zenteto.ini")
 	End Sub
 

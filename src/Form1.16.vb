@@ -175,10 +175,11 @@ Partial Friend Class Form1
         g_eisei_circle_f12.DrawString(EISEI_NAME, myFont, Brushes.Red, yoko, tate)
         My.Forms.Form12.Picture1.Refresh()
 
-        ' Form13 uses the same mapping with a fixed 30° span.
+        ' Form13 uses the same mapping with a fixed 30° span. The offset from a left edge kept in
+        ' 0..360 is taken the short way round: with the edge at 279 (81° W), -75° is 6° in.
         If Form13_Picture1_Left_keido >= 0 Then ' ----ESTがおちるか？	
 
-            xx = ((svekeido - Form13_Picture1_Left_keido) * My.Forms.Form13.Picture1.Width) / 30
+            xx = (((svekeido - Form13_Picture1_Left_keido + 540) Mod 360 - 180) * My.Forms.Form13.Picture1.Width) / 30
 
         Else '----ESTがスタート
             If svekeido - Form13_Picture1_Left_keido >= 360 Then

@@ -1,7 +1,8 @@
 Option Strict Off
 Option Explicit On
 ' The main window's buttons: group switch, date and time axis, exit with the settings saved and
-' the layout restored, and the 5-minute notice.
+' the layout restored, the 5-minute notice, the rising-satellite notice switch and the partner's
+' local map (Form13).
 Public Class Form1ButtonTests
 
     <Fact>
@@ -111,6 +112,69 @@ Public Class Form1ButtonTests
             SetPrivate(f, "e1_music", 0S)
             IO.File.Delete(IO.Path.Combine(ProgramDir, "zenteto.csv"))
             ResetIni()
+        End Try
+    End Sub
+
+    ' 非通知 silences the tray notice of a rising satellite at once, and 通知 brings it back. The
+    ' station is moved under the ISS so that the ISS is up at Timer3's tick.
+    <Fact>
+    Public Sub Hituuti_silences_the_rising_satellite_notice_and_tuuti_brings_it_back()
+        ResetIni()
+        Dim f As ixdevik.Form1 = StartForm1()
+        Dim keido As Double = mkeido, ido As Double = mido
+        Dim el(,) As Double = EISEI_dblEel.Clone()
+        Dim onTick As Reflection.MethodInfo = GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Try
+            svdate = Now.AddHours(CDbl(STRJISA))
+            kidou_keisan("ISS")
+            mkeido = svekeido : mido = sveido
+            f.menu_kasieisei_hituuti.PerformClick()
+            EISEI_dblEel(0, 0) = -0.1
+            f.NotifyIcon1.BalloonTipText = ""
+            onTick.Invoke(f.Timer3, New Object() {EventArgs.Empty})
+            Assert.Equal("", f.NotifyIcon1.BalloonTipText)
+            f.menu_kasieisei_tuuti.PerformClick()
+            EISEI_dblEel(0, 0) = -0.1
+            onTick.Invoke(f.Timer3, New Object() {EventArgs.Empty})
+            Assert.Contains("GROUP-Aの ISS　が可視範囲に入った。", f.NotifyIcon1.BalloonTipText)
+        Finally
+            mkeido = keido : mido = ido
+            EISEI_dblEel = el
+            KASI_EISEI_DISP_SW = "1"
+            ' The balloon is taken down with the tray icon and the icon put back.
+            f.NotifyIcon1.Visible = False : f.NotifyIcon1.Visible = True
+            ResetIni()
+        End Try
+    End Sub
+
+    ' A partner at 66° W opens Form13 from the world map; a satellite at 75° W, 20° N is drawn 6°
+    ' east of the map's left edge (81° W) and 13° below its top (33° N).
+    <Fact>
+    Public Sub Form13_of_a_partner_west_of_Greenwich_shows_a_satellite_west_of_it()
+        ResetIni()
+        Dim f As ixdevik.Form1 = StartForm1()
+        Dim aite As Short = AITE_SW, inx As Short = KYOKU_TBL_INX, frame As Boolean = f.Frame7.Visible
+        f.Timer1.Enabled = False
+        kyoku_call_sign(0) = "KP4AAA" : kyoku_keido(0) = -66 : kyoku_ido(0) = 18 : KYOKU_W_L(0) = 0
+        kyoku_map(0) = "" : kyoku_map_keido(0) = "-66" : kyoku_map_ido(0) = "18" : kyoku_map_ck(0) = "1"
+        For i As Integer = 0 To 6
+            TBL_E_XX(i) = -999
+        Next
+        TBL_star_XX(0) = -999 : TBL_star_XX(1) = -999 : TBL_star_XX(2) = -999
+        Dim f13 As Form13 = ixdevik.My.MyProject.Forms.Form13
+        Try
+            ' The station on the world map: 0..720 units (0° to 360°) across 402 px, 180..-180 down 205 px.
+            Raise(f.Picture2, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, CInt((360 - 66) * 2 * 402 / 720), CInt((180 - 36) * 205 / 360), 0))
+            Assert.True(f13.Visible)
+            sveido = 20 : svekeido = -75 : iro = ColorTranslator.ToOle(Color.Red) : EISEI_NAME = "X"
+            f.disp(sveido, svekeido, svetakasa, iro, EISEI_NAME)
+            Dim img As Bitmap = f13.Picture1.Image
+            Assert.Equal(Color.Red.ToArgb(), img.GetPixel(CInt(6 * f13.Picture1.Width / 30), CInt(13 * f13.Picture1.Height / 30)).ToArgb())
+        Finally
+            kyoku_call_sign(0) = ""
+            f13.Command1.PerformClick()
+            AITE_SW = aite : KYOKU_TBL_INX = inx : f.Frame7.Visible = frame
+            f.Timer1.Enabled = True
         End Try
     End Sub
 End Class

@@ -498,12 +498,12 @@ L0:
                 LOG_write("iss: t=" & Str(t) & " dlt_l=" & Str(dlt_l) & " dlt_l*t=" & Str(dlt_l * t) & " dlt_l*t*12=" & Str(dlt_l * t * 12) & _
                           " iss_hosei*t=" & Str(iss_hosei * t))
                 ' Each assignment replaces the previous one, so for these names the factor applied
-                ' is 12.
+                ' is 0: with para_hosei's perigee drift, SGP4 agrees best without the term.
                 l_v = dblStElem(8) * t + dblStElem(9) * t * t + dlt_l * t * 1
                 If t < 3 Then
-                    l_v = dblStElem(8) * t + dblStElem(9) * t * t + dlt_l * t * 12
+                    l_v = dblStElem(8) * t + dblStElem(9) * t * t + dlt_l * t * 0
                 Else
-                    l_v = dblStElem(8) * t + dblStElem(9) * t * t + dlt_l * t * 12
+                    l_v = dblStElem(8) * t + dblStElem(9) * t * t + dlt_l * t * 0
                 End If
             End If
             If EISEI_NAME = "NO-44" Then

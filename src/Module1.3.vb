@@ -446,7 +446,7 @@ SKIP_KD:
         If dblStElem(3) > 90 Then
             w = w - domg_dt
         Else
-            w = w + domg_dt
+            w = w - domg_dt
         End If
         omg = omg + dw_dt
     End Sub

@@ -24,7 +24,7 @@ Public Class Form1ButtonTests
         Next
     End Sub
 
-    ' The shipped ISS elements give a first pass at 11:12 JST on 2019-06-06.
+    ' The shipped ISS elements give a first visible minute of 11:13 JST on 2019-06-06 (SGP4).
     <Fact>
     Public Sub Plus_one_day_moves_the_chart_and_the_present_comes_back()
         ResetIni()
@@ -33,7 +33,7 @@ Public Class Form1ButtonTests
         day_cnt = DateDiff(DateInterval.Day, Today, #6/5/2019#)
         ClickOn(f.Command10)
         CallPrivate(f, "eisei_grp_proc")
-        Assert.StartsWith("11:12", f.List1.Items(0).ToString())
+        Assert.StartsWith("11:13", f.List1.Items(0).ToString())
         ClickOn(f.Command4)
         Assert.Equal(0, day_cnt)
         Assert.Equal(Color.Yellow, f.Command4.BackColor)

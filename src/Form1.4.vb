@@ -72,14 +72,20 @@ Partial Class Form1
     End Sub
 
     Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command3.Click
-        EISEI_TBL_INX = EISEI_TBL_INX - 1
-        If EISEI_TBL_INX < 0 Then EISEI_TBL_INX = 4
+        For k As Short = 1 To 5
+            EISEI_TBL_INX = EISEI_TBL_INX - 1
+            If EISEI_TBL_INX < 0 Then EISEI_TBL_INX = 4
+            If EISEI_TBL(EISEI_TBL_INX, 0) <> "" Then Exit For
+        Next
         Call group_chg()
     End Sub
 
     Private Sub Command5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command5.Click
-        EISEI_TBL_INX = EISEI_TBL_INX + 1
-        If EISEI_TBL_INX > 4 Then EISEI_TBL_INX = 0
+        For k As Short = 1 To 5
+            EISEI_TBL_INX = EISEI_TBL_INX + 1
+            If EISEI_TBL_INX > 4 Then EISEI_TBL_INX = 0
+            If EISEI_TBL(EISEI_TBL_INX, 0) <> "" Then Exit For
+        Next
         Call group_chg()
     End Sub
 

@@ -14,14 +14,10 @@ Public Class Form1ButtonTests
         Assert.Equal("DELTA 1 DEB", SEL_EISEI)
         ClickOn(f.Command3)
         ClickOn(f.Command3)
-        Assert.Equal("GROUP-E", f.Frame1.Text)
+        Assert.Equal("GROUP-B", f.Frame1.Text)
         ClickOn(f.Command5)
         Assert.Equal("GROUP-A", f.Frame1.Text)
         Assert.Equal("ISS", SEL_EISEI)
-        ' An empty group has no satellite information: form8 opened Form9 for it.
-        For Each w As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If TypeOf w Is ixdevik.Form9 Then w.Close()
-        Next
     End Sub
 
     ' The shipped ISS elements give a first visible minute of 11:13 JST on 2019-06-06 (SGP4).

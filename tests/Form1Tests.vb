@@ -95,6 +95,25 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub The_group_buttons_visit_only_the_groups_that_hold_satellites()
+        ResetIni()
+        Dim f As ixdevik.Form1 = StartForm1()
+        Try
+            SetINIValue("VANGUARD 1", "GROUP-D", "SATELITE", IniPath)
+            CallPrivate(f, "eisei_group_read")
+            Dim seen As String = ""
+            For Each b As Button In {f.Command5, f.Command5, f.Command5, f.Command3, f.Command3, f.Command3}
+                ClickOn(b)
+                seen &= f.Frame1.Text & " "
+            Next
+            Assert.Equal("GROUP-B GROUP-D GROUP-A GROUP-D GROUP-B GROUP-A ", seen)
+        Finally
+            ResetIni()
+            CallPrivate(f, "eisei_group_read")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Groups_and_SELECT_are_read_from_the_settings()
         ResetIni()
         Dim f As ixdevik.Form1 = StartForm1()

@@ -416,11 +416,11 @@ I_OLG:  MsgBox("計算不能！")
         If ji >= 24 Then
             ji = ji - 24
         End If
-        ji = Int(sv_i / 60) + (SHIFT_SW * 12)
+        ji = Int((sv_i - 1) / 60) + (SHIFT_SW * 12)
         If ji >= 24 Then
             ji = ji - 24
         End If
-        hun = sv_i - (Int(sv_i / 60) * 60)
+        hun = (sv_i - 1) - (Int((sv_i - 1) / 60) * 60)
         tmp_rec = tmp_rec & VB6.Format(ji, "00:") & VB6.Format(hun, "00") & "  " & VB6.Format(houi_tbl(inx, sv_i) * 180 / dblpi, "000.0") & "  " & VB6.Format(gyoukaku_tbl(inx, sv_i) * 180 / dblpi, "00.0") & "  " & VB6.Format(ma_tbl(inx, sv_i) * 256 / 360, "000.0")
 
 

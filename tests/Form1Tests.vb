@@ -27,7 +27,8 @@ Public Class Form1Tests
     End Sub
 
     ' satellite.js (SGP4) on the shipped ISS elements, from 139.7E 35.7N, 2019-06-06 JST: AOS
-    ' 11:12, 12:47, 14:25, 16:04, 17:41, 19:18, 20:55.
+    ' 11:12, 12:47, 14:25, 16:04, 17:41, 19:18, 20:55. Each row's maximum is the minute whose
+    ' elevation sample (minute m is sample m + 1) is the highest.
     <Fact>
     Public Sub The_pass_list_for_a_fixed_date_holds_the_passes_of_an_independent_propagator()
         ResetIni()
@@ -44,6 +45,8 @@ Public Class Form1Tests
         For i As Integer = 0 To aos.Length - 1
             Dim got As Date = CDate(Left(f.List1.Items(i).ToString(), 5))
             Assert.InRange(Math.Abs(DateDiff(DateInterval.Minute, CDate(aos(i)), got)), 0, 1)
+            Dim top As Integer = CDate(Mid(f.List1.Items(i).ToString(), 25, 5)).TimeOfDay.TotalMinutes + 1
+            Assert.True(gyoukaku_tbl(0, top) >= gyoukaku_tbl(0, top - 1) And gyoukaku_tbl(0, top) >= gyoukaku_tbl(0, top + 1), rows)
         Next
     End Sub
 

@@ -1328,7 +1328,7 @@ Partial Class Form1
         Me.Label55.Location = New System.Drawing.Point(410, 53)
         Me.Label55.Name = "Label55"
         Me.Label55.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label55.Size = New System.Drawing.Size(143, 10)
+        Me.Label55.Size = New System.Drawing.Size(143, 12)
         Me.Label55.TabIndex = 90
         Me.ToolTip1.SetToolTip(Me.Label55, "ダウンリンクの周波数")
         '
@@ -1340,7 +1340,7 @@ Partial Class Form1
         Me.Label54.Location = New System.Drawing.Point(410, 41)
         Me.Label54.Name = "Label54"
         Me.Label54.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label54.Size = New System.Drawing.Size(142, 10)
+        Me.Label54.Size = New System.Drawing.Size(142, 12)
         Me.Label54.TabIndex = 89
         Me.ToolTip1.SetToolTip(Me.Label54, "アップリンクの周波数")
         '
@@ -1352,7 +1352,7 @@ Partial Class Form1
         Me.Label52.Location = New System.Drawing.Point(105, 57)
         Me.Label52.Name = "Label52"
         Me.Label52.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label52.Size = New System.Drawing.Size(112, 10)
+        Me.Label52.Size = New System.Drawing.Size(112, 12)
         Me.Label52.TabIndex = 87
         Me.ToolTip1.SetToolTip(Me.Label52, "自動更新した時間")
         '
@@ -1365,7 +1365,7 @@ Partial Class Form1
         Me.Label33.Location = New System.Drawing.Point(105, 44)
         Me.Label33.Name = "Label33"
         Me.Label33.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label33.Size = New System.Drawing.Size(173, 11)
+        Me.Label33.Size = New System.Drawing.Size(173, 13)
         Me.Label33.TabIndex = 44
         Me.Label33.Text = "Label33"
         Me.ToolTip1.SetToolTip(Me.Label33, "クリックすると軌道要素更新へ移動")
@@ -2190,7 +2190,7 @@ Partial Class Form1
         Me.Label53.Location = New System.Drawing.Point(0, 57)
         Me.Label53.Name = "Label53"
         Me.Label53.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label53.Size = New System.Drawing.Size(97, 10)
+        Me.Label53.Size = New System.Drawing.Size(97, 12)
         Me.Label53.TabIndex = 88
         '
         'Label32
@@ -2809,7 +2809,7 @@ Partial Class Form1
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 11.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(860, 716)
         Me.Controls.Add(Me.Label18)

@@ -121,7 +121,7 @@ Partial Class Form4
 		Me.Label2.Location = New System.Drawing.Point(100, 36)
 		Me.Label2.Name = "Label2"
 		Me.Label2.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Label2.Size = New System.Drawing.Size(191, 11)
+		Me.Label2.Size = New System.Drawing.Size(191, 12)
 		Me.Label2.TabIndex = 4
 		Me.Label2.Text = "Label2"
 		Me.ToolTip1.SetToolTip(Me.Label2, "前回の軌道要素更新日")

@@ -313,7 +313,7 @@ Partial Class Form1
         Me.Label67.Location = New System.Drawing.Point(36, 30)
         Me.Label67.Name = "Label67"
         Me.Label67.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label67.Size = New System.Drawing.Size(65, 11)
+        Me.Label67.Size = New System.Drawing.Size(65, 12)
         Me.Label67.TabIndex = 110
         Me.ToolTip1.SetToolTip(Me.Label67, "電波の往復に要する時間の残り時間。クリックするとリセットされます。")
         '
@@ -325,7 +325,7 @@ Partial Class Form1
         Me.Label66.Location = New System.Drawing.Point(36, 22)
         Me.Label66.Name = "Label66"
         Me.Label66.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label66.Size = New System.Drawing.Size(33, 9)
+        Me.Label66.Size = New System.Drawing.Size(33, 12)
         Me.Label66.TabIndex = 108
         Me.ToolTip1.SetToolTip(Me.Label66, "火星の仰角")
         '
@@ -337,7 +337,7 @@ Partial Class Form1
         Me.Label65.Location = New System.Drawing.Point(36, 12)
         Me.Label65.Name = "Label65"
         Me.Label65.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label65.Size = New System.Drawing.Size(31, 9)
+        Me.Label65.Size = New System.Drawing.Size(31, 12)
         Me.Label65.TabIndex = 107
         Me.ToolTip1.SetToolTip(Me.Label65, "火星の方位")
         '
@@ -349,7 +349,7 @@ Partial Class Form1
         Me.Label64.Location = New System.Drawing.Point(6, 22)
         Me.Label64.Name = "Label64"
         Me.Label64.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label64.Size = New System.Drawing.Size(27, 11)
+        Me.Label64.Size = New System.Drawing.Size(27, 12)
         Me.Label64.TabIndex = 106
         Me.Label64.Text = "仰角"
         Me.ToolTip1.SetToolTip(Me.Label64, "火星の方位、仰角を表示")
@@ -362,7 +362,7 @@ Partial Class Form1
         Me.Label63.Location = New System.Drawing.Point(6, 10)
         Me.Label63.Name = "Label63"
         Me.Label63.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label63.Size = New System.Drawing.Size(27, 9)
+        Me.Label63.Size = New System.Drawing.Size(27, 12)
         Me.Label63.TabIndex = 105
         Me.Label63.Text = "方位"
         Me.ToolTip1.SetToolTip(Me.Label63, "火星の方位、仰角を表示")
@@ -646,7 +646,7 @@ Partial Class Form1
         Me.Label18.Location = New System.Drawing.Point(59, 341)
         Me.Label18.Name = "Label18"
         Me.Label18.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label18.Size = New System.Drawing.Size(348, 11)
+        Me.Label18.Size = New System.Drawing.Size(348, 12)
         Me.Label18.TabIndex = 64
         Me.Label18.Text = "0            3            6            9           12          15       " & _
             "   18          21         24"
@@ -708,7 +708,7 @@ Partial Class Form1
         Me.Label39.Location = New System.Drawing.Point(6, 26)
         Me.Label39.Name = "Label39"
         Me.Label39.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label39.Size = New System.Drawing.Size(27, 9)
+        Me.Label39.Size = New System.Drawing.Size(27, 12)
         Me.Label39.TabIndex = 59
         Me.Label39.Text = "仰角"
         Me.ToolTip1.SetToolTip(Me.Label39, "月の方位仰角を表示")
@@ -721,7 +721,7 @@ Partial Class Form1
         Me.Label38.Location = New System.Drawing.Point(6, 12)
         Me.Label38.Name = "Label38"
         Me.Label38.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label38.Size = New System.Drawing.Size(27, 11)
+        Me.Label38.Size = New System.Drawing.Size(27, 12)
         Me.Label38.TabIndex = 58
         Me.Label38.Text = "方位"
         Me.ToolTip1.SetToolTip(Me.Label38, "月の方位仰角を表示")
@@ -734,7 +734,7 @@ Partial Class Form1
         Me.Label41.Location = New System.Drawing.Point(38, 24)
         Me.Label41.Name = "Label41"
         Me.Label41.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label41.Size = New System.Drawing.Size(41, 11)
+        Me.Label41.Size = New System.Drawing.Size(41, 12)
         Me.Label41.TabIndex = 50
         Me.ToolTip1.SetToolTip(Me.Label41, "月の仰角")
         '
@@ -746,7 +746,7 @@ Partial Class Form1
         Me.Label40.Location = New System.Drawing.Point(36, 12)
         Me.Label40.Name = "Label40"
         Me.Label40.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label40.Size = New System.Drawing.Size(41, 11)
+        Me.Label40.Size = New System.Drawing.Size(41, 12)
         Me.Label40.TabIndex = 49
         Me.ToolTip1.SetToolTip(Me.Label40, "月の方位")
         '
@@ -813,7 +813,7 @@ Partial Class Form1
         Me.Label35.Location = New System.Drawing.Point(6, 26)
         Me.Label35.Name = "Label35"
         Me.Label35.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label35.Size = New System.Drawing.Size(27, 11)
+        Me.Label35.Size = New System.Drawing.Size(27, 12)
         Me.Label35.TabIndex = 62
         Me.Label35.Text = "仰角"
         Me.ToolTip1.SetToolTip(Me.Label35, "太陽の方位、仰角を表示")
@@ -826,7 +826,7 @@ Partial Class Form1
         Me.Label34.Location = New System.Drawing.Point(6, 12)
         Me.Label34.Name = "Label34"
         Me.Label34.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label34.Size = New System.Drawing.Size(27, 11)
+        Me.Label34.Size = New System.Drawing.Size(27, 12)
         Me.Label34.TabIndex = 61
         Me.Label34.Text = "方位"
         Me.ToolTip1.SetToolTip(Me.Label34, "太陽の方位、仰角を表示")
@@ -839,7 +839,7 @@ Partial Class Form1
         Me.Label36.Location = New System.Drawing.Point(36, 12)
         Me.Label36.Name = "Label36"
         Me.Label36.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label36.Size = New System.Drawing.Size(36, 11)
+        Me.Label36.Size = New System.Drawing.Size(36, 12)
         Me.Label36.TabIndex = 60
         Me.ToolTip1.SetToolTip(Me.Label36, "太陽の方位")
         '
@@ -851,7 +851,7 @@ Partial Class Form1
         Me.Label37.Location = New System.Drawing.Point(35, 24)
         Me.Label37.Name = "Label37"
         Me.Label37.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label37.Size = New System.Drawing.Size(41, 11)
+        Me.Label37.Size = New System.Drawing.Size(41, 12)
         Me.Label37.TabIndex = 47
         Me.ToolTip1.SetToolTip(Me.Label37, "太陽の仰角")
         '
@@ -1023,7 +1023,7 @@ Partial Class Form1
         Me.Label30.Location = New System.Drawing.Point(45, 55)
         Me.Label30.Name = "Label30"
         Me.Label30.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label30.Size = New System.Drawing.Size(36, 11)
+        Me.Label30.Size = New System.Drawing.Size(36, 12)
         Me.Label30.TabIndex = 36
         Me.Label30.Text = "2.4G"
         Me.ToolTip1.SetToolTip(Me.Label30, "ドップラーシフの周波数")
@@ -1049,7 +1049,7 @@ Partial Class Form1
         Me.Label28.Location = New System.Drawing.Point(43, 35)
         Me.Label28.Name = "Label28"
         Me.Label28.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label28.Size = New System.Drawing.Size(38, 10)
+        Me.Label28.Size = New System.Drawing.Size(38, 12)
         Me.Label28.TabIndex = 34
         Me.Label28.Text = "436M"
         Me.ToolTip1.SetToolTip(Me.Label28, "ドップラーシフの周波数")
@@ -1164,7 +1164,7 @@ Partial Class Form1
         Me.Label17.Location = New System.Drawing.Point(5, 32)
         Me.Label17.Name = "Label17"
         Me.Label17.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label17.Size = New System.Drawing.Size(57, 10)
+        Me.Label17.Size = New System.Drawing.Size(57, 12)
         Me.Label17.TabIndex = 18
         Me.Label17.Text = "衛星Ｇ切替"
         Me.Label17.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -1379,7 +1379,7 @@ Partial Class Form1
         Me.Label25.Location = New System.Drawing.Point(452, 24)
         Me.Label25.Name = "Label25"
         Me.Label25.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label25.Size = New System.Drawing.Size(97, 16)
+        Me.Label25.Size = New System.Drawing.Size(97, 17)
         Me.Label25.TabIndex = 27
         Me.ToolTip1.SetToolTip(Me.Label25, "人工衛星の速度")
         '
@@ -1392,7 +1392,7 @@ Partial Class Form1
         Me.Label23.Location = New System.Drawing.Point(342, 42)
         Me.Label23.Name = "Label23"
         Me.Label23.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label23.Size = New System.Drawing.Size(65, 16)
+        Me.Label23.Size = New System.Drawing.Size(65, 17)
         Me.Label23.TabIndex = 25
         Me.ToolTip1.SetToolTip(Me.Label23, "人工衛星の周回数")
         '
@@ -1405,7 +1405,7 @@ Partial Class Form1
         Me.Label21.Location = New System.Drawing.Point(69, 324)
         Me.Label21.Name = "Label21"
         Me.Label21.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label21.Size = New System.Drawing.Size(141, 12)
+        Me.Label21.Size = New System.Drawing.Size(141, 14)
         Me.Label21.TabIndex = 23
         Me.Label21.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.ToolTip1.SetToolTip(Me.Label21, "表示されている時間")
@@ -1487,7 +1487,7 @@ Partial Class Form1
         Me.Label47.Location = New System.Drawing.Point(549, 182)
         Me.Label47.Name = "Label47"
         Me.Label47.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label47.Size = New System.Drawing.Size(34, 10)
+        Me.Label47.Size = New System.Drawing.Size(34, 13)
         Me.Label47.TabIndex = 223
         Me.ToolTip1.SetToolTip(Me.Label47, "スクイットアングル")
         '
@@ -2201,7 +2201,7 @@ Partial Class Form1
         Me.Label32.Location = New System.Drawing.Point(0, 44)
         Me.Label32.Name = "Label32"
         Me.Label32.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label32.Size = New System.Drawing.Size(101, 11)
+        Me.Label32.Size = New System.Drawing.Size(101, 12)
         Me.Label32.TabIndex = 43
         Me.Label32.Text = "前回軌道要素更新日 "
         '
@@ -2240,7 +2240,7 @@ Partial Class Form1
         Me.Label20.Location = New System.Drawing.Point(8, 574)
         Me.Label20.Name = "Label20"
         Me.Label20.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label20.Size = New System.Drawing.Size(396, 11)
+        Me.Label20.Size = New System.Drawing.Size(396, 13)
         Me.Label20.TabIndex = 21
         Me.Label20.Text = "-------AOS-----     ------EL MAX------       ------LOS-----"
         '
@@ -2252,7 +2252,7 @@ Partial Class Form1
         Me.Label19.Location = New System.Drawing.Point(4, 588)
         Me.Label19.Name = "Label19"
         Me.Label19.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label19.Size = New System.Drawing.Size(405, 9)
+        Me.Label19.Size = New System.Drawing.Size(405, 12)
         Me.Label19.TabIndex = 20
         Me.Label19.Text = "  時間 　方位　　ＭＡ　　　時間 　方位 　仰角　ＭＡ　  　 時間 　方位　 ＭＡ　可視時間"
         '
@@ -2677,7 +2677,7 @@ Partial Class Form1
         Me.Label56.Location = New System.Drawing.Point(423, 301)
         Me.Label56.Name = "Label56"
         Me.Label56.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label56.Size = New System.Drawing.Size(58, 10)
+        Me.Label56.Size = New System.Drawing.Size(58, 12)
         Me.Label56.TabIndex = 212
         Me.Label56.Text = "Label56"
         '
@@ -2689,7 +2689,7 @@ Partial Class Form1
         Me.Label57.Location = New System.Drawing.Point(424, 315)
         Me.Label57.Name = "Label57"
         Me.Label57.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label57.Size = New System.Drawing.Size(97, 10)
+        Me.Label57.Size = New System.Drawing.Size(97, 12)
         Me.Label57.TabIndex = 213
         Me.Label57.Text = "Label57"
         '
@@ -2701,7 +2701,7 @@ Partial Class Form1
         Me.Label58.Location = New System.Drawing.Point(559, 300)
         Me.Label58.Name = "Label58"
         Me.Label58.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label58.Size = New System.Drawing.Size(64, 10)
+        Me.Label58.Size = New System.Drawing.Size(64, 12)
         Me.Label58.TabIndex = 214
         Me.Label58.Text = "Label58"
         Me.Label58.TextAlign = System.Drawing.ContentAlignment.TopRight
@@ -2714,7 +2714,7 @@ Partial Class Form1
         Me.Label59.Location = New System.Drawing.Point(494, 314)
         Me.Label59.Name = "Label59"
         Me.Label59.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label59.Size = New System.Drawing.Size(127, 10)
+        Me.Label59.Size = New System.Drawing.Size(127, 12)
         Me.Label59.TabIndex = 215
         Me.Label59.Text = "Label59"
         Me.Label59.TextAlign = System.Drawing.ContentAlignment.TopRight
@@ -2741,7 +2741,7 @@ Partial Class Form1
         Me.Label1.Location = New System.Drawing.Point(448, 153)
         Me.Label1.Name = "Label1"
         Me.Label1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label1.Size = New System.Drawing.Size(41, 12)
+        Me.Label1.Size = New System.Drawing.Size(41, 13)
         Me.Label1.TabIndex = 217
         Me.Label1.Text = "Label1"
         '
@@ -2754,7 +2754,7 @@ Partial Class Form1
         Me.Label44.Location = New System.Drawing.Point(515, 153)
         Me.Label44.Name = "Label44"
         Me.Label44.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label44.Size = New System.Drawing.Size(37, 10)
+        Me.Label44.Size = New System.Drawing.Size(37, 13)
         Me.Label44.TabIndex = 218
         Me.Label44.Text = "ALON="
         Me.Label44.Visible = False
@@ -2768,7 +2768,7 @@ Partial Class Form1
         Me.Label42.Location = New System.Drawing.Point(516, 166)
         Me.Label42.Name = "Label42"
         Me.Label42.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label42.Size = New System.Drawing.Size(37, 10)
+        Me.Label42.Size = New System.Drawing.Size(37, 13)
         Me.Label42.TabIndex = 219
         Me.Label42.Text = "ALAT="
         Me.Label42.Visible = False
@@ -2782,7 +2782,7 @@ Partial Class Form1
         Me.Label11.Location = New System.Drawing.Point(555, 156)
         Me.Label11.Name = "Label11"
         Me.Label11.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label11.Size = New System.Drawing.Size(31, 10)
+        Me.Label11.Size = New System.Drawing.Size(31, 13)
         Me.Label11.TabIndex = 221
         Me.Label11.Visible = False
         '
@@ -2795,7 +2795,7 @@ Partial Class Form1
         Me.Label43.Location = New System.Drawing.Point(555, 169)
         Me.Label43.Name = "Label43"
         Me.Label43.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label43.Size = New System.Drawing.Size(25, 10)
+        Me.Label43.Size = New System.Drawing.Size(25, 13)
         Me.Label43.TabIndex = 222
         Me.Label43.Visible = False
         '

@@ -309,7 +309,7 @@ Partial Class Form11
         Me.Label1.Location = New System.Drawing.Point(5, 290)
         Me.Label1.Name = "Label1"
         Me.Label1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label1.Size = New System.Drawing.Size(519, 11)
+        Me.Label1.Size = New System.Drawing.Size(519, 12)
         Me.Label1.TabIndex = 17
         Me.Label1.Text = "衛星名　　　　日付　　　時間　　方位　　ＭＡ　　  時間　 方位 　仰角　ＭＡ　     時間 　 方位　 ＭＡ 　可視時間"
         '
@@ -321,7 +321,7 @@ Partial Class Form11
         Me.Label2.Location = New System.Drawing.Point(35, 275)
         Me.Label2.Name = "Label2"
         Me.Label2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label2.Size = New System.Drawing.Size(476, 11)
+        Me.Label2.Size = New System.Drawing.Size(476, 12)
         Me.Label2.TabIndex = 16
         Me.Label2.Text = "　　　　　　　　　------AOS----- 　    ------EL MAX------     　------LOS-----"
         '

@@ -655,7 +655,7 @@ Partial Class Form15
         Me.Label2.Location = New System.Drawing.Point(420, 303)
         Me.Label2.Name = "Label2"
         Me.Label2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label2.Size = New System.Drawing.Size(87, 16)
+        Me.Label2.Size = New System.Drawing.Size(87, 17)
         Me.Label2.TabIndex = 54
         Me.Label2.Text = "Label2"
         Me.ToolTip1.SetToolTip(Me.Label2, "クリックすると受信周波数固定で運用します")
@@ -696,7 +696,7 @@ Partial Class Form15
         Me.Label1.Location = New System.Drawing.Point(123, 303)
         Me.Label1.Name = "Label1"
         Me.Label1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label1.Size = New System.Drawing.Size(80, 16)
+        Me.Label1.Size = New System.Drawing.Size(80, 17)
         Me.Label1.TabIndex = 47
         Me.Label1.Text = "Label1"
         Me.ToolTip1.SetToolTip(Me.Label1, "クリックすると送信周波数固定で運用します")
@@ -1236,7 +1236,7 @@ Partial Class Form15
         Me.Label42.Location = New System.Drawing.Point(92, 12)
         Me.Label42.Name = "Label42"
         Me.Label42.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label42.Size = New System.Drawing.Size(17, 11)
+        Me.Label42.Size = New System.Drawing.Size(17, 12)
         Me.Label42.TabIndex = 98
         Me.Label42.Text = "30"
         '
@@ -1732,7 +1732,7 @@ Partial Class Form15
         Me.Label39.Location = New System.Drawing.Point(483, 258)
         Me.Label39.Name = "Label39"
         Me.Label39.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label39.Size = New System.Drawing.Size(25, 10)
+        Me.Label39.Size = New System.Drawing.Size(25, 12)
         Me.Label39.TabIndex = 72
         Me.Label39.Text = "Label39"
         '
@@ -1756,7 +1756,7 @@ Partial Class Form15
         Me.Label20.Location = New System.Drawing.Point(18, 270)
         Me.Label20.Name = "Label20"
         Me.Label20.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label20.Size = New System.Drawing.Size(288, 10)
+        Me.Label20.Size = New System.Drawing.Size(288, 12)
         Me.Label20.TabIndex = 64
         Me.Label20.Text = "0   5               30           50                             100"
         '
@@ -1768,7 +1768,7 @@ Partial Class Form15
         Me.Label18.Location = New System.Drawing.Point(18, 260)
         Me.Label18.Name = "Label18"
         Me.Label18.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label18.Size = New System.Drawing.Size(45, 10)
+        Me.Label18.Size = New System.Drawing.Size(45, 12)
         Me.Label18.TabIndex = 63
         Me.Label18.Text = "POWER"
         '
@@ -1780,7 +1780,7 @@ Partial Class Form15
         Me.Label17.Location = New System.Drawing.Point(18, 232)
         Me.Label17.Name = "Label17"
         Me.Label17.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label17.Size = New System.Drawing.Size(245, 10)
+        Me.Label17.Size = New System.Drawing.Size(245, 12)
         Me.Label17.TabIndex = 61
         Me.Label17.Text = "0   1   2   3   4   5   6   7   8   9 +20 +40 +60 "
         '
@@ -1956,7 +1956,7 @@ Partial Class Form15
         Me.Label34.Location = New System.Drawing.Point(346, 430)
         Me.Label34.Name = "Label34"
         Me.Label34.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label34.Size = New System.Drawing.Size(17, 21)
+        Me.Label34.Size = New System.Drawing.Size(17, 22)
         Me.Label34.TabIndex = 29
         Me.Label34.Text = "←"
         Me.Label34.Visible = False
@@ -1984,7 +1984,7 @@ Partial Class Form15
         Me.Label21.Location = New System.Drawing.Point(369, 429)
         Me.Label21.Name = "Label21"
         Me.Label21.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label21.Size = New System.Drawing.Size(21, 21)
+        Me.Label21.Size = New System.Drawing.Size(21, 22)
         Me.Label21.TabIndex = 23
         Me.Label21.Text = "→"
         '
@@ -1997,7 +1997,7 @@ Partial Class Form15
         Me.Label22.Location = New System.Drawing.Point(322, 430)
         Me.Label22.Name = "Label22"
         Me.Label22.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label22.Size = New System.Drawing.Size(17, 21)
+        Me.Label22.Size = New System.Drawing.Size(17, 22)
         Me.Label22.TabIndex = 22
         Me.Label22.Text = "←"
         '

@@ -426,7 +426,7 @@
         Me.Label1.Location = New System.Drawing.Point(123, 270)
         Me.Label1.Name = "Label1"
         Me.Label1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label1.Size = New System.Drawing.Size(80, 16)
+        Me.Label1.Size = New System.Drawing.Size(80, 17)
         Me.Label1.TabIndex = 22
         Me.Label1.Text = ""
         '
@@ -452,7 +452,7 @@
         Me.Label2.Location = New System.Drawing.Point(401, 270)
         Me.Label2.Name = "Label2"
         Me.Label2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label2.Size = New System.Drawing.Size(86, 16)
+        Me.Label2.Size = New System.Drawing.Size(86, 17)
         Me.Label2.TabIndex = 24
         Me.Label2.Text = ""
         '

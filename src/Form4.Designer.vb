@@ -190,7 +190,7 @@ Partial Class Form4
 		Me.Label1.Location = New System.Drawing.Point(24, 36)
 		Me.Label1.Name = "Label1"
 		Me.Label1.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Label1.Size = New System.Drawing.Size(66, 11)
+		Me.Label1.Size = New System.Drawing.Size(66, 12)
 		Me.Label1.TabIndex = 3
 		Me.Label1.Text = "前回更新日"
 		'

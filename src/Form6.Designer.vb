@@ -320,7 +320,7 @@
         Me.Label12.Location = New System.Drawing.Point(70, 25)
         Me.Label12.Name = "Label12"
         Me.Label12.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label12.Size = New System.Drawing.Size(466, 11)
+        Me.Label12.Size = New System.Drawing.Size(466, 12)
         Me.Label12.TabIndex = 15
         Me.Label12.Text = "0             3             6             9            12           15           18            2" & _
             "1          24"
@@ -346,7 +346,7 @@
         Me.Label2.Location = New System.Drawing.Point(50, 275)
         Me.Label2.Name = "Label2"
         Me.Label2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label2.Size = New System.Drawing.Size(486, 11)
+        Me.Label2.Size = New System.Drawing.Size(486, 12)
         Me.Label2.TabIndex = 5
         Me.Label2.Text = "　　　　　　　　　------AOS----- 　    ------EL MAX------     　------LOS-----"
         '
@@ -359,7 +359,7 @@
         Me.Label1.Location = New System.Drawing.Point(20, 290)
         Me.Label1.Name = "Label1"
         Me.Label1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label1.Size = New System.Drawing.Size(506, 11)
+        Me.Label1.Size = New System.Drawing.Size(506, 12)
         Me.Label1.TabIndex = 4
         Me.Label1.Text = "衛星名　　　　日付　　　時間　　方位　　ＭＡ　　　　時間　　方位 　仰角　ＭＡ　   　 時間 　 方位　 ＭＡ 　可視時間"
         '

@@ -126,7 +126,7 @@
         Me.Label4.Location = New System.Drawing.Point(87, 24)
         Me.Label4.Name = "Label4"
         Me.Label4.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label4.Size = New System.Drawing.Size(86, 16)
+        Me.Label4.Size = New System.Drawing.Size(86, 17)
         Me.Label4.TabIndex = 5
         Me.ToolTip1.SetToolTip(Me.Label4, "選択されている人工衛星")
         '
@@ -221,7 +221,7 @@
         Me.Label10.Location = New System.Drawing.Point(297, 39)
         Me.Label10.Name = "Label10"
         Me.Label10.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label10.Size = New System.Drawing.Size(43, 16)
+        Me.Label10.Size = New System.Drawing.Size(43, 17)
         Me.Label10.TabIndex = 13
         '
         'Label9
@@ -233,7 +233,7 @@
         Me.Label9.Location = New System.Drawing.Point(258, 39)
         Me.Label9.Name = "Label9"
         Me.Label9.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label9.Size = New System.Drawing.Size(44, 16)
+        Me.Label9.Size = New System.Drawing.Size(44, 17)
         Me.Label9.TabIndex = 12
         Me.Label9.Text = "ＳＱＡ"
         '
@@ -246,7 +246,7 @@
         Me.Label8.Location = New System.Drawing.Point(294, 24)
         Me.Label8.Name = "Label8"
         Me.Label8.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label8.Size = New System.Drawing.Size(46, 16)
+        Me.Label8.Size = New System.Drawing.Size(46, 17)
         Me.Label8.TabIndex = 11
         '
         'Label7
@@ -258,7 +258,7 @@
         Me.Label7.Location = New System.Drawing.Point(258, 24)
         Me.Label7.Name = "Label7"
         Me.Label7.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label7.Size = New System.Drawing.Size(40, 16)
+        Me.Label7.Size = New System.Drawing.Size(40, 17)
         Me.Label7.TabIndex = 10
         Me.Label7.Text = "仰角"
         '
@@ -296,7 +296,7 @@
         Me.Label3.Location = New System.Drawing.Point(0, 24)
         Me.Label3.Name = "Label3"
         Me.Label3.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label3.Size = New System.Drawing.Size(86, 16)
+        Me.Label3.Size = New System.Drawing.Size(86, 17)
         Me.Label3.TabIndex = 4
         Me.Label3.Text = "人工衛星名"
         '

@@ -317,7 +317,7 @@ Partial Friend Class form8
         Me.Label18.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
         Me.Label18.Location = New System.Drawing.Point(392, 69)
         Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(45, 11)
+        Me.Label18.Size = New System.Drawing.Size(45, 12)
         Me.Label18.TabIndex = 20
         Me.Label18.Text = "POWER"
         '
@@ -422,7 +422,7 @@ Partial Friend Class form8
         Me.Label1.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label1.Location = New System.Drawing.Point(102, 215)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(90, 16)
+        Me.Label1.Size = New System.Drawing.Size(90, 17)
         Me.Label1.TabIndex = 30
         Me.Label1.Text = "Label1"
         Me.ToolTip1.SetToolTip(Me.Label1, "クリックすると送信周波数固定で運用します")
@@ -666,7 +666,7 @@ Partial Friend Class form8
         Me.Label2.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label2.Location = New System.Drawing.Point(396, 215)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(90, 16)
+        Me.Label2.Size = New System.Drawing.Size(90, 17)
         Me.Label2.TabIndex = 47
         Me.Label2.Text = "Label2"
         Me.ToolTip1.SetToolTip(Me.Label2, "クリックすると受信周波数固定で運用します")
@@ -913,7 +913,7 @@ Partial Friend Class form8
         Me.Label22.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label22.Location = New System.Drawing.Point(394, 186)
         Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(17, 21)
+        Me.Label22.Size = New System.Drawing.Size(17, 22)
         Me.Label22.TabIndex = 64
         Me.Label22.Text = "←"
         '
@@ -923,7 +923,7 @@ Partial Friend Class form8
         Me.Label34.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label34.Location = New System.Drawing.Point(418, 186)
         Me.Label34.Name = "Label34"
-        Me.Label34.Size = New System.Drawing.Size(17, 21)
+        Me.Label34.Size = New System.Drawing.Size(17, 22)
         Me.Label34.TabIndex = 65
         Me.Label34.Text = "←"
         Me.Label34.Visible = False
@@ -934,7 +934,7 @@ Partial Friend Class form8
         Me.Label21.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label21.Location = New System.Drawing.Point(441, 185)
         Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(21, 21)
+        Me.Label21.Size = New System.Drawing.Size(21, 22)
         Me.Label21.TabIndex = 66
         Me.Label21.Text = "→"
         '

@@ -41,6 +41,14 @@ Partial Friend Class Form20
         HScroll2_Change(HScroll2.Value)
     End Sub
 
+    Private Sub Check2_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check2.CheckStateChanged
+        HScroll1_Change(HScroll1.Value)
+    End Sub
+
+    Private Sub Check3_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check3.CheckStateChanged
+        HScroll2_Change(HScroll2.Value)
+    End Sub
+
 
     Private Sub Command10_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command10.Click
         If FT736CAT_SW = 0 Then MsgBox("FT736がＣＡＴ運用のモードになっていません") : Exit Sub

@@ -424,6 +424,8 @@ Partial Friend Class Form18
             ' the scroll bar's Minimum..Maximum, or setting Value throws.
             Me.HScroll1.Value = Val(Mid(hosei, 1, InStr(hosei, ",") - 1))
             Me.HScroll2.Value = Val(Mid(hosei, InStr(hosei, ",") + 1))
+            HScroll1_Change(Me.HScroll1.Value)
+            HScroll2_Change(Me.HScroll2.Value)
         End If
 
         SAT_INFO = Mid(SAT_INFO, InStr(SAT_INFO, ":") + 1)

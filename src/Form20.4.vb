@@ -190,6 +190,8 @@ Partial Friend Class Form20
             ' Each value must also lie within its scroll bar's range.
             HScroll1.Value = Val(Mid(ichi_hosei, 1, InStr(ichi_hosei, ",") - 1))
             HScroll2.Value = Val(Mid(ichi_hosei, InStr(ichi_hosei, ",") + 1))
+            HScroll1_Change(HScroll1.Value)
+            HScroll2_Change(HScroll2.Value)
         End If
 
         'p.8

@@ -340,6 +340,8 @@ Partial Friend Class form8
             ' HScroll2.
             HScroll1.Value = Val(Mid(kei, 1, InStr(kei, ",") - 1))
             HScroll2.Value = Val(Mid(kei, InStr(kei, ",") + 1))
+            HScroll1_Change(HScroll1.Value)
+            HScroll2_Change(HScroll2.Value)
         End If
         SAT_INFO = Mid(SAT_INFO, InStr(SAT_INFO, ":") + 1)
 

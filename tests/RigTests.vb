@@ -171,6 +171,41 @@ Public Class RigTests
         End Using
     End Sub
 
+    ' A change of the selected satellite while the CAT runs: the window reloads on its tick and sends
+    ' the new satellite's frequencies with its own offsets (-20 and 10 steps), not the last one's.
+    <Fact>
+    Public Sub FT847_satellite_change_brings_its_own_offsets()
+        Dim f As ixdevik.Form1 = Main("435.800:435.100:2:145.900:1::1:,:60,-40:0:")
+        SetINIValue("0:432.150:2:145.950:1::1:,:-20,10:0:", "AO-7", "SAT-INFO", IniPath)
+        Dim f8 As ixdevik.form8 = ixdevik.My.MyProject.Forms.form8
+        Using r As New RadioLink("ft847", 1)
+            Try
+                DOPPLER = 1.00001
+                f.Command12_Click(Nothing, Nothing)
+                f8.form8_Load(Nothing, EventArgs.Empty)
+                f8.Command2_Click(Nothing, Nothing)
+                Assert.NotEqual("", r.WaitFor("MODE SAT-TX LSB"))
+                ClickOn(f8.Check2)
+                ClickOn(f8.Check3)
+
+                SEL_EISEI = "AO-7"
+                Assert.True(Until(Function() f8.Label4.Text = "AO-7"))
+                DoEventsFor(300)
+                Dim m As Integer = r.Count
+                Dim up As Double = (432.15 + 145.95 - 145.95 / DOPPLER) / DOPPLER - 0.001
+                Assert.InRange(r.Freq("SAT-TX", m), up - 0.00002, up + 0.00001)
+                Assert.InRange(r.Freq("SAT-RX", m), 145.9505 - 0.00002, 145.9505 + 0.00001)
+                Assert.Equal("-1000", f8.Label29.Text)
+            Finally
+                f8.Check2.CheckState = CheckState.Unchecked
+                f8.Check3.CheckState = CheckState.Unchecked
+                f8.Command1_Click(Nothing, Nothing)
+                SEL_EISEI = "ISS"
+                f.Timer1.Enabled = True
+            End Try
+        End Using
+    End Sub
+
     <Fact>
     Public Sub FT736_start_track_meter_and_stop_over_CAT()
         Dim f As ixdevik.Form1 = Main("435.800:435.100:2:145.900:1::1:,:0,0:0:")

@@ -43,19 +43,6 @@ Public Class Form1ButtonTests
         Assert.Equal(0, SHIFT_SW)
     End Sub
 
-    Private Shared Function RunEndRunner(ByVal ParamArray args() As String) As String
-        Dim p As New Process()
-        p.StartInfo.FileName = "mono"
-        p.StartInfo.Arguments = "EndRunner.exe " & String.Join(" ", args)
-        p.StartInfo.WorkingDirectory = ProgramDir
-        p.StartInfo.UseShellExecute = False
-        p.StartInfo.RedirectStandardOutput = True
-        p.Start()
-        Dim out As String = p.StandardOutput.ReadToEnd()
-        Assert.True(p.WaitForExit(60000))
-        Return out
-    End Function
-
     <Fact>
     Public Sub Exit_saves_the_settings_and_the_layout_comes_back_at_the_next_start()
         ResetIni()

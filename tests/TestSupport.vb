@@ -68,4 +68,20 @@ Friend Module TestSupport
     Friend Sub SetPrivate(ByVal o As Object, ByVal name As String, ByVal v As Object)
         o.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(o, v)
     End Sub
+
+    ' The program run in its own process by EndRunner (see there) with these arguments; gives what
+    ' it printed.
+    Friend Function RunEndRunner(ByVal ParamArray args() As String) As String
+        Dim p As New Process()
+        p.StartInfo.FileName = "mono"
+        p.StartInfo.Arguments = "EndRunner.exe " & String.Join(" ", args)
+        p.StartInfo.WorkingDirectory = ProgramDir
+        p.StartInfo.UseShellExecute = False
+        p.StartInfo.RedirectStandardOutput = True
+        p.StartInfo.StandardOutputEncoding = Text.Encoding.UTF8
+        p.Start()
+        Dim out As String = p.StandardOutput.ReadToEnd()
+        Assert.True(p.WaitForExit(60000))
+        Return out
+    End Function
 End Module

@@ -401,4 +401,101 @@ End Sub
 Private Sub Text9_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text9.TextChanged
 alt_sw = 1
 End Sub
+    ''' <summary>
+    ''' Closing after an edit asks whether to save. Yes checks the numbers as Form10 does (a refused
+    ''' field is emptied and the window stays open), then saves, and the program ends for a restart.
+    ''' </summary>
+    Private Sub Form2_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Dim chk_err As Short
+        If alt_sw = 1 Then
+            If MsgBox("観測場所の設定を保存しますか", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                basyo_chk(chk_err)
+                If chk_err <> 0 Then
+                    eventArgs.Cancel = True
+                    Exit Sub
+                End If
+                BASYO_SAVE()
+                final_proc()
+                MsgBox("プログラムを再起動してください")
+                End
+            End If
+        End If
+    End Sub
+    Private Sub basyo_chk(ByRef chk_err As Short)
+        chk_err = 0
+        If ChkVal(Text1, "000.00", "-90", "90") <> 0 Then
+            MsgBox("緯度を－９０から９０の範囲の値をいれてください")
+            Text1.Text = ""
+            Text1.Focus()
+            chk_err = 2
+        ElseIf ChkVal(Text2, "000.00", "-180", "180") <> 0 Then
+            MsgBox("経度を－１８０から１８０の範囲の値をいれてください")
+            Text2.Text = ""
+            Text2.Focus()
+            chk_err = 3
+        ElseIf ChkVal(Text3, "000.00", "0", "3000") <> 0 Then
+            MsgBox("海抜を０から３０００の範囲の値をいれてください")
+            Text3.Text = ""
+            Text3.Focus()
+            chk_err = 4
+        ElseIf ChkVal(Combo3, "00", "-12", "12") <> 0 Then
+            MsgBox("時間－１２から１２の範囲の値をいれてください")
+            Combo3.Text = ""
+            Combo3.Focus()
+            chk_err = 5
+        ElseIf ChkVal(Text7, "000", "-180", "180") <> 0 Or (Val(Text7.Text) Mod 5 <> 0) Then
+            MsgBox("経度を－１８０から１８０の範囲で５の整数倍の値をいれてください")
+            Text7.Text = ""
+            Text7.Focus()
+            chk_err = 22
+        ElseIf ChkVal(Text6, "00", "-75", "75") <> 0 Or (Val(Text6.Text) Mod 5 <> 0) Then
+            MsgBox("緯度を－７５から７５の範囲で５の整数倍の値をいれてください")
+            Text6.Text = ""
+            Text6.Focus()
+            chk_err = 21
+        End If
+    End Sub
+    ''' <summary>
+    ''' Writes back each key Form2_Load reads, in the form it reads it. The local map also goes into
+    ''' the globals that final_proc writes to the same key.
+    ''' </summary>
+    Private Sub BASYO_SAVE()
+        SetINIValue(Text5.Text, "CALL", "POSITION", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        SetINIValue(Text2.Text, "KEIDO", "POSITION", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        SetINIValue(Text1.Text, "IDO", "POSITION", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        SetINIValue(Text4.Text, "GURID", "POSITION", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        SetINIValue(Text3.Text, "TAKASA", "POSITION", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        SetINIValue(Combo3.Text, "JISA", "JIKAN", My.Application.Info.DirectoryPath & "\zenteto.ini")
+
+        SetINIValue(Label5.Text, "TIZU", "HAIKEIZU", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        If Option1.Checked = True Then
+            START_TIZU = "1"
+        Else
+            START_TIZU = "0"
+        End If
+        SetINIValue(START_TIZU, "START_TIZU", "HAIKEIZU", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        SetINIValue(Label9.Text, "REDA", "HAIKEIZU", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        LOCAL_MAP_NAME = Label10.Text
+        LOCAL_KEIDO = Text7.Text
+        LOCAL_IDO = Text6.Text
+        LOCAL_MAP = LOCAL_MAP_NAME & "," & LOCAL_KEIDO & "," & LOCAL_IDO & "," & Str(local_map_auto_sw)
+        SetINIValue(LOCAL_MAP, "LOCAL_MAP", "HAIKEIZU", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        SetINIValue(Label11.Text, "WORD_MAP", "HAIKEIZU", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        SetINIValue(Label6.Text, "HIRU", "KESIKI", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        SetINIValue(Label7.Text, "YUUGATA", "KESIKI", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        SetINIValue(Label8.Text, "YORU", "KESIKI", My.Application.Info.DirectoryPath & "\zenteto.ini")
+
+        ' CheckState gives "0" or "1" with no leading space, as the flag in column 1 must be.
+        FT847CAT = CStr(Check1.CheckState) & ":" & Combo1.Text & ":" & Combo2.Text & ":"
+        SetINIValue(FT847CAT, "CAT", "FT847", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        IC910CAT = CStr(Check2.CheckState) & ":" & Combo4.Text & ":" & Combo5.Text & ":" & Text8.Text & ":" & Text9.Text
+        SetINIValue(IC910CAT, "CAT", "IC910", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        TS2000CAT = CStr(Check3.CheckState) & ":" & Combo8.Text & ":" & Combo7.Text & ":"
+        SetINIValue(TS2000CAT, "CAT", "TS2000", My.Application.Info.DirectoryPath & "\zenteto.ini")
+        FT736CAT = CStr(Check4.CheckState) & ":" & Combo9.Text & ":" & Combo10.Text & ":"
+        SetINIValue(FT736CAT, "CAT", "FT736", My.Application.Info.DirectoryPath & "\zenteto.ini")
+
+        NTP_ELM = Combo6.Text & "," & Text10.Text & "," & Text11.Text
+        SetINIValue(NTP_ELM, "NTP_ELM", "NTP_TIME", My.Application.Info.DirectoryPath & "\zenteto.ini")
+    End Sub
 End Class

@@ -59,6 +59,12 @@ Public Class SettingsTests
         Return f1
     End Function
 
+    ' Module1's globals (not the arrays) as they are now, to be put back.
+    Private Shared Function Module1Globals() As List(Of KeyValuePair(Of Reflection.FieldInfo, Object))
+        Dim m As Type = GetType(ixdevik.Form1).Assembly.GetType("ixdevik.Module1")
+        Return m.GetFields().Where(Function(fi) Not fi.FieldType.IsArray And Not fi.IsLiteral).Select(Function(fi) New KeyValuePair(Of Reflection.FieldInfo, Object)(fi, fi.GetValue(Nothing))).ToList()
+    End Function
+
     Private Shared Sub TypeIn(ByVal t As TextBox, ByVal s As String)
         t.Text = s
         Raise(t, "OnKeyUp", New KeyEventArgs(Keys.D0))
@@ -69,8 +75,7 @@ Public Class SettingsTests
         ResetIni()
         Dim f1 As ixdevik.Form1 = Form1WithIss()
         ' Form2's Load sets these globals from the ini: they go back after.
-        Dim m As Type = GetType(ixdevik.Form1).Assembly.GetType("ixdevik.Module1")
-        Dim kept = m.GetFields().Where(Function(fi) Not fi.FieldType.IsArray And Not fi.IsLiteral).Select(Function(fi) New KeyValuePair(Of Reflection.FieldInfo, Object)(fi, fi.GetValue(Nothing))).ToList()
+        Dim kept = Module1Globals()
         SetINIValue("JA1ABC", "CALL", "POSITION", IniPath)
         SetINIValue("35.65", "IDO", "POSITION", IniPath)
         SetINIValue("PM95VQ", "GURID", "POSITION", IniPath)
@@ -106,6 +111,48 @@ Public Class SettingsTests
         Assert.Equal("ntpclient.exe| 5| 10", shown("ntp"))
         Assert.Equal("ISS|AO-7", shown("list"))
         Assert.Equal("-9", STRJISA)
+    End Sub
+
+    <Fact>
+    Public Sub Form2_saves_the_site_on_closing_after_an_edit_and_asks_for_a_restart()
+        ResetIni()
+        ' In its own process: the texts are typed into Form2, which is then closed, and both
+        ' MsgBoxes are answered (Yes, OK); the program then ends.
+        Dim out As String = RunEndRunner("Text5=JA8XYZ", "Text1=43.05", "Text2=141.35", "Text3=20", "manuqth")
+        Try
+            Assert.Contains("MsgBox=観測場所の設定を保存しますか" & vbLf & "MsgBox=プログラムを再起動してください", out)
+            Assert.Equal("JA8XYZ|141.35|43.05||20|9", String.Join("|", Ini("CALL", "POSITION"), Ini("KEIDO", "POSITION"), Ini("IDO", "POSITION"), Ini("GURID", "POSITION"), Ini("TAKASA", "POSITION"), Ini("JISA", "JIKAN")))
+            Assert.Equal("MAP1.BMP|1|REDA.BMP|JAPAN.BMP,135,35, 0|WORD_MAP.BMP", String.Join("|", Ini("TIZU", "HAIKEIZU"), Ini("START_TIZU", "HAIKEIZU"), Ini("REDA", "HAIKEIZU"), Ini("LOCAL_MAP", "HAIKEIZU"), Ini("WORD_MAP", "HAIKEIZU")))
+            Assert.Equal("skya7_18.BMP|skya18_19.BMP|skya19_6.BMP", String.Join("|", Ini("HIRU", "KESIKI"), Ini("YUUGATA", "KESIKI"), Ini("YORU", "KESIKI")))
+            Assert.Equal("1:COM1:9600:|1:COM2:9600:60:E0|1:COM3:9600:|1:COM4:4800:", String.Join("|", Ini("CAT", "FT847"), Ini("CAT", "IC910"), Ini("CAT", "TS2000"), Ini("CAT", "FT736")))
+            Assert.Equal("NtpClock.exe, 0, 0", Ini("NTP_ELM", "NTP_TIME"))
+        Finally
+            ResetIni()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Form2_refuses_a_height_of_abc_writes_nothing_and_stays_open()
+        ResetIni()
+        Dim kept = Module1Globals()
+        Dim before As String = IO.File.ReadAllText(IO.Path.Combine(ProgramDir, "zenteto.ini"))
+        Dim f As ixdevik.Form2 = ixdevik.My.MyProject.Forms.Form2
+        Try
+            f.Show()
+            f.Text5.Text = "JA8XYZ"
+            f.Text3.Text = "abc"
+            ' Asked whether to save (Yes), then the height's message.
+            Assert.Equal(2, MsgBoxes(Sub() f.Close()))
+            Assert.True(f.Visible)
+            Assert.Equal("", f.Text3.Text)
+            Assert.Equal(before, IO.File.ReadAllText(IO.Path.Combine(ProgramDir, "zenteto.ini")))
+        Finally
+            SetPrivate(f, "alt_sw", 0S)
+            f.Close()
+            For Each k In kept
+                k.Key.SetValue(Nothing, k.Value)
+            Next
+        End Try
     End Sub
 
     <Fact>

@@ -84,7 +84,7 @@ Partial Class Form1
     End Sub
 
     '衛星グループの切り替え
-    Private Sub group_chg()
+    Friend Sub group_chg()
         SEL_EISEI = EISEI_TBL(EISEI_TBL_INX, 0)
         Call eisei_group_disp()
         Call TBL_EISEI_PIC2_CLEAR()

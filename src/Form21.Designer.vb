@@ -318,7 +318,7 @@
 		'Timer1
 		'
 		Me.Timer1.Enabled = True
-		Me.Timer1.Interval = 1000
+		Me.Timer1.Interval = 900
 		'
 		'Form21
 		'

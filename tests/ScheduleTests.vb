@@ -96,6 +96,7 @@ Public Class ScheduleTests
                      Touroku("グループＡ", "ISS", t, t.AddMinutes(10))
                      Dim f21 As ixdevik.Form21 = ixdevik.My.MyProject.Forms.Form21
                      f21.schedule_check(t)
+                     wait_sw = 0 ' the rig window is not waiting for the radio at LOS
                      f21.schedule_check(t.AddMinutes(10))
                      f21.schedule_check(t.AddMinutes(10).AddSeconds(1))
                      Assert.Equal("DELTA 1 DEB", SEL_EISEI)

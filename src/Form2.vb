@@ -456,8 +456,8 @@ End Sub
         End If
     End Sub
     ''' <summary>
-    ''' Writes back each key Form2_Load reads, in the form it reads it. The local map also goes into
-    ''' the globals that final_proc writes to the same key.
+    ''' Writes back each key Form2_Load reads, in the form it reads it. The local map goes into the
+    ''' globals from which final_proc, run next, writes LOCAL_MAP.
     ''' </summary>
     Private Sub BASYO_SAVE()
         SetINIValue(Text5.Text, "CALL", "POSITION", My.Application.Info.DirectoryPath & "\zenteto.ini")
@@ -478,8 +478,6 @@ End Sub
         LOCAL_MAP_NAME = Label10.Text
         LOCAL_KEIDO = Text7.Text
         LOCAL_IDO = Text6.Text
-        LOCAL_MAP = LOCAL_MAP_NAME & "," & LOCAL_KEIDO & "," & LOCAL_IDO & "," & Str(local_map_auto_sw)
-        SetINIValue(LOCAL_MAP, "LOCAL_MAP", "HAIKEIZU", My.Application.Info.DirectoryPath & "\zenteto.ini")
         SetINIValue(Label11.Text, "WORD_MAP", "HAIKEIZU", My.Application.Info.DirectoryPath & "\zenteto.ini")
         SetINIValue(Label6.Text, "HIRU", "KESIKI", My.Application.Info.DirectoryPath & "\zenteto.ini")
         SetINIValue(Label7.Text, "YUUGATA", "KESIKI", My.Application.Info.DirectoryPath & "\zenteto.ini")

@@ -16,13 +16,13 @@ Partial Friend Class Form15
             Label35.BackColor = System.Drawing.ColorTranslator.FromOle(Val(RMT_RECEIVE_COLOR))
 
         Else
-            ' &H8000000F is the OLE code for the system button-face colour.
-            Check1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-            Shape16.FillColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            ' SystemColors.Control is the system button-face colour.
+            Check1.BackColor = System.Drawing.SystemColors.Control
+            Shape16.FillColor = System.Drawing.SystemColors.Control
             Label34.Visible = False
             Label22.Visible = True
             Label35.Text = ""
-            Label35.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            Label35.BackColor = System.Drawing.SystemColors.Control
 
         End If
         ' The receive side is recalculated so it reflects the converter change.
@@ -186,7 +186,7 @@ Partial Friend Class Form15
         Else
             ptt_sw = 0
             Call data_put("RX;", Ret_data)
-            Command16.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            Command16.BackColor = System.Drawing.SystemColors.Control
         End If
     End Sub
 
@@ -207,7 +207,7 @@ Partial Friend Class Form15
         Else
             beacon_sw = 0
             f15_beacon_sw = 0
-            Command17.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            Command17.BackColor = System.Drawing.SystemColors.Control
 
         End If
 
@@ -266,7 +266,7 @@ Partial Friend Class Form15
                 Timer2.Enabled = True
             Else
                 Command13.Enabled = True
-                Command19.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                Command19.BackColor = System.Drawing.SystemColors.Control
                 auto_reciev_mode = 0
                 f15_auto_reciev_mode = 0
                 Timer2.Enabled = False
@@ -415,7 +415,7 @@ Partial Friend Class Form15
         End If
 
         WaitTimer(0.1)
-        command21(index).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        command21(index).BackColor = System.Drawing.SystemColors.Control
 
     End Sub
     Private Sub cw_log(ByRef cw_data As String, ByRef call_sign As String, ByRef rst As String)
@@ -695,7 +695,7 @@ OPEN_ERR:
         TS2000CAT_SW = 0
 
 
-        Command2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        Command2.BackColor = System.Drawing.SystemColors.Control
 
         Command2.Text = "TS2000   運用開始"
 

@@ -322,14 +322,14 @@ Partial Friend Class Form15
         Picture3.Width = VB6.TwipsToPixelsX(2400)
         Picture3.Left = VB6.TwipsToPixelsX(4095)
         Picture3.Height = VB6.TwipsToPixelsY(2940)
-        ' &H8000000F is the OLE system color with index 15, the button face color, so these
+        ' SystemColors.Control is the system button face color, so these
         ' controls follow the system theme.
-        Picture3.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        Picture3.BackColor = System.Drawing.SystemColors.Control
         Picture3.BorderStyle = 0
-        Label17.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-        Label18.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-        Label19.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-        Label20.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        Label17.BackColor = System.Drawing.SystemColors.Control
+        Label18.BackColor = System.Drawing.SystemColors.Control
+        Label19.BackColor = System.Drawing.SystemColors.Control
+        Label20.BackColor = System.Drawing.SystemColors.Control
 
         Shape20.Visible = False
         Shape21.Visible = False

@@ -279,7 +279,7 @@ ERR_LABEL:
         f15_auto_reciev_mode = 0
 
         Command19.Enabled = False
-        Command19.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        Command19.BackColor = System.Drawing.SystemColors.Control
 
         If hannten = 0 Then
             Label32.Text = VB6.Format(SAT_R_STFREQ, "##0.000")

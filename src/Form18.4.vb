@@ -16,7 +16,7 @@ Partial Friend Class Form18
 		If Check1.CheckState = 1 Then
 			Check1.BackColor = System.Drawing.ColorTranslator.FromOle(&H80FF80)
 		Else
-			Check1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			Check1.BackColor = System.Drawing.SystemColors.Control
 		End If
 		Call HScroll2_Change(HScroll2.Value)
 	End Sub
@@ -282,7 +282,7 @@ ERR_TRAP:
 		Command2.Text = "IC910CAT運用開始"
 		Label15.Text = "COM CLOSE"
 		Label25.Text = ""
-		Command2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+		Command2.BackColor = System.Drawing.SystemColors.Control
 		' The scroll corrections are saved on every close of the link.
 		Call HOSEI_SAVE()
 	End Sub

@@ -29,12 +29,12 @@ Partial Friend Class Form20
             Label35.Text = "-" & Str(CONVERTER_HOSEI) & "MHZ"
             Label35.BackColor = System.Drawing.ColorTranslator.FromOle(&H80FF80)
         Else
-            Check1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-            Shape16.FillColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            Check1.BackColor = System.Drawing.SystemColors.Control
+            Shape16.FillColor = System.Drawing.SystemColors.Control
             Label34.Visible = False
             Label22.Visible = True
             Label35.Text = ""
-            Label35.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            Label35.BackColor = System.Drawing.SystemColors.Control
         End If
         ' Recomputes the receive side immediately so the converter setting takes effect without
         ' waiting for the timer. For example, CONVERTER_HOSEI 116 shows "- 116MHZ".
@@ -104,7 +104,7 @@ Partial Friend Class Form20
             ptt_sw = 0
             p_data = "0000000088"
             data_put(p_data, res)
-            Command16.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            Command16.BackColor = System.Drawing.SystemColors.Control
         End If
     End Sub
 
@@ -421,7 +421,7 @@ MyErrorHandler:
                 ' because data_put writes nothing once the port is closed.
                 p_data = "0000000088"
                 data_put(p_data, res)
-                Command16.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                Command16.BackColor = System.Drawing.SystemColors.Control
                 p_data = "000000008E"
                 data_put(p_data, res)
                 p_data = "0000000080"
@@ -429,7 +429,7 @@ MyErrorHandler:
 
                 MSComm1.PortOpen = False
                 FT736CAT_SW = 0
-                Command2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                Command2.BackColor = System.Drawing.SystemColors.Control
                 Command2.Text = "FT736CAT運用開始"
                 Command15.Visible = False
                 Label15.Text = "COM CLOSE"

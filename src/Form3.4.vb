@@ -24,17 +24,16 @@ Partial Friend Class Form3
 			Label58.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 			Label59.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 		Else
-			' With the top bit set, ColorTranslator.FromOle reads the value as a system colour,
-			' not an RGB value. The unhighlighted groups therefore follow the Windows colour
-			' scheme.
-			Frame1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label3.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label5.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label58.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label59.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			' SystemColors.Control is the system button-face colour, not an RGB value. The
+			' unhighlighted groups therefore follow the Windows colour scheme.
+			Frame1.BackColor = System.Drawing.SystemColors.Control
+			Label1.BackColor = System.Drawing.SystemColors.Control
+			Label2.BackColor = System.Drawing.SystemColors.Control
+			Label3.BackColor = System.Drawing.SystemColors.Control
+			Label4.BackColor = System.Drawing.SystemColors.Control
+			Label5.BackColor = System.Drawing.SystemColors.Control
+			Label58.BackColor = System.Drawing.SystemColors.Control
+			Label59.BackColor = System.Drawing.SystemColors.Control
 		End If
 
 		If Option2.Checked = True Then
@@ -47,14 +46,14 @@ Partial Friend Class Form3
 			Label60.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 			Label61.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 		Else
-			Frame2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label6.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label7.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label8.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label9.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label10.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label60.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label61.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			Frame2.BackColor = System.Drawing.SystemColors.Control
+			Label6.BackColor = System.Drawing.SystemColors.Control
+			Label7.BackColor = System.Drawing.SystemColors.Control
+			Label8.BackColor = System.Drawing.SystemColors.Control
+			Label9.BackColor = System.Drawing.SystemColors.Control
+			Label10.BackColor = System.Drawing.SystemColors.Control
+			Label60.BackColor = System.Drawing.SystemColors.Control
+			Label61.BackColor = System.Drawing.SystemColors.Control
 		End If
 
 
@@ -68,14 +67,14 @@ Partial Friend Class Form3
 			Label62.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 			Label63.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 		Else
-			Frame3.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label11.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label12.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label13.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label14.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label15.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label62.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label63.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			Frame3.BackColor = System.Drawing.SystemColors.Control
+			Label11.BackColor = System.Drawing.SystemColors.Control
+			Label12.BackColor = System.Drawing.SystemColors.Control
+			Label13.BackColor = System.Drawing.SystemColors.Control
+			Label14.BackColor = System.Drawing.SystemColors.Control
+			Label15.BackColor = System.Drawing.SystemColors.Control
+			Label62.BackColor = System.Drawing.SystemColors.Control
+			Label63.BackColor = System.Drawing.SystemColors.Control
 		End If
 
 		If Option4.Checked = True Then
@@ -88,14 +87,14 @@ Partial Friend Class Form3
 			Label64.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 			Label65.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 		Else
-			Frame4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label16.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label17.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label18.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label19.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label20.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label64.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label65.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			Frame4.BackColor = System.Drawing.SystemColors.Control
+			Label16.BackColor = System.Drawing.SystemColors.Control
+			Label17.BackColor = System.Drawing.SystemColors.Control
+			Label18.BackColor = System.Drawing.SystemColors.Control
+			Label19.BackColor = System.Drawing.SystemColors.Control
+			Label20.BackColor = System.Drawing.SystemColors.Control
+			Label64.BackColor = System.Drawing.SystemColors.Control
+			Label65.BackColor = System.Drawing.SystemColors.Control
 		End If
 
 		If Option5.Checked = True Then
@@ -108,14 +107,14 @@ Partial Friend Class Form3
 			Label66.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 			Label67.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 		Else
-			Frame5.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label21.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label22.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label23.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label24.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label25.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label66.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Label67.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			Frame5.BackColor = System.Drawing.SystemColors.Control
+			Label21.BackColor = System.Drawing.SystemColors.Control
+			Label22.BackColor = System.Drawing.SystemColors.Control
+			Label23.BackColor = System.Drawing.SystemColors.Control
+			Label24.BackColor = System.Drawing.SystemColors.Control
+			Label25.BackColor = System.Drawing.SystemColors.Control
+			Label66.BackColor = System.Drawing.SystemColors.Control
+			Label67.BackColor = System.Drawing.SystemColors.Control
 		End If
 
 	End Sub

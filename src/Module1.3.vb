@@ -276,7 +276,7 @@ Partial Module Module1
             Form1.Label48.Text = VB6.Format(sv_Adbleaz, "##0.0")
             Form1.Label49.Text = VB6.Format(sv_Adbleel, "##0.0")
             ' Zero or positive elevation means above the horizon and is shown highlighted;
-            ' &H8000000F gives back the system button-face colour.
+            ' SystemColors.Control gives back the system button-face colour.
             If (sv_Adbleel >= 0) Then
                 Form1.Label48.ForeColor = Color.Blue
                 Form1.Label49.ForeColor = Color.Blue
@@ -290,11 +290,11 @@ Partial Module Module1
                 Form1.Label48.ForeColor = Color.Black
                 Form1.Label49.ForeColor = Color.Black
                 Form1.Frame7.ForeColor = Color.Black
-                Form1.Frame7.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                Form1.Label48.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                Form1.Label49.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                Form1.Label50.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                Form1.Label51.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                Form1.Frame7.BackColor = System.Drawing.SystemColors.Control
+                Form1.Label48.BackColor = System.Drawing.SystemColors.Control
+                Form1.Label49.BackColor = System.Drawing.SystemColors.Control
+                Form1.Label50.BackColor = System.Drawing.SystemColors.Control
+                Form1.Label51.BackColor = System.Drawing.SystemColors.Control
             End If
         End If
         Exit Sub

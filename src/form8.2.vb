@@ -40,13 +40,13 @@ Partial Friend Class form8
 			Label35.Text = "-" & Str(CONVERTER_HOSEI) & "MHZ"
 			Label35.BackColor = System.Drawing.ColorTranslator.FromOle(&H80FF80)
 		Else
-			' &H8000000F is the system button-face colour, the default look.
-			Check1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			Shape16.FillColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			' SystemColors.Control is the system button-face colour, the default look.
+			Check1.BackColor = System.Drawing.SystemColors.Control
+			Shape16.FillColor = System.Drawing.SystemColors.Control
 			Label34.Visible = False
 			Label22.Visible = True
 			Label35.Text = ""
-			Label35.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			Label35.BackColor = System.Drawing.SystemColors.Control
 		End If
 		
 		' Every toggle runs HScroll2_Change with the new check state.
@@ -231,7 +231,7 @@ Partial Friend Class form8
 			ptt_sw = 0
 			msg = "0000000088"
 			Call data_put(msg, msg2)
-			Command16.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			Command16.BackColor = System.Drawing.SystemColors.Control
 		End If
 	End Sub
 	
@@ -252,7 +252,7 @@ Partial Friend Class form8
 		Else
 			beacon_sw = 0
 			f8_beacon_sw = 0
-			Command17.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			Command17.BackColor = System.Drawing.SystemColors.Control
 		End If
 		
 	End Sub
@@ -308,7 +308,7 @@ Partial Friend Class form8
 				Timer2.Enabled = True
 			Else
 				Command13.Enabled = True
-				Command18.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+				Command18.BackColor = System.Drawing.SystemColors.Control
 				auto_reciev_mode = 0
 				f8_auto_reciev_mode = 0
 				Timer2.Enabled = False

@@ -57,7 +57,7 @@ Partial Friend Class form8
 				' These commands must go out before the port closes. data_put drops output on a
 				' closed port.
 				Call data_put("0000000088", "")
-				Command16.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+				Command16.BackColor = System.Drawing.SystemColors.Control
 				
 				Call data_put("8A0000002A", "")
 				Call data_put("000000008E", "")
@@ -69,7 +69,7 @@ Partial Friend Class form8
 				Command15.Visible = False
 				Label15.Text = "COM CLOSE"
 				Label25.Text = ""
-				Command2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+				Command2.BackColor = System.Drawing.SystemColors.Control
 				' The scroll corrections are saved on every close of the link.
 				Call HOSEI_SAVE()
 				
@@ -300,7 +300,7 @@ Partial Friend Class form8
 		auto_reciev_mode = 0
 		f8_auto_reciev_mode = 0
 		Command18.Enabled = False
-		Command18.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+		Command18.BackColor = System.Drawing.SystemColors.Control
 		
 		'中心周波数表示の調整
 		If hannten = 0 Then

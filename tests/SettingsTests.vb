@@ -162,6 +162,8 @@ Public Class SettingsTests
         f1.menueisei_Click(Nothing, Nothing)
         Dim f As ixdevik.Form3 = ixdevik.My.MyProject.Forms.Form3
         f.Option3.PerformClick()
+        ' The groups not chosen show the button face (under Mono FromOle(&H8000000F) paints black).
+        Assert.Equal(SystemColors.Control, f.Frame1.BackColor)
         f.List1.SelectedIndex = f.List1.Items.IndexOf("VANGUARD 1")
         f.Command1.PerformClick()
         f.Text1.Text = "5"

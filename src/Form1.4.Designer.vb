@@ -422,6 +422,7 @@ Partial Class Form1
         Me.Command19.BackColor = System.Drawing.SystemColors.Control
         Me.Command19.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command19.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command19.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command19.Location = New System.Drawing.Point(555, 36)
         Me.Command19.Name = "Command19"
         Me.Command19.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -633,7 +634,7 @@ Partial Class Form1
         Me.Label45.Location = New System.Drawing.Point(27, 49)
         Me.Label45.Name = "Label45"
         Me.Label45.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label45.Size = New System.Drawing.Size(19, 13)
+        Me.Label45.Size = New System.Drawing.Size(19, 14)
         Me.Label45.TabIndex = 74
         Me.Label45.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.ToolTip1.SetToolTip(Me.Label45, "現在の演奏の順")
@@ -657,6 +658,7 @@ Partial Class Form1
         Me.Command14.BackColor = System.Drawing.SystemColors.Control
         Me.Command14.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command14.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command14.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command14.Location = New System.Drawing.Point(3, 328)
         Me.Command14.Name = "Command14"
         Me.Command14.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -1010,7 +1012,7 @@ Partial Class Form1
         Me.Label31.Location = New System.Drawing.Point(75, 52)
         Me.Label31.Name = "Label31"
         Me.Label31.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label31.Size = New System.Drawing.Size(59, 12)
+        Me.Label31.Size = New System.Drawing.Size(59, 13)
         Me.Label31.TabIndex = 37
         Me.Label31.TextAlign = System.Drawing.ContentAlignment.TopRight
         Me.ToolTip1.SetToolTip(Me.Label31, "ドップラーシフト")
@@ -1023,7 +1025,7 @@ Partial Class Form1
         Me.Label30.Location = New System.Drawing.Point(45, 55)
         Me.Label30.Name = "Label30"
         Me.Label30.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label30.Size = New System.Drawing.Size(36, 12)
+        Me.Label30.Size = New System.Drawing.Size(36, 13)
         Me.Label30.TabIndex = 36
         Me.Label30.Text = "2.4G"
         Me.ToolTip1.SetToolTip(Me.Label30, "ドップラーシフの周波数")
@@ -1049,7 +1051,7 @@ Partial Class Form1
         Me.Label28.Location = New System.Drawing.Point(43, 35)
         Me.Label28.Name = "Label28"
         Me.Label28.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label28.Size = New System.Drawing.Size(38, 12)
+        Me.Label28.Size = New System.Drawing.Size(38, 13)
         Me.Label28.TabIndex = 34
         Me.Label28.Text = "436M"
         Me.ToolTip1.SetToolTip(Me.Label28, "ドップラーシフの周波数")
@@ -1164,7 +1166,7 @@ Partial Class Form1
         Me.Label17.Location = New System.Drawing.Point(5, 32)
         Me.Label17.Name = "Label17"
         Me.Label17.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label17.Size = New System.Drawing.Size(57, 12)
+        Me.Label17.Size = New System.Drawing.Size(57, 13)
         Me.Label17.TabIndex = 18
         Me.Label17.Text = "衛星Ｇ切替"
         Me.Label17.TextAlign = System.Drawing.ContentAlignment.TopCenter

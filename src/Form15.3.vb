@@ -39,7 +39,7 @@ Partial Friend Class Form15
         Label39.Top = 225
         Label39.Width = 25
         Label39.Left = 163
-        Label39.Height = 10
+        Label39.Height = 12
         Shape1.Top = 222
         Shape1.Width = 252
         Shape1.Left = 0
@@ -57,11 +57,11 @@ Partial Friend Class Form15
         Label1.Top = 123
         Label1.Width = 80
         Label1.Left = 81
-        Label1.Height = 16
+        Label1.Height = 17
         Label23.Top = 144
         Label23.Width = 84
         Label23.Left = 78
-        Label23.Height = 13
+        Label23.Height = 14
         Label28.Top = 144
         Label28.Width = 58
         Label28.Left = 9
@@ -115,11 +115,11 @@ Partial Friend Class Form15
         Label2.Top = 270
         Label2.Width = 87
         Label2.Left = 81
-        Label2.Height = 16
+        Label2.Height = 17
         Label24.Top = 291
         Label24.Width = 85
         Label24.Left = 78
-        Label24.Height = 13
+        Label24.Height = 14
         Label26.Top = 291
         Label26.Width = 58
         Label26.Left = 12
@@ -187,15 +187,15 @@ Partial Friend Class Form15
         Label21.Top = 162
         Label21.Width = 21
         Label21.Left = 252
-        Label21.Height = 21
+        Label21.Height = 22
         Label22.Top = 303
         Label22.Width = 17
         Label22.Left = 255
-        Label22.Height = 21
+        Label22.Height = 22
         Label34.Top = 252
         Label34.Width = 17
         Label34.Left = 255
-        Label34.Height = 21
+        Label34.Height = 22
         ' The form is 425 high, so a top of 573 places Label36 and Label37 below the visible area.
         Label36.Top = 573
         Label36.Width = 169

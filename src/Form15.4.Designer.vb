@@ -219,6 +219,7 @@ Partial Class Form15
         Me._Command21_9.BackColor = System.Drawing.SystemColors.Control
         Me._Command21_9.Cursor = System.Windows.Forms.Cursors.Default
         Me._Command21_9.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Command21_9.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me._Command21_9.Location = New System.Drawing.Point(220, 122)
         Me._Command21_9.Name = "_Command21_9"
         Me._Command21_9.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -233,6 +234,7 @@ Partial Class Form15
         Me._Command21_8.BackColor = System.Drawing.SystemColors.Control
         Me._Command21_8.Cursor = System.Windows.Forms.Cursors.Default
         Me._Command21_8.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Command21_8.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me._Command21_8.Location = New System.Drawing.Point(220, 102)
         Me._Command21_8.Name = "_Command21_8"
         Me._Command21_8.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -247,6 +249,7 @@ Partial Class Form15
         Me._Command21_7.BackColor = System.Drawing.SystemColors.Control
         Me._Command21_7.Cursor = System.Windows.Forms.Cursors.Default
         Me._Command21_7.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Command21_7.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me._Command21_7.Location = New System.Drawing.Point(220, 82)
         Me._Command21_7.Name = "_Command21_7"
         Me._Command21_7.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -261,6 +264,7 @@ Partial Class Form15
         Me._Command21_6.BackColor = System.Drawing.SystemColors.Control
         Me._Command21_6.Cursor = System.Windows.Forms.Cursors.Default
         Me._Command21_6.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Command21_6.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me._Command21_6.Location = New System.Drawing.Point(220, 62)
         Me._Command21_6.Name = "_Command21_6"
         Me._Command21_6.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -275,6 +279,7 @@ Partial Class Form15
         Me._Command21_5.BackColor = System.Drawing.SystemColors.Control
         Me._Command21_5.Cursor = System.Windows.Forms.Cursors.Default
         Me._Command21_5.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Command21_5.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me._Command21_5.Location = New System.Drawing.Point(220, 42)
         Me._Command21_5.Name = "_Command21_5"
         Me._Command21_5.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -289,6 +294,7 @@ Partial Class Form15
         Me._Command21_4.BackColor = System.Drawing.SystemColors.Control
         Me._Command21_4.Cursor = System.Windows.Forms.Cursors.Default
         Me._Command21_4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Command21_4.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me._Command21_4.Location = New System.Drawing.Point(8, 122)
         Me._Command21_4.Name = "_Command21_4"
         Me._Command21_4.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -303,6 +309,7 @@ Partial Class Form15
         Me._Command21_3.BackColor = System.Drawing.SystemColors.Control
         Me._Command21_3.Cursor = System.Windows.Forms.Cursors.Default
         Me._Command21_3.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Command21_3.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me._Command21_3.Location = New System.Drawing.Point(8, 102)
         Me._Command21_3.Name = "_Command21_3"
         Me._Command21_3.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -317,6 +324,7 @@ Partial Class Form15
         Me._Command21_2.BackColor = System.Drawing.SystemColors.Control
         Me._Command21_2.Cursor = System.Windows.Forms.Cursors.Default
         Me._Command21_2.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Command21_2.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me._Command21_2.Location = New System.Drawing.Point(8, 82)
         Me._Command21_2.Name = "_Command21_2"
         Me._Command21_2.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -331,6 +339,7 @@ Partial Class Form15
         Me._Command21_1.BackColor = System.Drawing.SystemColors.Control
         Me._Command21_1.Cursor = System.Windows.Forms.Cursors.Default
         Me._Command21_1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Command21_1.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me._Command21_1.Location = New System.Drawing.Point(8, 62)
         Me._Command21_1.Name = "_Command21_1"
         Me._Command21_1.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -345,6 +354,7 @@ Partial Class Form15
         Me._Command21_0.BackColor = System.Drawing.SystemColors.Control
         Me._Command21_0.Cursor = System.Windows.Forms.Cursors.Default
         Me._Command21_0.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Command21_0.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me._Command21_0.Location = New System.Drawing.Point(8, 42)
         Me._Command21_0.Name = "_Command21_0"
         Me._Command21_0.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -467,6 +477,7 @@ Partial Class Form15
         Me.Command3.BackColor = System.Drawing.SystemColors.Control
         Me.Command3.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command3.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command3.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command3.Location = New System.Drawing.Point(20, 50)
         Me.Command3.Name = "Command3"
         Me.Command3.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -481,6 +492,7 @@ Partial Class Form15
         Me.Command4.BackColor = System.Drawing.SystemColors.Control
         Me.Command4.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command4.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command4.Location = New System.Drawing.Point(20, 70)
         Me.Command4.Name = "Command4"
         Me.Command4.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -495,6 +507,7 @@ Partial Class Form15
         Me.Command5.BackColor = System.Drawing.SystemColors.Control
         Me.Command5.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command5.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command5.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command5.Location = New System.Drawing.Point(20, 30)
         Me.Command5.Name = "Command5"
         Me.Command5.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -509,6 +522,7 @@ Partial Class Form15
         Me.Command6.BackColor = System.Drawing.SystemColors.Control
         Me.Command6.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command6.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command6.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command6.Location = New System.Drawing.Point(20, 10)
         Me.Command6.Name = "Command6"
         Me.Command6.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -523,6 +537,7 @@ Partial Class Form15
         Me.Command7.BackColor = System.Drawing.SystemColors.Control
         Me.Command7.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command7.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command7.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command7.Location = New System.Drawing.Point(20, 13)
         Me.Command7.Name = "Command7"
         Me.Command7.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -537,6 +552,7 @@ Partial Class Form15
         Me.Command8.BackColor = System.Drawing.SystemColors.Control
         Me.Command8.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command8.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command8.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command8.Location = New System.Drawing.Point(20, 33)
         Me.Command8.Name = "Command8"
         Me.Command8.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -551,6 +567,7 @@ Partial Class Form15
         Me.Command9.BackColor = System.Drawing.SystemColors.Control
         Me.Command9.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command9.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command9.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command9.Location = New System.Drawing.Point(20, 53)
         Me.Command9.Name = "Command9"
         Me.Command9.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -565,6 +582,7 @@ Partial Class Form15
         Me.Command10.BackColor = System.Drawing.SystemColors.Control
         Me.Command10.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command10.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command10.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command10.Location = New System.Drawing.Point(20, 73)
         Me.Command10.Name = "Command10"
         Me.Command10.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -594,6 +612,7 @@ Partial Class Form15
         Me.Command13.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command13.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Command13.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command13.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command13.Location = New System.Drawing.Point(93, 27)
         Me.Command13.Name = "Command13"
         Me.Command13.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -641,7 +660,7 @@ Partial Class Form15
         Me.Label24.Location = New System.Drawing.Point(402, 324)
         Me.Label24.Name = "Label24"
         Me.Label24.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label24.Size = New System.Drawing.Size(85, 13)
+        Me.Label24.Size = New System.Drawing.Size(85, 14)
         Me.Label24.TabIndex = 57
         Me.Label24.Text = "－　　　０　　　＋"
         Me.ToolTip1.SetToolTip(Me.Label24, "受信周波数補正値をリセット")
@@ -682,7 +701,7 @@ Partial Class Form15
         Me.Label23.Location = New System.Drawing.Point(99, 327)
         Me.Label23.Name = "Label23"
         Me.Label23.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label23.Size = New System.Drawing.Size(84, 13)
+        Me.Label23.Size = New System.Drawing.Size(84, 14)
         Me.Label23.TabIndex = 49
         Me.Label23.Text = "－　　　０　　　＋"
         Me.ToolTip1.SetToolTip(Me.Label23, "送信周波数補正値をリセット")

@@ -479,7 +479,7 @@
         Me.Label23.Location = New System.Drawing.Point(99, 294)
         Me.Label23.Name = "Label23"
         Me.Label23.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label23.Size = New System.Drawing.Size(84, 13)
+        Me.Label23.Size = New System.Drawing.Size(84, 14)
         Me.Label23.TabIndex = 26
         Me.Label23.Text = "－　　　０　　　＋"
         '
@@ -544,7 +544,7 @@
         Me.Label24.Location = New System.Drawing.Point(402, 294)
         Me.Label24.Name = "Label24"
         Me.Label24.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label24.Size = New System.Drawing.Size(85, 13)
+        Me.Label24.Size = New System.Drawing.Size(85, 14)
         Me.Label24.TabIndex = 31
         Me.Label24.Text = "－　　　０　　　＋"
         '
@@ -610,6 +610,7 @@
         Me.Command6.BackColor = System.Drawing.SystemColors.Control
         Me.Command6.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command6.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command6.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command6.Location = New System.Drawing.Point(20, 13)
         Me.Command6.Name = "Command6"
         Me.Command6.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -623,6 +624,7 @@
         Me.Command5.BackColor = System.Drawing.SystemColors.Control
         Me.Command5.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command5.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command5.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command5.Location = New System.Drawing.Point(20, 33)
         Me.Command5.Name = "Command5"
         Me.Command5.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -636,6 +638,7 @@
         Me.Command3.BackColor = System.Drawing.SystemColors.Control
         Me.Command3.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command3.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command3.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command3.Location = New System.Drawing.Point(20, 53)
         Me.Command3.Name = "Command3"
         Me.Command3.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -649,6 +652,7 @@
         Me.Command4.BackColor = System.Drawing.SystemColors.Control
         Me.Command4.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command4.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command4.Location = New System.Drawing.Point(20, 73)
         Me.Command4.Name = "Command4"
         Me.Command4.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -731,6 +735,7 @@
         Me.Command7.BackColor = System.Drawing.SystemColors.Control
         Me.Command7.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command7.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command7.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command7.Location = New System.Drawing.Point(20, 13)
         Me.Command7.Name = "Command7"
         Me.Command7.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -744,6 +749,7 @@
         Me.Command8.BackColor = System.Drawing.SystemColors.Control
         Me.Command8.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command8.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command8.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command8.Location = New System.Drawing.Point(20, 33)
         Me.Command8.Name = "Command8"
         Me.Command8.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -757,6 +763,7 @@
         Me.Command9.BackColor = System.Drawing.SystemColors.Control
         Me.Command9.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command9.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command9.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command9.Location = New System.Drawing.Point(20, 53)
         Me.Command9.Name = "Command9"
         Me.Command9.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -770,6 +777,7 @@
         Me.Command10.BackColor = System.Drawing.SystemColors.Control
         Me.Command10.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command10.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command10.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command10.Location = New System.Drawing.Point(20, 73)
         Me.Command10.Name = "Command10"
         Me.Command10.RightToLeft = System.Windows.Forms.RightToLeft.No

@@ -420,7 +420,7 @@ Partial Friend Class Form20
         Me.Label23.ForeColor = System.Drawing.SystemColors.WindowText
         Me.Label23.Location = New System.Drawing.Point(102, 213)
         Me.Label23.Name = "Label23"
-        Me.Label23.Size = New System.Drawing.Size(86, 13)
+        Me.Label23.Size = New System.Drawing.Size(86, 14)
         Me.Label23.TabIndex = 30
         Me.Label23.Text = "－　　　０　　　＋"
         Me.ToolTip1.SetToolTip(Me.Label23, "送信周波数補正値をリセット")
@@ -557,6 +557,7 @@ Partial Friend Class Form20
         'Command6
         '
         Me.Command6.BackColor = System.Drawing.SystemColors.Control
+        Me.Command6.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command6.Location = New System.Drawing.Point(20, 13)
         Me.Command6.Name = "Command6"
         Me.Command6.Size = New System.Drawing.Size(45, 19)
@@ -568,6 +569,7 @@ Partial Friend Class Form20
         'Command5
         '
         Me.Command5.BackColor = System.Drawing.SystemColors.Control
+        Me.Command5.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command5.Location = New System.Drawing.Point(20, 33)
         Me.Command5.Name = "Command5"
         Me.Command5.Size = New System.Drawing.Size(45, 19)
@@ -579,6 +581,7 @@ Partial Friend Class Form20
         'Command3
         '
         Me.Command3.BackColor = System.Drawing.SystemColors.Control
+        Me.Command3.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command3.Location = New System.Drawing.Point(20, 53)
         Me.Command3.Name = "Command3"
         Me.Command3.Size = New System.Drawing.Size(45, 19)
@@ -590,6 +593,7 @@ Partial Friend Class Form20
         'Command4
         '
         Me.Command4.BackColor = System.Drawing.SystemColors.Control
+        Me.Command4.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command4.Location = New System.Drawing.Point(20, 73)
         Me.Command4.Name = "Command4"
         Me.Command4.Size = New System.Drawing.Size(45, 19)
@@ -688,7 +692,7 @@ Partial Friend Class Form20
         Me.Label24.ForeColor = System.Drawing.SystemColors.WindowText
         Me.Label24.Location = New System.Drawing.Point(396, 213)
         Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(86, 13)
+        Me.Label24.Size = New System.Drawing.Size(86, 14)
         Me.Label24.TabIndex = 49
         Me.Label24.Text = "－　　　０　　　＋"
         Me.ToolTip1.SetToolTip(Me.Label24, "受信周波数補正値をリセット")
@@ -825,6 +829,7 @@ Partial Friend Class Form20
         'Command7
         '
         Me.Command7.BackColor = System.Drawing.SystemColors.Control
+        Me.Command7.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command7.Location = New System.Drawing.Point(20, 13)
         Me.Command7.Name = "Command7"
         Me.Command7.Size = New System.Drawing.Size(41, 19)
@@ -836,6 +841,7 @@ Partial Friend Class Form20
         'Command8
         '
         Me.Command8.BackColor = System.Drawing.SystemColors.Control
+        Me.Command8.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command8.Location = New System.Drawing.Point(20, 33)
         Me.Command8.Name = "Command8"
         Me.Command8.Size = New System.Drawing.Size(41, 19)
@@ -847,6 +853,7 @@ Partial Friend Class Form20
         'Command9
         '
         Me.Command9.BackColor = System.Drawing.SystemColors.Control
+        Me.Command9.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command9.Location = New System.Drawing.Point(20, 53)
         Me.Command9.Name = "Command9"
         Me.Command9.Size = New System.Drawing.Size(41, 19)
@@ -858,6 +865,7 @@ Partial Friend Class Form20
         'Command10
         '
         Me.Command10.BackColor = System.Drawing.SystemColors.Control
+        Me.Command10.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command10.Location = New System.Drawing.Point(20, 73)
         Me.Command10.Name = "Command10"
         Me.Command10.Size = New System.Drawing.Size(41, 19)

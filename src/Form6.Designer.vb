@@ -256,6 +256,7 @@
         Me.Command3.BackColor = System.Drawing.SystemColors.Control
         Me.Command3.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command3.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command3.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command3.Location = New System.Drawing.Point(336, 562)
         Me.Command3.Name = "Command3"
         Me.Command3.RightToLeft = System.Windows.Forms.RightToLeft.No

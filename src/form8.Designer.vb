@@ -446,7 +446,7 @@ Partial Friend Class form8
         Me.Label23.ForeColor = System.Drawing.SystemColors.WindowText
         Me.Label23.Location = New System.Drawing.Point(102, 237)
         Me.Label23.Name = "Label23"
-        Me.Label23.Size = New System.Drawing.Size(86, 13)
+        Me.Label23.Size = New System.Drawing.Size(86, 14)
         Me.Label23.TabIndex = 32
         Me.Label23.Text = "－　　　０　　　＋"
         Me.ToolTip1.SetToolTip(Me.Label23, "送信周波数補正値をリセット")
@@ -559,6 +559,7 @@ Partial Friend Class form8
         'Command6
         '
         Me.Command6.BackColor = System.Drawing.SystemColors.Control
+        Me.Command6.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command6.Location = New System.Drawing.Point(20, 13)
         Me.Command6.Name = "Command6"
         Me.Command6.Size = New System.Drawing.Size(45, 19)
@@ -570,6 +571,7 @@ Partial Friend Class form8
         'Command5
         '
         Me.Command5.BackColor = System.Drawing.SystemColors.Control
+        Me.Command5.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command5.Location = New System.Drawing.Point(20, 33)
         Me.Command5.Name = "Command5"
         Me.Command5.Size = New System.Drawing.Size(45, 19)
@@ -581,6 +583,7 @@ Partial Friend Class form8
         'Command3
         '
         Me.Command3.BackColor = System.Drawing.SystemColors.Control
+        Me.Command3.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command3.Location = New System.Drawing.Point(20, 53)
         Me.Command3.Name = "Command3"
         Me.Command3.Size = New System.Drawing.Size(45, 19)
@@ -592,6 +595,7 @@ Partial Friend Class form8
         'Command4
         '
         Me.Command4.BackColor = System.Drawing.SystemColors.Control
+        Me.Command4.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command4.Location = New System.Drawing.Point(20, 73)
         Me.Command4.Name = "Command4"
         Me.Command4.Size = New System.Drawing.Size(45, 19)
@@ -690,7 +694,7 @@ Partial Friend Class form8
         Me.Label24.ForeColor = System.Drawing.SystemColors.WindowText
         Me.Label24.Location = New System.Drawing.Point(396, 237)
         Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(86, 13)
+        Me.Label24.Size = New System.Drawing.Size(86, 14)
         Me.Label24.TabIndex = 49
         Me.Label24.Text = "－　　　０　　　＋"
         Me.ToolTip1.SetToolTip(Me.Label24, "受信周波数補正値をリセット")
@@ -816,6 +820,7 @@ Partial Friend Class form8
         'Command7
         '
         Me.Command7.BackColor = System.Drawing.SystemColors.Control
+        Me.Command7.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command7.Location = New System.Drawing.Point(20, 13)
         Me.Command7.Name = "Command7"
         Me.Command7.Size = New System.Drawing.Size(41, 19)
@@ -827,6 +832,7 @@ Partial Friend Class form8
         'Command8
         '
         Me.Command8.BackColor = System.Drawing.SystemColors.Control
+        Me.Command8.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command8.Location = New System.Drawing.Point(20, 33)
         Me.Command8.Name = "Command8"
         Me.Command8.Size = New System.Drawing.Size(41, 19)
@@ -838,6 +844,7 @@ Partial Friend Class form8
         'Command9
         '
         Me.Command9.BackColor = System.Drawing.SystemColors.Control
+        Me.Command9.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command9.Location = New System.Drawing.Point(20, 53)
         Me.Command9.Name = "Command9"
         Me.Command9.Size = New System.Drawing.Size(41, 19)
@@ -849,6 +856,7 @@ Partial Friend Class form8
         'Command10
         '
         Me.Command10.BackColor = System.Drawing.SystemColors.Control
+        Me.Command10.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.Command10.Location = New System.Drawing.Point(20, 73)
         Me.Command10.Name = "Command10"
         Me.Command10.Size = New System.Drawing.Size(41, 19)

@@ -19,6 +19,11 @@ Namespace AxInetCtlsObjects
         Public Property OcxState As AxHost.State
         Public Property RequestTimeout As Integer = 60
 
+        ' The ActiveX control is not drawn at run time.
+        Public Sub New()
+            Visible = False
+        End Sub
+
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
 

@@ -284,7 +284,7 @@ Partial Class Form1
         Me.Frame8.Name = "Frame8"
         Me.Frame8.Padding = New System.Windows.Forms.Padding(0)
         Me.Frame8.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Frame8.Size = New System.Drawing.Size(103, 43)
+        Me.Frame8.Size = New System.Drawing.Size(103, 47)
         Me.Frame8.TabIndex = 104
         Me.Frame8.TabStop = False
         Me.Frame8.Text = "火星の情報"
@@ -310,7 +310,7 @@ Partial Class Form1
         Me.Label67.Cursor = System.Windows.Forms.Cursors.Default
         Me.Label67.Enabled = False
         Me.Label67.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label67.Location = New System.Drawing.Point(36, 30)
+        Me.Label67.Location = New System.Drawing.Point(36, 34)
         Me.Label67.Name = "Label67"
         Me.Label67.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label67.Size = New System.Drawing.Size(65, 12)
@@ -334,7 +334,7 @@ Partial Class Form1
         Me.Label65.BackColor = System.Drawing.Color.Yellow
         Me.Label65.Cursor = System.Windows.Forms.Cursors.Default
         Me.Label65.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label65.Location = New System.Drawing.Point(36, 12)
+        Me.Label65.Location = New System.Drawing.Point(36, 10)
         Me.Label65.Name = "Label65"
         Me.Label65.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label65.Size = New System.Drawing.Size(31, 12)

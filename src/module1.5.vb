@@ -157,6 +157,7 @@ Partial Module Module1
         Call KASEI_POS(t_sec, ka_koukei, ka_kouui, kakyori)
         Call kasei_sekii_keisan(t_sec, ka_koukei, ka_kouui, kakyori, t_koukei, t_kyori)
         '*** KASEI*****
+        Call calt(t_sm)
         Call kasei_houi(t_sec, ka_sekii, ka_sekikei, ka_houi, ka_gyoukaku)
         extrn.Text20.Text = CStr(ka_houi)
         extrn.Text21.Text = CStr(ka_gyoukaku)

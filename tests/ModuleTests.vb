@@ -64,4 +64,22 @@ Public Class ModuleTests
         SEL_EISEI = sel : now_time_sw = sw
         Assert.Equal(alone, dblEaz)
     End Sub
+
+    ' Mars for one instant seen with offsets 9 and 0 (the clock 9 hours apart): the same direction.
+    <Fact>
+    Public Sub Mars_direction_does_not_depend_on_the_time_offset()
+        Dim keep() As Double = {mido, mkeido, JISA}, k As Short = KASOKU_CNT
+        Try
+            mido = 43.06 : mkeido = 141.35 : KASOKU_CNT = 1
+            JISA = 9 : L10_SVDATE = #12/15/2026 9:00:00 PM#
+            sun_moon_calc()
+            Dim az As Double = ka_houi, el As Double = ka_gyoukaku
+            JISA = 0 : L10_SVDATE = #12/15/2026 12:00:00 PM#
+            sun_moon_calc()
+            Assert.InRange(ka_houi, az - 0.5, az + 0.5)
+            Assert.InRange(ka_gyoukaku, el - 0.5, el + 0.5)
+        Finally
+            mido = keep(0) : mkeido = keep(1) : JISA = keep(2) : KASOKU_CNT = k
+        End Try
+    End Sub
 End Class

@@ -63,6 +63,11 @@ Namespace AxMSCommLib
         Public Property InputMode As MSCommLib.InputModeConstants
         Public Property CommEvent As Short
 
+        ' The ActiveX control is not drawn at run time.
+        Public Sub New()
+            Visible = False
+        End Sub
+
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
 

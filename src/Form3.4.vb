@@ -24,8 +24,8 @@ Partial Friend Class Form3
 			Label58.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 			Label59.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 		Else
-			' SystemColors.Control is the system button-face colour, not an RGB value. The
-			' unhighlighted groups therefore follow the Windows colour scheme.
+			' SystemColors.Control is the system button-face colour, so the unhighlighted groups
+			' follow the Windows colour scheme.
 			Frame1.BackColor = System.Drawing.SystemColors.Control
 			Label1.BackColor = System.Drawing.SystemColors.Control
 			Label2.BackColor = System.Drawing.SystemColors.Control

@@ -143,10 +143,11 @@ Partial Friend Class Form1
             '軌道に沿った線。
             Dim stapen As New System.Drawing.Pen(System.Drawing.Color.Lime)
             stapen.Width = 2    '線の太さ設定
-            sta_x = kakudo_st2_ed
-            sta_y = kakudo_ed2_st
+            sta_x = -kakudo_st2_ed * 180.0# / dblpi
+            sta_y = -(kakudo_ed2_st - kakudo_st2_ed) * 180.0# / dblpi
+            If sta_y > 0 Then sta_y = sta_y - 360.0#
             ' DrawArc takes a start angle and a sweep in degrees, measured clockwise from the x
-            ' axis. The second value here is passed as the sweep, not as an end angle.
+            ' axis. The orbit runs anticlockwise on the screen (y is negated), so both are negated.
             DRAW0.DrawArc(stapen, lX, lY, s1k, s1lpk * 2, sta_x, sta_y)
             stapen.Dispose()
 

@@ -184,9 +184,7 @@ Partial Friend Class Form1
 
         ' Only the selected satellite gets revolutions ahead; the others show only the last ten
         ' minutes.
-        If EISEI_NAME <> SEL_EISEI Then Exit Sub
-
-        If kiseki_hyouji_sw = 0 And BYOUGA_KAISUU = 0 Then Exit Sub
+        If EISEI_NAME = SEL_EISEI And Not (kiseki_hyouji_sw = 0 And BYOUGA_KAISUU = 0) Then
 
         ' The revolution start is the angle left by the last step above, 10 s ahead of the
         ' present.
@@ -204,6 +202,7 @@ Partial Friend Class Form1
             For BK_KAISUU = 1 To BYOUGA_KAISUU
                 Call kidou_byouga(EISEI_NAME, iro, bk_kintenkaku)
             Next BK_KAISUU
+        End If
         End If
 
         ' svdate and the orbit results are shared state, so they are set back to the present and

@@ -212,7 +212,7 @@ Partial Friend Class Form1
         g_eisei_circle_f13.DrawString(EISEI_NAME, myFont, Brushes.Red, yoko, tate)
         My.Forms.Form13.Picture1.Refresh()
 
-        myBrush.Dispose()
+        myBrush_f14.Dispose()
         myFont.Dispose()
         '-----------2003 8 
         Call reda_eisei_disp(iro)
@@ -326,15 +326,15 @@ Partial Friend Class Form1
                 g_z.DrawEllipse(Pens.Red, My_keta_x, My_keta_y, 6, 6)
                 My_keta_x = c_x + My_hannkei * Math.Sin(dblEaz) - 3.5
                 My_keta_y = c_y - My_hannkei * Math.Cos(dblEaz) - 3.5
-                g_z.DrawEllipse(Pens.White, My_keta_x, My_keta_y, 6, 6)
+                g_z.DrawEllipse(Pens.White, My_keta_x, My_keta_y, 7, 7)
             End If
             If REDA_DISP_INFO_SW = "1" Then
                 Call REDA_INFO_DISP(e_az, d, My_hannkei, c_x, c_y)
             End If
 
-            myPen.Dispose()
             mySolidBrush.Dispose()
         End If
+        myPen.Dispose()
     End Sub
     ''' <summary>
     ''' houi and gyoukaku are degrees used only in the text. The point itself is placed from dblEaz.

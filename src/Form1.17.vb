@@ -541,7 +541,7 @@ Partial Friend Class Form1
         gxXX = mkeido - 1
         gyYY = mido - 1
         form13_cnv_position(mkeido, mido, gxXX, gyYY)
-        myg4.FillEllipse(Brushes.Blue, gxXX - 5, gyYY - 10, 10, 10)
+        myg4.FillEllipse(Brushes.Red, gxXX - 5, gyYY - 10, 10, 10)
 
         Form12.Picture1.Refresh()
     End Sub

@@ -347,6 +347,7 @@ Partial Class Form1
             inti = inti + 1
         Loop
         FileClose()
+        On Error GoTo 0
         Form17.Label1.Text = "軌道要素の情報設定完了"
         Form17.ProgressBar_CNTUP()
         ' inti always points at the next free slot, so the count is one less.

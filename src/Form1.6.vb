@@ -206,6 +206,7 @@ Partial Friend Class Form1
 				ao40_alon = 0
 				Inet1.Cancel()
 				r_cd =  - 1
+				ao40_infget_sw = 0
 				Exit Sub
 			End If
 		Loop 

@@ -317,7 +317,7 @@ ERR_TRAP1:
 		F = FreeFile
 		FileOpen(F, My.Application.Info.DirectoryPath & "\zenteto.csv", OpenMode.Input, , , 32000)
 		music_cnt = 0
-		Do While Not EOF(1)
+		Do While Not EOF(F)
 			music_rec(j) = LineInput(F)
 			' On a read error it stops early, keeping the lines read so far and their count.
 			If Err.Number <> 0 Then

@@ -183,6 +183,7 @@ Partial Friend Class Form1
         Label21.Top = 325
         Label21.Left = 73
 
+        pic1_lbl_pos_set()
 
         Picture2.Visible = True
         Frame2.Visible = True

@@ -360,7 +360,7 @@ Partial Friend Class Form15
         ' ALTERNATE.
         polygon_R = CreatePolygonRgn(ptAPI(0), n, 2)
         result = SetWindowRgn(Picture3.Handle.ToInt32, polygon_R, True)
-        result = DeleteObject(polygon_R)
+        If result = 0 Then result = DeleteObject(polygon_R)
 
 
         Line3.Visible = True
@@ -452,6 +452,7 @@ Partial Friend Class Form15
         rx_data_n = MSComm1.Input
         rx_byte = rx_data_n
 
+        rxdata_disp = System.Text.Encoding.Default.GetString(rx_byte)
         Label15.Text = rxdata_disp
         strs = "data_get: " & RX_CNT & " " & n & " " & cmd_str_pt
         LOG_write(strs)

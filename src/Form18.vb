@@ -279,6 +279,7 @@ error_proc:
                 CMD_STR = Mid(str_rcv, (cnt_e + 1) * 2 + 1)
             ElseIf get_data(cnt_e) = &HFC Then
                 Call fc_cmd(cnt_e)
+                CMD_STR = Mid(str_rcv, (cnt_e + 1) * 2 + 1)
             End If
         Next
         Call get_data_maezume()
@@ -491,7 +492,7 @@ error_proc:
         TMP_TX_SUM = tx_sum
         tx_sum = Val(Mid(rdata, 19, 2)) * 100 + Val(Mid(rdata, 17, 2)) + Val(Mid(rdata, 15, 2)) / 100 + Val(Mid(rdata, 13, 2)) / 10000 + Val(Mid(rdata, 11, 2)) / 1000000
         ' On rejection the previous tx_sum is restored, and the steps below still run with it.
-        If TMP_TX_SUM - tx_sum > 10 Or tx_sum > 460 Then
+        If Math.Abs(TMP_TX_SUM - tx_sum) > 10 Or tx_sum > 460 Then
             tx_sum = TMP_TX_SUM
             MsgBox("送信データ取り込みに失敗しましたので、もう一度ボタンを押してください")
         End If

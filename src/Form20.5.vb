@@ -24,10 +24,10 @@ Partial Friend Class Form20
                 Label1.Text = VB6.Format((tx_basetmp * 2) - (tx_basetmp * DOPPLER) + tx_hosei_freq, "####.00000")      '上り周波数ｆ(下り（受信）周波数)
                 extrn.Text12.Text = VB6.Format((tx_basetmp * 2) - (tx_basetmp * DOPPLER) + tx_hosei_freq, "####.00000")
                 send_freq = (tx_basetmp * 2) - (tx_basetmp * DOPPLER) + tx_hosei_freq
-                ' tx_sum and rx_sum are updated only when both sides are automatic. A side
-                ' switched to manual keeps the last value from that state, plus whatever offset is
+                ' tx_sum and rx_sum are updated on each side that is automatic, without the
+                ' offset. A side switched to manual keeps its last value, plus whatever offset is
                 ' current.
-                tx_sum = send_freq
+                tx_sum = send_freq - tx_hosei_freq
 
                 rx_basetmp = Val(rx_base) + rx_freq
                 ' rx_base must hold numeric text, because CDbl throws on an empty or non-numeric
@@ -36,7 +36,7 @@ Partial Friend Class Form20
                 Label2.Text = VB6.Format(rx_basetmp * (DOPPLER) + rx_hosei_freq, "####.00000")               '下り周波数ｆ(送信)
                 extrn.Text13.Text = VB6.Format(rx_basetmp * (DOPPLER) + rx_hosei_freq, "####.00000")
                 recive_freq = rx_basetmp * DOPPLER + rx_hosei_freq
-                rx_sum = recive_freq
+                rx_sum = recive_freq - rx_hosei_freq
             ElseIf tx_auto_sw = 0 And rx_auto_sw = 1 Then
                 '送信is手動/受信is自動
                 Label10.Text = VB6.Format(tx_base, "####.00000")
@@ -53,6 +53,7 @@ Partial Friend Class Form20
                 Label2.Text = VB6.Format(rx_basetmp * (DOPPLER) + rx_hosei_freq, "####.00000")               '下り周波数ｆ(送信)
                 extrn.Text13.Text = VB6.Format(rx_basetmp * (DOPPLER) + rx_hosei_freq, "####.00000")
                 recive_freq = rx_basetmp * DOPPLER + rx_hosei_freq
+                rx_sum = recive_freq - rx_hosei_freq
             ElseIf tx_auto_sw = 1 And rx_auto_sw = 0 Then
                 '反転なし/送信is自動/受信is手動
                 tx_basetmp = Val(tx_base) + tx_freq
@@ -60,6 +61,7 @@ Partial Friend Class Form20
                 Label1.Text = VB6.Format((tx_basetmp * 2) - (tx_basetmp * DOPPLER) + tx_hosei_freq, "####.00000")      '上り周波数ｆ(下り（受信）周波数)
                 extrn.Text12.Text = VB6.Format((tx_basetmp * 2) - (tx_basetmp * DOPPLER) + tx_hosei_freq, "####.00000")
                 send_freq = (tx_basetmp * 2) - (tx_basetmp * DOPPLER) + tx_hosei_freq
+                tx_sum = send_freq - tx_hosei_freq
 
                 Label12.Text = VB6.Format(Str(CDbl(rx_base)), "####.00000")
                 '2010.4.11 追加ここから
@@ -239,20 +241,20 @@ Partial Friend Class Form20
         If send_freq <= 1300 Then
             If tx_auto_sw = 1 Then
                 '送信自動設定なら
-                send_hz10 = Int(send_freq / 10)
+                send_hz10 = Int(CDec(send_freq) / 10)
                 Call dec2hex(send_hz10, data_set(0))        '１０の位 hex
 
-                send_hz1 = send_freq - (send_hz10 * 10)     '１の位
+                send_hz1 = CDec(send_freq) - (send_hz10 * 10)     '１の位
 
-                send_hz1000_10 = Int(send_hz1 * 10)
+                send_hz1000_10 = Int(CDec(send_hz1) * 10)
                 Call dec2hex(send_hz1000_10, data_set(1))   '１０HZ hex
 
-                send_hz10000_1 = (send_hz1 * 10) - send_hz1000_10
-                send_hz100_100 = Int(send_hz10000_1 * 100)    '１０HZ asc
+                send_hz10000_1 = (CDec(send_hz1) * 10) - send_hz1000_10
+                send_hz100_100 = Int(CDec(send_hz10000_1) * 100)    '１０HZ asc
                 Call dec2hex(send_hz100_100, data_set(2))   '１００HZ hex
 
-                send_hz100_1 = (send_hz10000_1 * 100) - send_hz100_100
-                send_hz1_100 = Int(send_hz100_1 * 100)
+                send_hz100_1 = (CDec(send_hz10000_1) * 100) - send_hz100_100
+                send_hz1_100 = Int(CDec(send_hz100_1) * 100)
                 Call dec2hex(send_hz1_100, data_set(3))     '１HZ hex
 
                 data_set(4) = (&H2EUI)                      'クロックシフト
@@ -278,19 +280,19 @@ Partial Friend Class Form20
             If rx_auto_sw = 1 Then
                 '受信周波数
                 '受信自動設定なら
-                recive_hz10 = Int(recive_freq / 10)
+                recive_hz10 = Int(CDec(recive_freq) / 10)
                 Call dec2hex(recive_hz10, data_set(0))      '１０の位
 
-                recive_hz1 = recive_freq - (recive_hz10 * 10)     '１の位
-                recive_hz1000_10 = Int(recive_hz1 * 10)
+                recive_hz1 = CDec(recive_freq) - (recive_hz10 * 10)     '１の位
+                recive_hz1000_10 = Int(CDec(recive_hz1) * 10)
                 Call dec2hex(recive_hz1000_10, data_set(1))       '１０HZ
 
-                recive_hz10000_1 = (recive_hz1 * 10) - recive_hz1000_10
-                recive_hz100_100 = Int(recive_hz10000_1 * 100)
+                recive_hz10000_1 = (CDec(recive_hz1) * 10) - recive_hz1000_10
+                recive_hz100_100 = Int(CDec(recive_hz10000_1) * 100)
                 Call dec2hex(recive_hz100_100, data_set(2))       '１００HZ
 
-                recive_hz100_1 = (recive_hz10000_1 * 100) - recive_hz100_100
-                recive_hz1_100 = Int(recive_hz100_1 * 100)
+                recive_hz100_1 = (CDec(recive_hz10000_1) * 100) - recive_hz100_100
+                recive_hz1_100 = Int(CDec(recive_hz100_1) * 100)
                 Call dec2hex(recive_hz1_100, data_set(3))         '１HZ
                 data_set(4) = (&H1EUI)                  'クロックシフト
 

@@ -467,7 +467,7 @@ Public Class RigTests
                 Dim up As Double = (435.9 / DOPPLER + 1269.5 - 435.9) / DOPPLER
                 Assert.InRange(r.Freq("SAT-TX", m), up - 0.00002, up + 0.00001)
                 Assert.StartsWith("C6 ", r.WaitFor("FREQ SAT-TX", m))
-                Assert.InRange(r.Freq("SAT-RX", m), 435.9 - 0.00002, 435.9 + 0.00001)
+                Assert.Equal(435.9, r.Freq("SAT-RX", m))
                 Assert.NotEqual("", r.WaitFor("02 00 00 00 17  MODE SAT-RX CW", m))
                 Assert.NotEqual("", r.WaitFor("02 00 00 00 27  MODE SAT-TX CW", m))
                 f20.Command2_Click(Nothing, Nothing)

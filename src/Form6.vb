@@ -405,7 +405,7 @@ Friend Class Form6
             st_X = -1
             ed_X = -1
             Call hiru_c_set(i, st_X, ed_X)
-            If st_X > 0 Then
+            If st_X >= 0 Then
                 DAY_ST_X = st_X * w_ave
                 ' SUN_TBL 1 from 360 to 1079 gives st_X 360 and ed_X 1080, a band of 720·W/1440,
                 ' half the width.

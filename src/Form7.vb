@@ -154,7 +154,7 @@ Friend Class Form7
                 Dim sx As Single = picture1.Width
                 Dim sy As Single = picture1.Height / 6 * I
                 g.DrawLine(p2, px, py, sx, sy)
-                tate_char = VB6.Format(tate - (30 * I), "###")
+                tate_char = VB6.Format(tate - (30 * I), "##0")
                 g.DrawString(tate_char, f, b2, px, py + 7)
             Next
             yoko = 0
@@ -204,6 +204,7 @@ Friend Class Form7
             End If
             f.Dispose()
             b2.Dispose()
+            p2.Dispose()
         End Using
     End Sub
 
@@ -427,6 +428,7 @@ Friend Class Form7
 
         ' The background follows sun elevation: day at 10 degrees or more, twilight above 0, and
         ' night at or below 0, with red text.
+        Dim oldImage As Image = picture1.BackgroundImage
         If s_gyoukaku >= 10 Then
             picture1.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/" & HIRU)
             picture1.ForeColor = Color.Black
@@ -437,6 +439,7 @@ Friend Class Form7
             picture1.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/" & YORU)
             picture1.ForeColor = Color.Red
         End If
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         Label1.Text = dde_kyoyuutime
 
@@ -475,8 +478,9 @@ Friend Class Form7
     End Sub
     Private Sub Picture1_Cls()
 
-        Dim g As Graphics = AutoGraphics(picture1)
-        g.Clear(Color.Empty)
+        Using g As Graphics = AutoGraphics(picture1)
+            g.Clear(Color.Empty)
+        End Using
 
     End Sub
 
@@ -499,7 +503,7 @@ Friend Class Form7
         If SHIFT_SW = 0 Then
             cur_time = (Microsoft.VisualBasic.DateAndTime.Hour(hiduke) * 60) + Microsoft.VisualBasic.DateAndTime.Minute(hiduke)
         Else
-            If Microsoft.VisualBasic.DateAndTime.Hour(hiduke) > 12 Then
+            If Microsoft.VisualBasic.DateAndTime.Hour(hiduke) >= 12 Then
                 cur_time = ((Microsoft.VisualBasic.DateAndTime.Hour(hiduke) - 12) * 60) + Microsoft.VisualBasic.DateAndTime.Minute(hiduke)
             Else
                 cur_time = ((Microsoft.VisualBasic.DateAndTime.Hour(hiduke) + 12) * 60) + Microsoft.VisualBasic.DateAndTime.Minute(hiduke)

@@ -200,8 +200,15 @@ Public Class ViewTests
             Dim x As Integer = CInt(100 / 360 * f.Picture1.Width)
             Dim y As Integer = CInt(f.Picture1.Height / 2 - 45 * f.Picture1.Height / 180)
             Assert.Equal(Color.Red.ToArgb(), CType(f.Picture1.Image, Bitmap).GetPixel(x, y).ToArgb())
+            ' The current pass with the chart shifted 12 hours, in the noon hour.
+            f.menu_f7_kidou_disp_part_Click(Nothing, Nothing)
+            SHIFT_SW = 1 : L10_SVDATE = Today.AddMinutes(750)
+            DoEventsFor(1500)
+            Assert.Null(caught)
+            f.menu_f7_kidou_disp_all_Click(Nothing, Nothing)
             f.Command1.PerformClick()
         Finally
+            SHIFT_SW = 0
             RemoveHandler Application.ThreadException, h
             f1.Timer1.Enabled = True : f1.Timer2.Enabled = True : f1.Timer3.Enabled = True
         End Try

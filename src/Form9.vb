@@ -594,9 +594,9 @@ L1:
                 Text9.Enabled = True
                 Label14.Text = "下限周波数"
                 Label13.Text = "～上限周波数"
-                ' Same sum as the inverted case, but Label15 takes Text9 and Label16 takes Text8.
-                Label15.Text = Val(Text2.Text) + Val(Text3.Text) - Val(Text9.Text)
-                Label16.Text = Val(Text2.Text) + Val(Text3.Text) - Val(Text8.Text)
+                ' Each end is shifted by downlink - uplink, so Label15 takes Text8 and Label16 takes Text9.
+                Label15.Text = Val(Text8.Text) - Val(Text2.Text) + Val(Text3.Text)
+                Label16.Text = Val(Text9.Text) - Val(Text2.Text) + Val(Text3.Text)
         End Select
         SAT_T_STFREQ = Val(Label15.Text) 'FREQ_HANNI_SETサブルーチンの中で変換周波数の上下限を決定している
         SAT_T_EDFREQ = Val(Label16.Text)

@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 ' The settings windows: observation site (Form2), groups and colours (Form3), stations (Form10),
 ' satellite information (Form9), external programs (外部prog_set) and the version window (Form5).
@@ -302,11 +302,11 @@ Public Class SettingsTests
         ' Fixed: the uplink and downlink are the lower ends, no upper ends.
         Assert.True(f.Option1.Checked)
         Assert.Equal("146||436|", String.Join("|", f.Text8.Text, f.Text9.Text, f.Label15.Text, f.Label16.Text))
-        ' Non-inverting: each end is uplink + downlink - the other end.
+        ' Non-inverting: each end is shifted by downlink - uplink.
         f.Option3.PerformClick()
         TypeIn(f.Text8, "145.9")
         TypeIn(f.Text9, "146")
-        Assert.Equal("436|436.1", f.Label15.Text & "|" & f.Label16.Text)
+        Assert.Equal("435.9|436", f.Label15.Text & "|" & f.Label16.Text)
         ' Inverting: the ends swap.
         f.Option2.PerformClick()
         Assert.Equal(" 145.9| 146|436.1|436", String.Join("|", f.Text8.Text, f.Text9.Text, f.Label15.Text, f.Label16.Text))

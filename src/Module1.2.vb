@@ -72,7 +72,7 @@ Partial Module Module1
 
         ' Fields not present in this record are left empty rather than keeping values from the
         ' previous record.
-        For i = 0 To 6
+        For i = 0 To UBound(item)
             item(i) = ""
         Next
 

@@ -431,10 +431,10 @@ SKIP_KD:
         '                                  ケプラー運動を地球半径で正規化（定数）
         ub = 6377.397155000001 '                       地球半径
         heikin = dblStElem(8) '                        平均運動
-        d = dblA '                                     軌道長半径
-        rishin = dblE '                                離心率
-        ' dblA and dblE here are the module fields, not the caller's locals of the same names.
-        mp = dblA / ub '                               n（定数）
+        d = 42241.09773 / (dblStElem(8) ^ (2 / 3)) '   軌道長半径
+        rishin = dblStElem(5) '                        離心率
+        ' The semi-major axis and eccentricity here come from dblStElem, not from module fields.
+        mp = d / ub '                                  n（定数）
         '      gを実測に合わせる
         g = (-9.97) / (mp * mp ^ 0.5 * mp ^ 2)
         ' Both rates are multiplied by t (days since epoch) and converted to radians, so omg and w

@@ -174,7 +174,7 @@ Partial Module Module1
             ' Text26 shows the number after Val, not the raw text, so "135.0" appears as 135.
             Form10.Text26.Text = kyoku_map_keido(0) '{}.frm å≥ç¿ïWã@î\í«â¡
         Else
-            kyoku_map_keido(0) = ""
+            kyoku_map_keido(0) = 999
             Form10.Text26.Text = ""
         End If
 
@@ -186,7 +186,7 @@ Partial Module Module1
             kyoku_map_ido(0) = VB.Val(VALUE) '{}.frm å≥ç¿ïWã@î\í«â¡
             Form10.Text27.Text = kyoku_map_ido(0) '{}.frm å≥ç¿ïWã@î\í«â¡
         Else
-            kyoku_map_ido(0) = "" '{}.frm å≥ç¿ïWã@î\í«â¡
+            kyoku_map_ido(0) = 99 '{}.frm å≥ç¿ïWã@î\í«â¡
             Form10.Text27.Text = ""
         End If
 
@@ -338,7 +338,7 @@ Partial Module Module1
             kyoku_map_keido(1) = VB.Val(Mid(VALUE, 1, a - 1))
             Form10.Text28.Text = kyoku_map_keido(1) '{}.frm å≥ç¿ïWã@î\í«â¡
         Else
-            kyoku_map_keido(1) = ""
+            kyoku_map_keido(1) = 999
             Form10.Text28.Text = ""
         End If
 
@@ -350,7 +350,7 @@ Partial Module Module1
             kyoku_map_ido(1) = VB.Val(VALUE) '{}.frm å≥ç¿ïWã@î\í«â¡
             Form10.Text29.Text = kyoku_map_ido(1) '{}.frm å≥ç¿ïWã@î\í«â¡
         Else
-            kyoku_map_ido(1) = "" '{}.frm å≥ç¿ïWã@î\í«â¡
+            kyoku_map_ido(1) = 99 '{}.frm å≥ç¿ïWã@î\í«â¡
             Form10.Text29.Text = ""
         End If
 		
@@ -496,7 +496,7 @@ Partial Module Module1
             kyoku_map_keido(2) = VB.Val(Mid(VALUE, 1, a - 1))
             Form10.Text30.Text = kyoku_map_keido(2) '{}.frm å≥ç¿ïWã@î\í«â¡
         Else
-            kyoku_map_keido(2) = ""
+            kyoku_map_keido(2) = 999
             Form10.Text30.Text = ""
         End If
 
@@ -508,7 +508,7 @@ Partial Module Module1
             kyoku_map_ido(2) = VB.Val(VALUE) '{}.frm å≥ç¿ïWã@î\í«â¡
             Form10.Text31.Text = kyoku_map_ido(2) '{}.frm å≥ç¿ïWã@î\í«â¡
         Else
-            kyoku_map_ido(2) = "" '{}.frm å≥ç¿ïWã@î\í«â¡
+            kyoku_map_ido(2) = 99 '{}.frm å≥ç¿ïWã@î\í«â¡
             Form10.Text31.Text = ""
         End If
 
@@ -651,7 +651,7 @@ Partial Module Module1
             kyoku_map_keido(3) = VB.Val(Mid(VALUE, 1, a - 1))
             Form10.Text32.Text = kyoku_map_keido(3) '{}.frm å≥ç¿ïWã@î\í«â¡
         Else
-            kyoku_map_keido(3) = ""
+            kyoku_map_keido(3) = 999
             Form10.Text32.Text = ""
         End If
 
@@ -663,7 +663,7 @@ Partial Module Module1
             kyoku_map_ido(3) = VB.Val(VALUE) '{}.frm å≥ç¿ïWã@î\í«â¡
             Form10.Text33.Text = kyoku_map_ido(3) '{}.frm å≥ç¿ïWã@î\í«â¡
         Else
-            kyoku_map_ido(3) = "" '{}.frm å≥ç¿ïWã@î\í«â¡
+            kyoku_map_ido(3) = 99 '{}.frm å≥ç¿ïWã@î\í«â¡
             Form10.Text33.Text = ""
         End If
 
@@ -805,7 +805,7 @@ Partial Module Module1
             kyoku_map_keido(4) = VB.Val(Mid(VALUE, 1, a - 1))
             Form10.Text34.Text = kyoku_map_keido(4) '{}.frm å≥ç¿ïWã@î\í«â¡
         Else
-            kyoku_map_keido(4) = ""
+            kyoku_map_keido(4) = 999
             Form10.Text34.Text = ""
         End If
 
@@ -817,7 +817,7 @@ Partial Module Module1
             kyoku_map_ido(4) = VB.Val(VALUE) '{}.frm å≥ç¿ïWã@î\í«â¡
             Form10.Text35.Text = kyoku_map_ido(4) '{}.frm å≥ç¿ïWã@î\í«â¡
         Else
-            kyoku_map_ido(4) = "" '{}.frm å≥ç¿ïWã@î\í«â¡
+            kyoku_map_ido(4) = 99 '{}.frm å≥ç¿ïWã@î\í«â¡
             Form10.Text35.Text = ""
         End If
 

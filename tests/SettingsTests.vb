@@ -238,6 +238,8 @@ Public Class SettingsTests
         Form1WithIss().menu_tourokukyoku_Click(Nothing, Nothing)
         Dim f As ixdevik.Form10 = ixdevik.My.MyProject.Forms.Form10
         Assert.Equal("JA1ABC|9", f.Text10.Text & "|" & f.Combo2.Text)
+        ' No map longitude: the marker for a coordinate not given.
+        Assert.Equal("999", kyoku_map_keido(1))
         ' glid_calc: PM95VQ is 139.75 E, 35.67 N.
         f.Text4.Text = "pm95vq"
         f.Command1.PerformClick()

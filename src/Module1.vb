@@ -500,18 +500,19 @@ Partial Module Module1
     '----------------------------------
     Public Function GetLength(ByRef FileName As String) As Double
         Dim SoundString, StText As String
+        Dim OpenRet As Integer
         ' The MCI reply is written into this 20-character buffer.
         Dim StInfo As New VB6.FixedLengthString(20)
 
         SoundString = "status """ & FileName & """ length"
         StText = "open """ & FileName & """" 'ファイル取得
-        ' This opens the file itself and closes it again at the end, so it does not rely on
-        ' PlaySound having been called.
-        mciSendString(StText, "", 0, 0)
+        ' This opens the file itself and closes it again at the end only if it opened it, so it
+        ' does not rely on PlaySound having been called.
+        OpenRet = mciSendString(StText, "", 0, 0)
         mciSendString(SoundString, StInfo.Value, Len(StInfo.Value), 0)
 
         StText = "close """ & FileName & """" '閉じる
-        mciSendString(StText, "", 0, 0)
+        If OpenRet = 0 Then mciSendString(StText, "", 0, 0)
 
         ' The reply is taken as milliseconds. Val stops at the padding. For example, "183500"
         ' gives 183.5 seconds.
@@ -546,7 +547,7 @@ Partial Module Module1
         mciSendString(SoundStatus, StInfo, Len(StInfo), 0)
 
         '取得した文字列の整形
-        StInfo = Left(StInfo, InStr(1, StInfo, Chr(0)) - 1)
+        StInfo = Trim(Left(StInfo, InStr(1, StInfo & Chr(0), Chr(0)) - 1))
 
         GetSoundStatus = UCase(StInfo)
     End Function

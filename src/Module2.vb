@@ -116,7 +116,7 @@ TAI_GEN1102:
         ' There are 26 rows in the same {amplitude, phase, rate} layout. The loop bound 25 depends
         ' on that count.
         Tbl_LB1 = New Object() {
-            New Object() {0.6225, 187.45, 383.797},
+            New Object() {0.6225, 187.54, 382.797},
             New Object() {0.0503, 101.31, 574.196},
             New Object() {0.0146, 62.31, 0.198},
             New Object() {0.0071, 71.8, 161.05},

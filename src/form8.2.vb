@@ -138,9 +138,9 @@ Partial Friend Class form8
 		Dim msg2 As String
 		Dim wait_time As Single
 		
-		Command13.Enabled = False
 		If rx_auto_sw = 1 Then Exit Sub
 		If FT847CAT_SW = 0 Then Exit Sub
+		Command13.Enabled = False
 		
 		' Timer1 stays off while the command is sent and during the wait. Both branches below turn
 		' it back on.
@@ -171,9 +171,9 @@ Partial Friend Class form8
 		Dim msg2 As String
 		Dim wait_time As Single
 		
-		Command14.Enabled = False
 		If tx_auto_sw = 1 Then Exit Sub
 		If FT847CAT_SW = 0 Then Exit Sub
+		Command14.Enabled = False
 		
 		Timer1.Enabled = False
 		TX_RX_SW = 3

@@ -47,13 +47,13 @@ Partial Friend Class form8
                 Label1.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq, "####.00000")
                 extrn.Text12.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq, "####.00000")
                 send_freq = tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq
-                tx_sum = send_freq
+                tx_sum = tx_basetmp * 2 - tx_basetmp * DOPPLER
                 rx_basetmp = Val(rx_base) + rx_freq
                 Label12.Text = VB6.Format(Str(CDbl(rx_base)), "####.00000")
                 Label2.Text = VB6.Format(rx_basetmp * DOPPLER + rx_hosei_freq, "####.00000")
                 extrn.Text13.Text = VB6.Format(rx_basetmp * DOPPLER + rx_hosei_freq, "####.00000")
                 recive_freq = rx_basetmp * DOPPLER + rx_hosei_freq
-                rx_sum = recive_freq
+                rx_sum = rx_basetmp * DOPPLER
             ElseIf tx_auto_sw = 0 And rx_auto_sw = 1 Then
                 Label10.Text = VB6.Format(tx_base, "####.00000")
                 Label1.Text = VB6.Format(tx_sum + tx_hosei_freq, "####.00000")
@@ -64,12 +64,14 @@ Partial Friend Class form8
                 Label2.Text = VB6.Format(rx_basetmp * DOPPLER + rx_hosei_freq, "####.00000")
                 extrn.Text13.Text = VB6.Format(rx_basetmp * DOPPLER + rx_hosei_freq, "####.00000")
                 recive_freq = rx_basetmp * DOPPLER + rx_hosei_freq
+                rx_sum = rx_basetmp * DOPPLER
             ElseIf tx_auto_sw = 1 And rx_auto_sw = 0 Then
                 tx_basetmp = Val(tx_base) + tx_freq
                 Label10.Text = VB6.Format(tx_base, "####.00000")
                 Label1.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq, "####.00000")
                 extrn.Text12.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq, "####.00000")
                 send_freq = tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq
+                tx_sum = tx_basetmp * 2 - tx_basetmp * DOPPLER
                 Label12.Text = VB6.Format(Str(CDbl(rx_base)), "####.00000")
                 Label2.Text = VB6.Format(rx_sum + rx_hosei_freq, "####.00000")
                 extrn.Text13.Text = VB6.Format(rx_sum + rx_hosei_freq, "####.00000")
@@ -201,11 +203,12 @@ Partial Friend Class form8
     End Sub
 
     Private Sub freq_set()
-        Dim u_d As Byte, kt_d As Double
+        Dim u_d As Byte
         Dim h_ten As Byte, w_ten As Double
         Dim c_sec As Byte, b_sec As Double
         Dim stx() As Byte
         Dim i As Integer
+        Static beacon_msg_sw As Boolean
 
         If FT847CAT_SW = 0 Then Exit Sub
 
@@ -220,16 +223,15 @@ Partial Friend Class form8
                 ' Splits the frequency in MHz into four BCD bytes of two digits each, down to 10
                 ' Hz: 145.12345 gives 14, 51, 23, 45, sent as &H14 &H51 &H23 &H45. Byte 4 is the
                 ' command code.
-                u_d = Int(send_freq / 10)
+                w_ten = Round(send_freq * 100000)
+                u_d = Int(w_ten / 1000000)
                 dec2hex(u_d, stx(0))
-                kt_d = send_freq - u_d * 10
-                h_ten = Int(kt_d * 10)
+                h_ten = Int(w_ten / 10000) Mod 100
                 dec2hex(h_ten, stx(1))
-                w_ten = (kt_d * 10) - h_ten
-                c_sec = Int(w_ten * 100)
+                c_sec = Int(w_ten / 100) Mod 100
                 dec2hex(c_sec, stx(2))
-                b_sec = (w_ten * 100) - c_sec
-                dec2hex(Int(b_sec * 100), stx(3))
+                b_sec = w_ten Mod 100
+                dec2hex(Int(b_sec), stx(3))
                 stx(4) = &H21
                 i = 5
                 MSComm1.Output = VB6.CopyArray(stx)
@@ -243,16 +245,15 @@ Partial Friend Class form8
             ' The beacon is sent only above 140. Otherwise the operator is asked to check it, by
             ' message box or, in schedule mode, on Form21 without blocking.
             If sat_becon > 140 Then
-                u_d = Int(sat_becon / 10)
+                w_ten = Round(sat_becon * 100000)
+                u_d = Int(w_ten / 1000000)
                 dec2hex(u_d, stx(0))
-                kt_d = sat_becon - (u_d * 10)
-                h_ten = Int(kt_d * 10)
+                h_ten = Int(w_ten / 10000) Mod 100
                 dec2hex(h_ten, stx(1))
-                w_ten = (kt_d * 10) - h_ten
-                c_sec = Int(w_ten * 100)
+                c_sec = Int(w_ten / 100) Mod 100
                 dec2hex(c_sec, stx(2))
-                b_sec = (w_ten * 100) - c_sec
-                dec2hex(Int(b_sec * 100), stx(3))
+                b_sec = w_ten Mod 100
+                dec2hex(Int(b_sec), stx(3))
                 ' The ISSDG or split test picks the same low command variant here as mode_set
                 ' picks for the receive mode.
                 If SEL_EISEI = "ISSDG" Or split_sw = 1 Then
@@ -265,8 +266,12 @@ Partial Friend Class form8
                 MSComm1.Output = VB6.CopyArray(stx)
             Else
                 If schedule_mode_sw = 0 Then
-                    MsgBox("ビーコン周波数の確認をしてください。")
-                    Command17_Click(Command17, New System.EventArgs())
+                    If beacon_msg_sw = False Then
+                        beacon_msg_sw = True
+                        MsgBox("ビーコン周波数の確認をしてください。")
+                        Command17_Click(Command17, New System.EventArgs())
+                        beacon_msg_sw = False
+                    End If
                 Else
                     Form21.Label12.Text = SEL_EISEI & ":ビーコン周波数の確認をしてください"
                 End If
@@ -276,16 +281,15 @@ Partial Friend Class form8
 
         If recive_freq <= 460 Then
             If rx_auto_sw = 1 Then
-                u_d = Int(recive_freq / 10)
+                w_ten = Round(recive_freq * 100000)
+                u_d = Int(w_ten / 1000000)
                 dec2hex(u_d, stx(0))
-                kt_d = recive_freq - u_d * 10
-                h_ten = Int(kt_d * 10)
+                h_ten = Int(w_ten / 10000) Mod 100
                 dec2hex(h_ten, stx(1))
-                w_ten = (kt_d * 10) - h_ten
-                c_sec = Int(w_ten * 100)
+                c_sec = Int(w_ten / 100) Mod 100
                 dec2hex(c_sec, stx(2))
-                b_sec = (w_ten * 100) - c_sec
-                dec2hex(Int(b_sec * 100), stx(3))
+                b_sec = w_ten Mod 100
+                dec2hex(Int(b_sec), stx(3))
 
                 If SEL_EISEI = "ISSDG" Or split_sw = 1 Then
                     stx(4) = &H1

@@ -287,6 +287,9 @@ SAT_PROG2_FALSE:
             img_y = img_y - img.Height / 2
             g.DrawImage(img, New Rectangle(img_x, img_y, Wscale, Hscale), 0, 0, img.Width, img.Height, GraphicsUnit.Pixel, imageAttribute)
         Catch ex As Exception
+        Finally
+            g.Dispose()
+            imageAttribute.Dispose()
         End Try
     End Sub
 

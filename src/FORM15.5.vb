@@ -66,15 +66,15 @@ Partial Friend Class Form15
 				Label1.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq, "####.00000")
 				extrn.Text12.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq, "####.00000")
 				send_freq = tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq
-				' tx_sum and rx_sum are refreshed only when both switches are 1. The other
-				' branches reuse the last stored values plus the hosei offset.
-				tx_sum = send_freq
+				' tx_sum and rx_sum are refreshed, without the hosei offset, on each side whose
+				' switch is 1. A manual side reuses its last stored value plus the offset.
+				tx_sum = send_freq - tx_hosei_freq
 				rx_basetmp = Val(rx_base) + rx_freq
 				Label12.Text = VB6.Format(Str(CDbl(rx_base)), "####.00000")
 				Label2.Text = VB6.Format(rx_basetmp * DOPPLER + rx_hosei_freq, "####.00000")
 				extrn.Text13.Text = VB6.Format(rx_basetmp * DOPPLER + rx_hosei_freq, "####.00000")
 				recive_freq = rx_basetmp * DOPPLER + rx_hosei_freq
-				rx_sum = recive_freq
+				rx_sum = recive_freq - rx_hosei_freq
 			ElseIf tx_auto_sw = 0 And rx_auto_sw = 1 Then 
 				Label10.Text = VB6.Format(tx_base, "####.00000")
 				Label1.Text = VB6.Format(tx_sum + tx_hosei_freq, "####.00000")
@@ -85,12 +85,14 @@ Partial Friend Class Form15
 				Label2.Text = VB6.Format(rx_basetmp * DOPPLER + rx_hosei_freq, "####.00000")
 				extrn.Text13.Text = VB6.Format(rx_basetmp * DOPPLER + rx_hosei_freq, "####.00000")
 				recive_freq = rx_basetmp * DOPPLER + rx_hosei_freq
+				rx_sum = recive_freq - rx_hosei_freq
 			ElseIf tx_auto_sw = 1 And rx_auto_sw = 0 Then 
 				tx_basetmp = Val(tx_base) + tx_freq
 				Label10.Text = VB6.Format(tx_base, "####.00000")
 				Label1.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq, "####.00000")
 				extrn.Text12.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq, "####.00000")
 				send_freq = tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq
+				tx_sum = send_freq - tx_hosei_freq
 				Label12.Text = VB6.Format(Str(CDbl(rx_base)), "####.00000")
 				Label2.Text = VB6.Format(rx_sum + rx_hosei_freq, "####.00000")
 				extrn.Text13.Text = VB6.Format(rx_sum + rx_hosei_freq, "####.00000")
@@ -354,6 +356,7 @@ Partial Friend Class Form15
 		Dim tmp1 As Double
 		Dim tmp0 As String
 		Dim bytData() As Byte
+		Static beacon_msg_sw As Boolean
 		
 		' Frequencies are in MHz, and only values at or below 1300 are sent to the radio.
 		If send_freq <= 1300 Then
@@ -394,8 +397,12 @@ Partial Friend Class Form15
 			Else
 				If schedule_mode_sw = 0 Then
 					
-					MsgBox("ビーコン周波数の確認をしてください。")
-					Command17_Click(Command17, New System.EventArgs())
+					If beacon_msg_sw = False Then
+						beacon_msg_sw = True
+						MsgBox("ビーコン周波数の確認をしてください。")
+						Command17_Click(Command17, New System.EventArgs())
+						beacon_msg_sw = False
+					End If
 				Else
 					Form21.Label12.Text = SEL_EISEI & ":ビーコン周波数の確認をしてください"
 				End If

@@ -82,14 +82,14 @@ Partial Friend Class Form18
                 Label1.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * Module1.DOPPLER + tx_hosei_freq, "####.00000")
                 extrn.Text12.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * Module1.DOPPLER + tx_hosei_freq, "####.00000")
                 send_freq = tx_basetmp * 2 - tx_basetmp * Module1.DOPPLER + tx_hosei_freq
-                tx_sum = send_freq
+                tx_sum = send_freq - tx_hosei_freq
 
                 rx_basetmp = Val(rx_base) + rx_freq
                 Label12.Text = VB6.Format(Str(CDbl(rx_base)), "####.00000")
                 Label2.Text = VB6.Format(rx_basetmp * Module1.DOPPLER + rx_hosei_freq, "####.00000")
                 extrn.Text13.Text = VB6.Format(rx_basetmp * Module1.DOPPLER + rx_hosei_freq, "####.00000")
                 recive_freq = rx_basetmp * Module1.DOPPLER + rx_hosei_freq
-                rx_sum = recive_freq
+                rx_sum = recive_freq - rx_hosei_freq
             ElseIf tx_auto_sw = 0 And rx_auto_sw = 1 Then
                 Label10.Text = VB6.Format(tx_base, "####.00000")
                 Label1.Text = VB6.Format(tx_sum + tx_hosei_freq, "####.00000")
@@ -101,12 +101,14 @@ Partial Friend Class Form18
                 Label2.Text = VB6.Format(rx_basetmp * Module1.DOPPLER + rx_hosei_freq, "####.00000")
                 extrn.Text13.Text = VB6.Format(rx_basetmp * Module1.DOPPLER + rx_hosei_freq, "####.00000")
                 recive_freq = rx_basetmp * Module1.DOPPLER + rx_hosei_freq
+                rx_sum = recive_freq - rx_hosei_freq
             ElseIf tx_auto_sw = 1 And rx_auto_sw = 0 Then
                 tx_basetmp = Val(tx_base) + tx_freq
                 Label10.Text = VB6.Format(tx_base, "####.00000")
                 Label1.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * Module1.DOPPLER + tx_hosei_freq, "####.00000")
                 extrn.Text12.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * Module1.DOPPLER + tx_hosei_freq, "####.00000")
                 send_freq = tx_basetmp * 2 - tx_basetmp * Module1.DOPPLER + tx_hosei_freq
+                tx_sum = send_freq - tx_hosei_freq
                 Label12.Text = VB6.Format(Str(CDbl(rx_base)), "####.00000")
                 Label2.Text = VB6.Format(rx_sum + rx_hosei_freq, "####.00000")
                 extrn.Text13.Text = VB6.Format(rx_sum + rx_hosei_freq, "####.00000")
@@ -228,19 +230,19 @@ Partial Friend Class Form18
         ' off, send nothing.
         If send_freq >= 140 And send_freq <= 1300 Then
             If tx_auto_sw = 1 Then
-                freq_dec1 = Int(send_freq / 100)
-                s1 = send_freq - freq_dec1 * 100
+                freq_dec1 = Int(CDec(send_freq) / 100)
+                s1 = CDec(send_freq) - freq_dec1 * 100
                 Call dec2hex(freq_dec1, Send_cmd(9))
                 freq_dec2 = Int(s1)
-                s2 = s1 - freq_dec2
+                s2 = CDec(s1) - freq_dec2
                 Call dec2hex(freq_dec2, Send_cmd(8))
-                freq_dec3 = Int(s2 * 100)
-                s3 = s2 * 100 - freq_dec3
+                freq_dec3 = Int(CDec(s2) * 100)
+                s3 = CDec(s2) * 100 - freq_dec3
                 Call dec2hex(freq_dec3, Send_cmd(7))
-                freq_dec4 = Int(s3 * 100)
-                s4 = s3 * 100 - freq_dec4
+                freq_dec4 = Int(CDec(s3) * 100)
+                s4 = CDec(s3) * 100 - freq_dec4
                 Call dec2hex(freq_dec4, Send_cmd(6))
-                freq_dec5 = Int(s4 * 100)
+                freq_dec5 = Int(CDec(s4) * 100)
                 Call dec2hex(freq_dec5, Send_cmd(5))
                 Send_cmd(10) = &HFD
                 ' The D1 frame comes before every transmit-side frequency or mode frame and D0
@@ -261,19 +263,19 @@ Partial Friend Class Form18
         End If
         If recive_freq >= 140 And recive_freq <= 1300 Then
             If rx_auto_sw = 1 Then
-                freq_dec1 = Int(recive_freq / 100)
-                s1 = recive_freq - freq_dec1 * 100
+                freq_dec1 = Int(CDec(recive_freq) / 100)
+                s1 = CDec(recive_freq) - freq_dec1 * 100
                 Call dec2hex(freq_dec1, Send_cmd(9))
                 freq_dec2 = Int(s1)
-                s2 = s1 - freq_dec2
+                s2 = CDec(s1) - freq_dec2
                 Call dec2hex(freq_dec2, Send_cmd(8))
-                freq_dec3 = Int(s2 * 100)
-                s3 = s2 * 100 - freq_dec3
+                freq_dec3 = Int(CDec(s2) * 100)
+                s3 = CDec(s2) * 100 - freq_dec3
                 Call dec2hex(freq_dec3, Send_cmd(7))
-                freq_dec4 = Int(s3 * 100)
-                s4 = s3 * 100 - freq_dec4
+                freq_dec4 = Int(CDec(s3) * 100)
+                s4 = CDec(s3) * 100 - freq_dec4
                 Call dec2hex(freq_dec4, Send_cmd(6))
-                freq_dec5 = Int(s4 * 100)
+                freq_dec5 = Int(CDec(s4) * 100)
                 Call dec2hex(freq_dec5, Send_cmd(5))
                 Send_cmd(10) = &HFD
                 put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "07D0FD"

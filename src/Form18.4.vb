@@ -176,9 +176,9 @@ Partial Friend Class Form18
 	End Sub
 
 	Private Sub Command13_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command13.Click
-		Command13.Enabled = False
 		If rx_auto_sw = 1 Then Exit Sub
 		If IC910CAT_SW = 0 Then Exit Sub
+		Command13.Enabled = False
 
 		' The main band (downlink) frequency is read. jyusin_freq_get takes the 03 reply while
 		' WaitTimer1 lets OnComm run.
@@ -195,9 +195,9 @@ Partial Friend Class Form18
 	End Sub
 
 	Private Sub Command14_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command14.Click
-		Command14.Enabled = False
 		If tx_auto_sw = 1 Then Exit Sub
 		If IC910CAT_SW = 0 Then Exit Sub
+		Command14.Enabled = False
 
 		' The sub band (uplink) frequency is read into sousin_freq_get.
 		Timer1.Enabled = False

@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 ' The settings windows: observation site (Form2), groups and colours (Form3), stations (Form10),
 ' satellite information (Form9), external programs (外部prog_set) and the version window (Form5).
@@ -238,6 +238,8 @@ Public Class SettingsTests
         Form1WithIss().menu_tourokukyoku_Click(Nothing, Nothing)
         Dim f As ixdevik.Form10 = ixdevik.My.MyProject.Forms.Form10
         Assert.Equal("JA1ABC|9", f.Text10.Text & "|" & f.Combo2.Text)
+        ' No map longitude: the marker for a coordinate not given.
+        Assert.Equal("999", kyoku_map_keido(1))
         ' glid_calc: PM95VQ is 139.75 E, 35.67 N.
         f.Text4.Text = "pm95vq"
         f.Command1.PerformClick()
@@ -302,11 +304,11 @@ Public Class SettingsTests
         ' Fixed: the uplink and downlink are the lower ends, no upper ends.
         Assert.True(f.Option1.Checked)
         Assert.Equal("146||436|", String.Join("|", f.Text8.Text, f.Text9.Text, f.Label15.Text, f.Label16.Text))
-        ' Non-inverting: each end is uplink + downlink - the other end.
+        ' Non-inverting: each end is shifted by downlink - uplink.
         f.Option3.PerformClick()
         TypeIn(f.Text8, "145.9")
         TypeIn(f.Text9, "146")
-        Assert.Equal("436|436.1", f.Label15.Text & "|" & f.Label16.Text)
+        Assert.Equal("435.9|436", f.Label15.Text & "|" & f.Label16.Text)
         ' Inverting: the ends swap.
         f.Option2.PerformClick()
         Assert.Equal(" 145.9| 146|436.1|436", String.Join("|", f.Text8.Text, f.Text9.Text, f.Label15.Text, f.Label16.Text))

@@ -186,23 +186,23 @@ Partial Friend Class Form1
         ' minutes.
         If EISEI_NAME = SEL_EISEI And Not (kiseki_hyouji_sw = 0 And BYOUGA_KAISUU = 0) Then
 
-        ' The revolution start is the angle left by the last step above, 10 s ahead of the
-        ' present.
-        bk_kintenkaku = SIN_KINTENKAKU
+            ' The revolution start is the angle left by the last step above, 10 s ahead of the
+            ' present.
+            bk_kintenkaku = SIN_KINTENKAKU
 
-        ' Once this point is reached, the first revolution is always drawn. In all, BYOUGA_KAISUU
-        ' revolutions are drawn when kiseki_hyouji_sw is 0, and BYOUGA_KAISUU + 1 otherwise.
-        Call kidou_byouga(EISEI_NAME, iro, bk_kintenkaku)
+            ' Once this point is reached, the first revolution is always drawn. In all, BYOUGA_KAISUU
+            ' revolutions are drawn when kiseki_hyouji_sw is 0, and BYOUGA_KAISUU + 1 otherwise.
+            Call kidou_byouga(EISEI_NAME, iro, bk_kintenkaku)
 
-        If kiseki_hyouji_sw = 0 Then
-            For BK_KAISUU = 1 To BYOUGA_KAISUU - 1
-                Call kidou_byouga(EISEI_NAME, iro, bk_kintenkaku)
-            Next BK_KAISUU
-        Else
-            For BK_KAISUU = 1 To BYOUGA_KAISUU
-                Call kidou_byouga(EISEI_NAME, iro, bk_kintenkaku)
-            Next BK_KAISUU
-        End If
+            If kiseki_hyouji_sw = 0 Then
+                For BK_KAISUU = 1 To BYOUGA_KAISUU - 1
+                    Call kidou_byouga(EISEI_NAME, iro, bk_kintenkaku)
+                Next BK_KAISUU
+            Else
+                For BK_KAISUU = 1 To BYOUGA_KAISUU
+                    Call kidou_byouga(EISEI_NAME, iro, bk_kintenkaku)
+                Next BK_KAISUU
+            End If
         End If
 
         ' svdate and the orbit results are shared state, so they are set back to the present and

@@ -47,13 +47,13 @@ Partial Friend Class form8
                 Label1.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq, "####.00000")
                 extrn.Text12.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq, "####.00000")
                 send_freq = tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq
-                tx_sum = tx_basetmp * 2 - tx_basetmp * DOPPLER
+                tx_sum = send_freq - tx_hosei_freq
                 rx_basetmp = Val(rx_base) + rx_freq
                 Label12.Text = VB6.Format(Str(CDbl(rx_base)), "####.00000")
                 Label2.Text = VB6.Format(rx_basetmp * DOPPLER + rx_hosei_freq, "####.00000")
                 extrn.Text13.Text = VB6.Format(rx_basetmp * DOPPLER + rx_hosei_freq, "####.00000")
                 recive_freq = rx_basetmp * DOPPLER + rx_hosei_freq
-                rx_sum = rx_basetmp * DOPPLER
+                rx_sum = recive_freq - rx_hosei_freq
             ElseIf tx_auto_sw = 0 And rx_auto_sw = 1 Then
                 Label10.Text = VB6.Format(tx_base, "####.00000")
                 Label1.Text = VB6.Format(tx_sum + tx_hosei_freq, "####.00000")
@@ -64,14 +64,14 @@ Partial Friend Class form8
                 Label2.Text = VB6.Format(rx_basetmp * DOPPLER + rx_hosei_freq, "####.00000")
                 extrn.Text13.Text = VB6.Format(rx_basetmp * DOPPLER + rx_hosei_freq, "####.00000")
                 recive_freq = rx_basetmp * DOPPLER + rx_hosei_freq
-                rx_sum = rx_basetmp * DOPPLER
+                rx_sum = recive_freq - rx_hosei_freq
             ElseIf tx_auto_sw = 1 And rx_auto_sw = 0 Then
                 tx_basetmp = Val(tx_base) + tx_freq
                 Label10.Text = VB6.Format(tx_base, "####.00000")
                 Label1.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq, "####.00000")
                 extrn.Text12.Text = VB6.Format(tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq, "####.00000")
                 send_freq = tx_basetmp * 2 - tx_basetmp * DOPPLER + tx_hosei_freq
-                tx_sum = tx_basetmp * 2 - tx_basetmp * DOPPLER
+                tx_sum = send_freq - tx_hosei_freq
                 Label12.Text = VB6.Format(Str(CDbl(rx_base)), "####.00000")
                 Label2.Text = VB6.Format(rx_sum + rx_hosei_freq, "####.00000")
                 extrn.Text13.Text = VB6.Format(rx_sum + rx_hosei_freq, "####.00000")

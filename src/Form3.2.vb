@@ -288,11 +288,13 @@ L0:
 	''' <summary>
 	''' Closing with pending changes saves through Command3_Click, then runs final_proc, then ends
 	''' the whole process. End stops the program without further form events, which is why the user
-	''' is told to restart.
+	''' is told to restart. An acceleration time that Command3 refuses (it empties Text1 and saves
+	''' nothing) keeps the window open.
 	''' </summary>
-	Private Sub Form3_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+	Private Sub Form3_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 		If alt_sw = 1 Then
 			Call Command3_Click(Command3, New System.EventArgs())
+			If Text1.Text = "" Then eventArgs.Cancel = True : Exit Sub
 			Call final_proc()
 			MsgBox("プログラムを再起動してください")
 			End

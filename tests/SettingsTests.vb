@@ -48,7 +48,7 @@ Public Class SettingsTests
     End Function
 
     ' How many MsgBoxes open() shows; each is answered as the user would.
-    Private Shared Function MsgBoxes(ByVal open As Action) As Integer
+    Friend Shared Function MsgBoxes(ByVal open As Action) As Integer
         Return During(open, "MessageBoxForm", Sub(m) m.Controls.OfType(Of Button)().First().PerformClick())
     End Function
 
@@ -200,6 +200,16 @@ Public Class SettingsTests
         Assert.Equal("", f.Text1.Text)
         Assert.Equal("ERROR", Ini("KASOKU_RITU", "KASOKU"))
         Assert.Equal("ISS,VANGUARD 1,DELTA 1 DEB", Ini("GROUP-A", "SATELITE"))
+        ' Closing with the time still refused cancels the closing (asked first as WinForms asks it,
+        ' so that a failure ends no test run), and the window stays open with its changes.
+        f.Text1.Text = "0"
+        Dim closing As New FormClosingEventArgs(CloseReason.UserClosing, False)
+        Assert.Equal(1, MsgBoxes(Sub() GetType(Form).GetMethod("OnFormClosing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {closing})))
+        Assert.True(closing.Cancel)
+        f.Text1.Text = "0"
+        Assert.Equal(1, MsgBoxes(Sub() f.Close()))
+        Assert.True(f.Visible)
+        Assert.Equal("VANGUARD 1", f.Label1.Text)
         f.Hide()
         f.Dispose()
     End Sub

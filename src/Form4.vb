@@ -141,6 +141,7 @@ Friend Class Form4
         alt_sw = 1
         Exit Sub
 L0:
+        FileClose(1)
         MsgBox("c1-インターネットと接続されていないか、接続先のＵＲＬ:" & url & " が正常稼動していない可能性があります。確認してください")
         Exit Sub
     End Sub

@@ -50,6 +50,24 @@ Public Class ElementTests
         End Using
     End Sub
 
+    ' A bulletin cut off before /EX is refused, and the next click downloads as the first would.
+    <Fact>
+    Public Sub A_bulletin_without_EX_is_refused_and_the_next_click_downloads()
+        Using srv As New ElementServer()
+            PrepareIni(srv)
+            srv.Pages("/nasa.all") = NASA.Remove(NASA.IndexOf("/EX"))
+            Dim f4 As ixdevik.Form4 = ShowForm4()
+            Try
+                Assert.Equal(1, SettingsTests.MsgBoxes(Sub() f4.Command1.PerformClick()))
+                srv.Pages("/nasa.all") = NASA
+                Assert.Equal(0, SettingsTests.MsgBoxes(Sub() f4.Command1.PerformClick()))
+                Assert.Equal(ISS & VANGUARD, ReadElm("ZENTETO.ELM"))
+            Finally
+                Done(f4)
+            End Try
+        End Using
+    End Sub
+
     ' No element files and no [KIDOUKOUSIN] YYMMDD yet (Form4.Load's "0000000000"): every file is made.
     ' A second update within 2.1 hours fetches only the first source.
     <Fact>

@@ -11,7 +11,7 @@ Partial Friend Class Form1
     ''' to the name. All other lines are copied unchanged.
     ''' </summary>
     Private Sub degital_orbit_copy()
-        Dim cnt2, cnt3, ret_code As Short
+        Dim cnt2, cnt3 As Integer, ret_code As Short
 
         Dim elem_dat1 As String
         Dim elem_dat2 As String

@@ -127,6 +127,22 @@ Public Class ElementTests
         End Using
     End Sub
 
+    ' The copies are still added to a set found after 32767 lines.
+    <Fact>
+    Public Sub degital_orbit_copy_adds_the_copies_past_32767_lines()
+        Dim f As ixdevik.Form1 = Start()
+        Dim kept() As String = DEGI_EISEI
+        Try
+            DEGI_EISEI = {"ISS"}
+            IO.File.WriteAllText(IO.Path.Combine(ProgramDir, "ZENTETO.ELM"), String.Concat(Enumerable.Repeat(VANGUARD, 11000)) & ISS)
+            CallPrivate(f, "degital_orbit_copy")
+            Assert.EndsWith(VANGUARD & ISS & ISSDG & ISSTR, ReadElm("ZENTETO.ELM"))
+        Finally
+            DEGI_EISEI = kept
+            RestoreElm()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub The_menu_items_set_ELM_AUTO_SW_and_the_Label33_tooltip()
         Dim f As ixdevik.Form1 = Start()

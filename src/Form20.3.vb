@@ -186,7 +186,7 @@ Partial Friend Class Form20
 	
 	Private Sub syuuhasuu_get(ByRef rdata() As Byte, ByRef TX_RX_SW As Short, ByRef D_CNT As Short)
 		
-		Label16.Text = Label16.Text & Str(rdata)
+		Label16.Text = Label16.Text & Str(rdata(0))
 		
 		' Frames are decoded only while D_CNT is positive. D_CNT is decremented on every call, so
 		' it can go negative.

@@ -217,7 +217,7 @@ Partial Friend Class Form18
         Dim i As Integer
         Dim res As String
         Dim freq_dec1, freq_dec2, freq_dec3, freq_dec4, freq_dec5 As Byte
-        Dim s1, s2, s3, s4 As Double
+        Dim s1, s2, s3, s4 As Decimal
 
         Dim Send_cmd(10) As Byte
         Send_cmd(0) = &HFE
@@ -234,15 +234,15 @@ Partial Friend Class Form18
                 s1 = CDec(send_freq) - freq_dec1 * 100
                 Call dec2hex(freq_dec1, Send_cmd(9))
                 freq_dec2 = Int(s1)
-                s2 = CDec(s1) - freq_dec2
+                s2 = s1 - freq_dec2
                 Call dec2hex(freq_dec2, Send_cmd(8))
-                freq_dec3 = Int(CDec(s2) * 100)
-                s3 = CDec(s2) * 100 - freq_dec3
+                freq_dec3 = Int(s2 * 100)
+                s3 = s2 * 100 - freq_dec3
                 Call dec2hex(freq_dec3, Send_cmd(7))
-                freq_dec4 = Int(CDec(s3) * 100)
-                s4 = CDec(s3) * 100 - freq_dec4
+                freq_dec4 = Int(s3 * 100)
+                s4 = s3 * 100 - freq_dec4
                 Call dec2hex(freq_dec4, Send_cmd(6))
-                freq_dec5 = Int(CDec(s4) * 100)
+                freq_dec5 = Int(s4 * 100)
                 Call dec2hex(freq_dec5, Send_cmd(5))
                 Send_cmd(10) = &HFD
                 ' The D1 frame comes before every transmit-side frequency or mode frame and D0
@@ -267,15 +267,15 @@ Partial Friend Class Form18
                 s1 = CDec(recive_freq) - freq_dec1 * 100
                 Call dec2hex(freq_dec1, Send_cmd(9))
                 freq_dec2 = Int(s1)
-                s2 = CDec(s1) - freq_dec2
+                s2 = s1 - freq_dec2
                 Call dec2hex(freq_dec2, Send_cmd(8))
-                freq_dec3 = Int(CDec(s2) * 100)
-                s3 = CDec(s2) * 100 - freq_dec3
+                freq_dec3 = Int(s2 * 100)
+                s3 = s2 * 100 - freq_dec3
                 Call dec2hex(freq_dec3, Send_cmd(7))
-                freq_dec4 = Int(CDec(s3) * 100)
-                s4 = CDec(s3) * 100 - freq_dec4
+                freq_dec4 = Int(s3 * 100)
+                s4 = s3 * 100 - freq_dec4
                 Call dec2hex(freq_dec4, Send_cmd(6))
-                freq_dec5 = Int(CDec(s4) * 100)
+                freq_dec5 = Int(s4 * 100)
                 Call dec2hex(freq_dec5, Send_cmd(5))
                 Send_cmd(10) = &HFD
                 put_data0 = "FEFE" & IC910CAT_RXAD & IC910CAT_TXAD & "07D0FD"

@@ -210,26 +210,26 @@ Partial Friend Class Form20
         Dim hex_drhz10 As Byte
         Dim hex_crhz10 As Byte
         Dim data_set() As Byte
-        Dim send_hz1 As Double
-        Dim send_hz10000_1 As Double
+        Dim send_hz1 As Decimal
+        Dim send_hz10000_1 As Decimal
         Dim send_hz1000_10 As Byte
         Dim hex_dhz1000 As Byte
         Dim hex_chz1000 As Byte
         Dim send_hz100_100 As Byte
         Dim hex_dhz100 As Byte
         Dim hex_chz100 As Byte
-        Dim send_hz100_1 As Double
+        Dim send_hz100_1 As Decimal
         Dim send_hz1_100 As Byte
 
-        Dim recive_hz1 As Double
-        Dim recive_hz10000_1 As Double
+        Dim recive_hz1 As Decimal
+        Dim recive_hz10000_1 As Decimal
         Dim recive_hz1000_10 As Byte
         Dim hex_drhz1000 As Byte
         Dim hex_crhz1000 As Byte
         Dim recive_hz100_100 As Byte
         Dim hex_drhz100 As Byte
         Dim hex_crhz100 As Byte
-        Dim recive_hz100_1 As Double
+        Dim recive_hz100_1 As Decimal
         Dim recive_hz1_100 As Byte
 
         ' Frequencies are in MHz. Each side is sent only when it is at or below 1300 and set to
@@ -246,15 +246,15 @@ Partial Friend Class Form20
 
                 send_hz1 = CDec(send_freq) - (send_hz10 * 10)     '１の位
 
-                send_hz1000_10 = Int(CDec(send_hz1) * 10)
+                send_hz1000_10 = Int(send_hz1 * 10)
                 Call dec2hex(send_hz1000_10, data_set(1))   '１０HZ hex
 
-                send_hz10000_1 = (CDec(send_hz1) * 10) - send_hz1000_10
-                send_hz100_100 = Int(CDec(send_hz10000_1) * 100)    '１０HZ asc
+                send_hz10000_1 = (send_hz1 * 10) - send_hz1000_10
+                send_hz100_100 = Int(send_hz10000_1 * 100)    '１０HZ asc
                 Call dec2hex(send_hz100_100, data_set(2))   '１００HZ hex
 
-                send_hz100_1 = (CDec(send_hz10000_1) * 100) - send_hz100_100
-                send_hz1_100 = Int(CDec(send_hz100_1) * 100)
+                send_hz100_1 = (send_hz10000_1 * 100) - send_hz100_100
+                send_hz1_100 = Int(send_hz100_1 * 100)
                 Call dec2hex(send_hz1_100, data_set(3))     '１HZ hex
 
                 data_set(4) = (&H2EUI)                      'クロックシフト
@@ -284,15 +284,15 @@ Partial Friend Class Form20
                 Call dec2hex(recive_hz10, data_set(0))      '１０の位
 
                 recive_hz1 = CDec(recive_freq) - (recive_hz10 * 10)     '１の位
-                recive_hz1000_10 = Int(CDec(recive_hz1) * 10)
+                recive_hz1000_10 = Int(recive_hz1 * 10)
                 Call dec2hex(recive_hz1000_10, data_set(1))       '１０HZ
 
-                recive_hz10000_1 = (CDec(recive_hz1) * 10) - recive_hz1000_10
-                recive_hz100_100 = Int(CDec(recive_hz10000_1) * 100)
+                recive_hz10000_1 = (recive_hz1 * 10) - recive_hz1000_10
+                recive_hz100_100 = Int(recive_hz10000_1 * 100)
                 Call dec2hex(recive_hz100_100, data_set(2))       '１００HZ
 
-                recive_hz100_1 = (CDec(recive_hz10000_1) * 100) - recive_hz100_100
-                recive_hz1_100 = Int(CDec(recive_hz100_1) * 100)
+                recive_hz100_1 = (recive_hz10000_1 * 100) - recive_hz100_100
+                recive_hz1_100 = Int(recive_hz100_1 * 100)
                 Call dec2hex(recive_hz1_100, data_set(3))         '１HZ
                 data_set(4) = (&H1EUI)                  'クロックシフト
 
